@@ -1,0 +1,56 @@
+Partial Class formOptionsControls
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel1 As Panel
+    Friend WithEvents btnOptionsNetwork As Button
+    Friend WithEvents btnOptionsMovementStyle As Button
+    Friend WithEvents btnOptionsControls As Button
+    Friend WithEvents btnBack As Button
+    Friend WithEvents btnOptionsAudio As Button
+    Friend WithEvents btnOptionsVideo As Button
+    Friend WithEvents btnOptionsGeneral As Button
+    Friend WithEvents pnlOptionsGeneral As Panel
+    Friend WithEvents btnOptionsVideoRestoreDefaults As Button
+    Friend WithEvents btnSaveChanges As Button
+    Friend WithEvents txtControlsForward As ComboBox
+    Friend WithEvents Button3 As Button
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents txtControlsBackward As ComboBox
+    Friend WithEvents Label3 As Label
+    Friend WithEvents txtControlsCamZoomOut As ComboBox
+    Friend WithEvents Label12 As Label
+    Friend WithEvents txtControlsCamZoomIn As ComboBox
+    Friend WithEvents Label13 As Label
+    Friend WithEvents txtControlsCamDown As ComboBox
+    Friend WithEvents Label11 As Label
+    Friend WithEvents txtControlsCamUp As ComboBox
+    Friend WithEvents Label10 As Label
+    Friend WithEvents txtControlsTiltDown As ComboBox
+    Friend WithEvents Label9 As Label
+    Friend WithEvents txtControlsTiltUp As ComboBox
+    Friend WithEvents Label8 As Label
+    Friend WithEvents txtControlsPanRight As ComboBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents txtControlsPanLeft As ComboBox
+    Friend WithEvents Label6 As Label
+    Friend WithEvents txtControlsStrafeRight As ComboBox
+    Friend WithEvents Label5 As Label
+    Friend WithEvents txtControlsStrafeLeft As ComboBox
+    Friend WithEvents Label4 As Label
+    Friend WithEvents txtControlsDebug As ComboBox
+    Friend WithEvents txtControlsToggleBuildBreak As ComboBox
+    Friend WithEvents Label16 As Label
+    Friend WithEvents txtControlsStore As ComboBox
+    Friend WithEvents Label19 As Label
+    Friend WithEvents Label21 As Label
+    Friend WithEvents txtControlsSkills As ComboBox
+    Friend WithEvents Label23 As Label
+    Friend WithEvents txtControlsInventory As ComboBox
+    Friend WithEvents Label24 As Label
+    Friend WithEvents txtControlsHotkey As ComboBox
+    Friend WithEvents Label1 As Label
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents Label28 As Label
+End Class
