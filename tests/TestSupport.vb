@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 Imports System.Reflection
 Imports System.Windows.Forms
 
@@ -56,6 +57,39 @@ Public MustInherit Class GameFolderTest
     End Sub
 End Class
 
+''' <summary>
+''' Entry point of this assembly when a test starts it as a child process: shows a form of the program in
+''' the given working folder and ticks or clicks the named controls in turn. Used for jobs that end the process (End).
+''' Exit code 3 means the click did not end the process.
+''' </summary>
+Public Module ChildProcess
+    Public Function Main(args As String()) As Integer
+        Environment.CurrentDirectory = args(0)
+        Dim f As Form = CType(CallByName(Forms, args(1), CallType.Get), Form)
+        f.Show()
+        Pump(800)
+        For Each name In args.Skip(2)
+            Dim c As Control = f.Controls.Find(name, True)(0)
+            If TypeOf c Is CheckBox Then CType(c, CheckBox).Checked = True Else CType(c, Button).PerformClick()
+        Next
+        Pump(3000)
+        Return 3
+    End Function
+
+    ''' <summary>Runs ChildProcess.Main in a child process and returns its exit code.</summary>
+    Public Function ClickInChild(workDir As String, formName As String, ParamArray controlNames As String()) As Integer
+        Dim psi As New ProcessStartInfo("mono", """" & GetType(ChildProcess).Assembly.Location & """ """ & workDir & """ " & formName & " " & String.Join(" ", controlNames))
+        psi.UseShellExecute = False
+        Using p As Process = Process.Start(psi)
+            If Not p.WaitForExit(60000) Then
+                p.Kill()
+                Return -1
+            End If
+            Return p.ExitCode
+        End Using
+    End Function
+End Module
+
 ''' <summary>Helpers that drive the real forms the way a user does.</summary>
 Public Module Ui
 
@@ -99,10 +133,13 @@ Public Module Ui
                         handled.Add(f)
                         Dim text As String = DialogText(f)
                         seen.Add(text)
+                        ' Answered from a posted message, so that this tick returns and the timer
+                        ' also catches a dialog that the answer itself opens.
+                        Dim dialog As Form = f
                         If answer IsNot Nothing Then
-                            answer(text, f)
+                            dialog.BeginInvoke(Sub() answer(text, dialog))
                         Else
-                            f.DialogResult = DialogResult.OK
+                            dialog.DialogResult = DialogResult.OK
                         End If
                     End If
                 Next
@@ -141,8 +178,12 @@ Public Module Ui
                End Sub
         walk(dialog)
         Dim nameBox = all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList AndAlso Not c.Text.Contains("("))
-        nameBox.Text = fullPath
-        all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+        Dim okButton = all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save")
+        ' The folder first (the dialog may start in a folder that no longer exists), then the file.
+        nameBox.Text = Path.GetDirectoryName(fullPath)
+        okButton.PerformClick()
+        nameBox.Text = Path.GetFileName(fullPath)
+        okButton.PerformClick()
     End Sub
 
     ''' <summary>Disposes every form of the program, shown or not, so the next test starts clean.</summary>
