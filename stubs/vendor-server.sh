@@ -3,7 +3,8 @@
 # launcher-vendor.example), which can't be had. Debian's `openssl s_server -WWW` serves a folder over
 # HTTPS on port 443 (the URLs in the launcher name no port) with a fresh self-signed certificate for the
 # three names that Mono is told to trust (cert-sync --user), and /etc/hosts points the names at 127.0.0.1.
-# Run as root (port 443, /etc/hosts), as the user that runs the launcher (Mono's user trust store).
+# Run as root (port 443, /etc/hosts): as the user who runs the launcher, or through sudo by that user
+# (the certificate goes into that user's Mono trust store).
 #
 #   vendor-server.sh start <folder>   serve <folder>, laid out like the two URL trees:
 #       <folder>/log/update_official/SpecialCodes/Support_Stuff/<patch|updater|game_update|1..5|9000..9005>/support.zip
@@ -37,9 +38,12 @@ start)
     openssl req -x509 -newkey ec -pkeyopt ec_paramgen_curve:prime256v1 -nodes -days 2 \
         -subj "/CN=vendor-server stand-in $(date +%s%N)" -addext "subjectAltName=${san%,}" \
         -addext "basicConstraints=critical,CA:FALSE" -keyout "$state/key.pem" -out "$state/cert.pem" 2>/dev/null
-    store="$HOME/.config/.mono"
+    store="${XDG_CONFIG_HOME:-$HOME/.config}/.mono"; sync=(cert-sync)
+    if [ -n "${SUDO_USER:-}" ]; then    # run through sudo: trust it for the user who ran sudo
+        store="$(getent passwd "$SUDO_USER" | cut -d: -f6)/.config/.mono"; sync=(sudo -u "$SUDO_USER" -H cert-sync)
+    fi
     find "$store" -type f 2>/dev/null | sort > "$state/before"
-    cert-sync --quiet --user "$state/cert.pem" >/dev/null
+    "${sync[@]}" --quiet --user "$state/cert.pem" >/dev/null
     find "$store" -type f | sort | comm -13 "$state/before" - > "$state/trusted"
     echo "127.0.0.1 $names $mark" >> /etc/hosts
     (cd "$folder" && exec openssl s_server -quiet -WWW -accept 443 \
