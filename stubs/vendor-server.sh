@@ -14,6 +14,7 @@
 # Nothing is served but what is in <folder>; its content is made by the caller. Note: s_server answers a
 # file it does not have with "200 ok" and an error text, not with 404.
 set -eu
+[ "$(id -u)" = 0 ] || { echo "$0: run as root (port 443, /etc/hosts)" >&2; exit 1; }
 state=/tmp/vendor-server-standin
 names="downloads.example www.launcher-vendor.example launcher-vendor.example"
 mark="# vendor-server stand-in"
