@@ -87,7 +87,7 @@ Public Class formSProfile1
             Label5.Text = "le progrès"
             Label7.Text = "Pièces de robot"
             Label9.Text = "Points de niveau"
-            Label11.Text = "Bono de dinero"
+            Label11.Text = "Bonus d'argent"
             Label13.Text = "XP Prime"
             Label15.Text = "Niveau"
             btnRandom.Text = "Partout"
@@ -110,7 +110,7 @@ Public Class formSProfile1
             Label5.Text = "Progreso"
             Label7.Text = "Pièces de robot"
             Label9.Text = "Puntos de nivel"
-            Label11.Text = "Bonus d'argent"
+            Label11.Text = "Bono de dinero"
             Label13.Text = "XP Prima"
             Label15.Text = "Nivel"
             btnRandom.Text = "Aleatorio"
@@ -284,6 +284,8 @@ Public Class formSProfile1
             picProfile.Visible = True
             btnOpenProfile.Visible = True
             ProgressBar1.Visible = True
+            Label7.Visible = True
+            Label6.Visible = True
             Label8.Visible = True
             Label9.Visible = True
             Label10.Visible = True

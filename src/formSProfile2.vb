@@ -106,7 +106,7 @@ Public Class formSProfile2
             Label5.Text = "le progrès"
             Label7.Text = "Pièces de robot"
             Label9.Text = "Points de niveau"
-            Label11.Text = "Bono de dinero"
+            Label11.Text = "Bonus d'argent"
             Label13.Text = "XP Prime"
             Label15.Text = "Niveau"
 
@@ -132,7 +132,7 @@ Public Class formSProfile2
             Label5.Text = "Progreso"
             Label7.Text = "Pièces de robot"
             Label9.Text = "Puntos de nivel"
-            Label11.Text = "Bonus d'argent"
+            Label11.Text = "Bono de dinero"
             Label13.Text = "XP Prima"
             Label15.Text = "Nivel"
 
@@ -261,6 +261,8 @@ Public Class formSProfile2
 
         'NEW CONTROLS
         ProgressBar1.Visible = True
+        Label7.Visible = True
+        Label6.Visible = True
         Label8.Visible = True
         Label9.Visible = True
         Label10.Visible = True

@@ -130,7 +130,7 @@ Public Class formSProfile3
             Label5.Text = "le progrès" 'Progress to next level"
             Label7.Text = "Pièces de robot" 'Robot Coins"
             Label9.Text = "Points de niveau" 'Points"
-            Label11.Text = "Bono de dinero" 'Money Bonus
+            Label11.Text = "Bonus d'argent" 'Money Bonus
             Label13.Text = "XP Prime"
             Label15.Text = "Niveau" 'Level
 
@@ -165,7 +165,7 @@ Public Class formSProfile3
             Label5.Text = "Progreso" 'Progress to next level"
             Label7.Text = "Pièces de robot" 'Robot Coins"
             Label9.Text = "Puntos de nivel" 'Points"
-            Label11.Text = "Bonus d'argent" ' Money Bonus
+            Label11.Text = "Bono de dinero" ' Money Bonus
             Label13.Text = "XP Prima"
             Label15.Text = "Nivel" 'Level
 
@@ -443,6 +443,8 @@ Public Class formSProfile3
         picProfile.Visible = True
         btnOpenProfile.Visible = True
         ProgressBar1.Visible = True
+        Label7.Visible = True
+        Label6.Visible = True
         Label8.Visible = True
         Label9.Visible = True
         Label10.Visible = True
