@@ -1,7 +1,7 @@
 Partial Public Class formModConvertLevel
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnConvert_Click(sender As Object, e As EventArgs)
+    Private Sub btnConvert_Click(sender As Object, e As EventArgs) Handles btnConvert.Click
         ' Each txtPlayer index selects the profile folder one higher: index 0 reads profile1,
         ' index 1 reads profile2, index 2 reads profile3. Only indexes 0 to 2 stage anything. With
         ' no selection the index is -1, and no staging block runs for -1 or for any index above 2.

@@ -9,8 +9,9 @@ Partial Public Class formModConvertLevel
     Friend WithEvents txtGameLevelOutput As System.Windows.Forms.ComboBox
     Friend WithEvents lblLevelNames As System.Windows.Forms.Label
     Friend WithEvents picPointer As System.Windows.Forms.PictureBox
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
 
-    Private Sub txtPlayer_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub txtPlayer_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtPlayer.SelectedIndexChanged
         Dim Map1Name As String
         Dim Map2Name As String
         Dim Map3Name As String
@@ -112,7 +113,7 @@ Partial Public Class formModConvertLevel
     ''' <summary>
     ''' Places the pointer by map index, from Top 154 for index 0 to Top 335 for index 9.
     ''' </summary>
-    Private Sub txtLevelEditorMap_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub txtLevelEditorMap_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtLevelEditorMap.SelectedIndexChanged
         ' An index outside 0 to 9 matches no branch and leaves the pointer where it was.
         If txtLevelEditorMap.SelectedIndex = 0 Then
             picPointer.Top = 154
@@ -151,7 +152,7 @@ Partial Public Class formModConvertLevel
     ''' <summary>
     ''' This only closes the window and does no conversion itself.
     ''' </summary>
-    Private Sub btnSaveMDL_Click(sender As Object, e As EventArgs)
+    Private Sub btnSaveMDL_Click(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
         Me.Close()
     End Sub
 
