@@ -15,7 +15,7 @@ Public Class WorldEditorTests
     End Function
 
     ''' <summary>Mono's file dialog refuses a file while it shows a folder that does not exist (its
-    ''' start folder, e.g. ~/Desktop), so the folder is entered first (and its thumbnails let finish), then the file.</summary>
+    ''' start folder, e.g. ~/Desktop): the folder is entered first, given time to draw its thumbnails, then the file.</summary>
     Private Shared Sub Choose(dialog As Form, fullPath As String)
         ChooseFile(dialog, Path.GetDirectoryName(fullPath))
         Pump(300)
@@ -72,16 +72,15 @@ Public Class WorldEditorTests
         File.WriteAllText(source, "model")
         WithDialogs(Sub() Ctl(Of Button)(editor, "btnLoadMDL").PerformClick(), Sub(t, d) Choose(d, source))
         save.PerformClick()
-        Pump(1500)
         Assert.Equal("model", File.ReadAllText(GamePath(target)))
         Assert.Equal("1", Line1("meshes\interactive_we\" & index & ".txt"))
         Assert.Equal("Custom", Line1("meshes\interactive_we\dataStoragewe1.txt"))
         Assert.Equal("ID = 2", Ctl(Of Label)(editor, "lblID").Text)
-        Assert.True(File.Exists(GamePath("acknex.dll")))
         Dim until = Date.Now.AddSeconds(10)
         While Not File.Exists(GamePath("engine_standin.log")) AndAlso Date.Now < until
             Pump(100)
         End While
+        Assert.True(File.Exists(GamePath("acknex.dll")))
         Assert.Contains("mini_addwe.exe | meshes\interactive_we\ENGINEactiveGroupWE.txt=" & group, File.ReadAllText(GamePath("engine_standin.log")))
     End Sub
 
