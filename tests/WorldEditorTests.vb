@@ -76,12 +76,13 @@ Public Class WorldEditorTests
         Assert.Equal("1", Line1("meshes\interactive_we\" & index & ".txt"))
         Assert.Equal("Custom", Line1("meshes\interactive_we\dataStoragewe1.txt"))
         Assert.Equal("ID = 2", Ctl(Of Label)(editor, "lblID").Text)
+        Dim log As String = GamePath("engine_standin.log")
         Dim until = Date.Now.AddSeconds(10)
-        While Not File.Exists(GamePath("engine_standin.log")) AndAlso Date.Now < until
+        While Not (File.Exists(log) AndAlso File.ReadAllText(log).EndsWith(vbLf)) AndAlso Date.Now < until
             Pump(100)
         End While
         Assert.True(File.Exists(GamePath("acknex.dll")))
-        Assert.Contains("mini_addwe.exe | meshes\interactive_we\ENGINEactiveGroupWE.txt=" & group, File.ReadAllText(GamePath("engine_standin.log")))
+        Assert.Contains("mini_addwe.exe | meshes\interactive_we\ENGINEactiveGroupWE.txt=" & group, File.ReadAllText(log))
     End Sub
 
     <Fact>
