@@ -100,14 +100,12 @@ Public Class PlayTests
             b.SetPixel(3, 4, Color.Red)
             b.Save(small, Imaging.ImageFormat.Bmp)
         End Using
-        ' A folder is typed first: Mono's dialog refuses any name while its start folder (e.g. a deleted test folder) is missing.
         ' The pictures sit in a subfolder so that the dialog makes no thumbnails (its thumbnail thread outlives the dialog).
         Dim answer = Function(file As String) New Action(Of String, Form)(
             Sub(text, f)
                 If text.StartsWith("File cannot") Then
                     f.DialogResult = DialogResult.OK
                 Else
-                    ChooseFile(f, GameDir)
                     ChooseFile(f, file)
                 End If
             End Sub)

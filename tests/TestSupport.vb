@@ -182,6 +182,7 @@ Public Module Ui
         ' The folder first (the dialog may start in a folder that no longer exists), then the file.
         nameBox.Text = Path.GetDirectoryName(fullPath)
         okButton.PerformClick()
+        Pump(300)
         nameBox.Text = Path.GetFileName(fullPath)
         okButton.PerformClick()
     End Sub

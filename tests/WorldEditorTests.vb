@@ -14,14 +14,6 @@ Public Class WorldEditorTests
         Return DirectCast(f.Controls.Find(name, True)(0), T)
     End Function
 
-    ''' <summary>Mono's file dialog refuses a file while it shows a folder that does not exist (its
-    ''' start folder, e.g. ~/Desktop): the folder is entered first, given time to draw its thumbnails, then the file.</summary>
-    Private Shared Sub Choose(dialog As Form, fullPath As String)
-        ChooseFile(dialog, Path.GetDirectoryName(fullPath))
-        Pump(300)
-        ChooseFile(dialog, fullPath)
-    End Sub
-
     Private Function OpenFromHub(Of T As Form)(button As String) As T
         Dim hub As formModsAHW = Forms.formModsAHW
         hub.Show()
@@ -70,7 +62,7 @@ Public Class WorldEditorTests
         Assert.False(save.Visible)
         Dim source As String = GamePath("import" & Path.GetExtension(target))
         File.WriteAllText(source, "model")
-        WithDialogs(Sub() Ctl(Of Button)(editor, "btnLoadMDL").PerformClick(), Sub(t, d) Choose(d, source))
+        WithDialogs(Sub() Ctl(Of Button)(editor, "btnLoadMDL").PerformClick(), Sub(t, d) ChooseFile(d, source))
         save.PerformClick()
         Assert.Equal("model", File.ReadAllText(GamePath(target)))
         Assert.Equal("1", Line1("meshes\interactive_we\" & index & ".txt"))
@@ -195,7 +187,7 @@ Public Class WorldEditorTests
         Using b As New Bitmap(40, 30)
             b.Save(source, Imaging.ImageFormat.Png)
         End Using
-        WithDialogs(Sub() f.btnOpenProfile.PerformClick(), Sub(t, d) Choose(d, source))
+        WithDialogs(Sub() f.btnOpenProfile.PerformClick(), Sub(t, d) ChooseFile(d, source))
         f.btnSaveProfile.PerformClick()
         Assert.Equal(New Size(40, 30), f.picNewGraphic.Image.Size)
         ' Host difference: under Mono, Image.Save ignores MONO_IOMAP and writes a file named
@@ -216,7 +208,7 @@ Public Class WorldEditorTests
         End Using
         Dim seen = WithDialogs(Sub() f.btnOpenProfile.PerformClick(),
                                Sub(t, d)
-                                   If t.StartsWith("File cannot") Then d.DialogResult = DialogResult.OK Else Choose(d, source)
+                                   If t.StartsWith("File cannot") Then d.DialogResult = DialogResult.OK Else ChooseFile(d, source)
                                End Sub)
         Assert.Contains("File cannot be larger than 1,000,000 bytes (about 1Mb)", seen)
         Assert.Null(f.picNewGraphic.Image)
