@@ -7,12 +7,10 @@ Partial Public Class formOptionsControls
     ''' and marks at most one clash. If no clash is found, it shows the save button.
     ''' </summary>
     Private Sub txtControlsDiagnostics_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtControlsDiagnostics.SelectedIndexChanged
-        ' This is the gate. If any field is already red, the handler only shows the message and
-        ' leaves, so it never clears a red mark once one is set. Diagnostics is tested first
-        ' because any clash this handler marks always includes it.
+        ' Diagnostics' own red mark is reset first, as every other handler resets its own;
+        ' otherwise a clash that includes Diagnostics could never be cleared.
         If txtControlsDiagnostics.BackColor = Color.Red Then
-            MsgBox("Duplicate Key Assignments Detected!  Correct them first.")
-            Exit Sub
+            txtControlsDiagnostics.BackColor = Color.White
         End If
         ' The same gate repeats for every movement, camera and menu field. One message covers them
         ' all, so the player is not told which action clashes.

@@ -559,7 +559,7 @@ Partial Class formOptionsVideo
         Me.txtOptionsFPS.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.txtOptionsFPS.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtOptionsFPS.FormattingEnabled = True
-        Me.txtOptionsFPS.Items.AddRange(New Object() {"60", "50", "40", "30", "20", "10", "9", "8", "7", "6", "5", "4", "3", "2 ", "1"})
+        Me.txtOptionsFPS.Items.AddRange(New Object() {"60", "50", "40", "30", "20", "10", "9", "8", "7", "6", "5", "4", "3", "2", "1"})
         Me.txtOptionsFPS.Location = New System.Drawing.Point(243, 318)
         Me.txtOptionsFPS.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtOptionsFPS.MaxDropDownItems = 5
