@@ -174,5 +174,47 @@ Partial Public Class formOptionsControls
 
     End Sub
 
+    ''' <summary>
+    ''' Runs once, 250 ms after Load turns the timer on. Each box selects the key read from line 1
+    ''' of the file SaveOptions writes for it; a key that is not in the list leaves the box empty.
+    ''' </summary>
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' The timer is stopped first so the bindings are loaded only once, even while a clash
+        ' message from the handlers below is open.
+        Timer1.Enabled = False
+
+        ' Every selection runs that box's clash handler against the boxes already filled.
+        txtControlsForward.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsForward.txt")(0)
+        txtControlsBackward.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsBackward.txt")(0)
+        txtControlsStrafeLeft.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsStrafeLeft.txt")(0)
+        txtControlsStrafeRight.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsStrafeRight.txt")(0)
+        txtControlsPanLeft.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsPanLeft.txt")(0)
+        txtControlsPanRight.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsPanRight.txt")(0)
+        txtControlsTiltUp.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsTiltUp.txt")(0)
+        txtControlsTiltDown.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsTiltDown.txt")(0)
+        txtControlsCamUp.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsCamUp.txt")(0)
+        txtControlsCamDown.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsCamDown.txt")(0)
+        txtControlsCamZoomIn.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsCamZoomIn.txt")(0)
+        txtControlsCamZoomOut.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsCamZoomOut.txt")(0)
+        txtControlsHotkey.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsHotkey.txt")(0)
+        txtControlsActionMenu.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsActionMenu.txt")(0)
+        txtControlsInventory.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsInventory.txt")(0)
+        txtControlsWorkOrder.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsWorkOrder.txt")(0)
+        txtControlsSkills.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsSkill.txt")(0)
+        txtControlsStats.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsStats.txt")(0)
+        txtControlsFinances.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsFinances.txt")(0)
+        txtControlsStore.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsShop.txt")(0)
+        txtControlsToggleChat.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsChat.txt")(0)
+        txtControlsToggleInspect.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsToggleInspect.txt")(0)
+        txtControlsToggleBuildBreak.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsToggleBuildBreak.txt")(0)
+        txtControlsDiagnostics.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsDiag.txt")(0)
+        txtControlsDebug.SelectedItem = System.IO.File.ReadAllLines(".\settings\OptionsControlsDebug.txt")(0)
+
+        ' The handlers' marks and the save button they show are cleared, so a fresh load shows no
+        ' pending changes.
+        DefaultColors()
+        btnSaveChanges.Visible = False
+    End Sub
+
 
 End Class
