@@ -291,12 +291,12 @@ Partial Class formOptionsControls
         Me.txtControlsForward.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsForward.FormattingEnabled = True
         Me.txtControlsForward.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsForward.Location = New System.Drawing.Point(247, 74)
+        Me.txtControlsForward.Location = New System.Drawing.Point(262, 74)
         Me.txtControlsForward.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsForward.MaxDropDownItems = 10
         Me.txtControlsForward.MaxLength = 50
         Me.txtControlsForward.Name = "txtControlsForward"
-        Me.txtControlsForward.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsForward.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsForward.TabIndex = 42
         '
         'Label3
@@ -318,12 +318,12 @@ Partial Class formOptionsControls
         Me.txtControlsBackward.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsBackward.FormattingEnabled = True
         Me.txtControlsBackward.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsBackward.Location = New System.Drawing.Point(247, 134)
+        Me.txtControlsBackward.Location = New System.Drawing.Point(262, 134)
         Me.txtControlsBackward.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsBackward.MaxDropDownItems = 10
         Me.txtControlsBackward.MaxLength = 50
         Me.txtControlsBackward.Name = "txtControlsBackward"
-        Me.txtControlsBackward.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsBackward.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsBackward.TabIndex = 44
         '
         'Label4
@@ -345,12 +345,12 @@ Partial Class formOptionsControls
         Me.txtControlsStrafeLeft.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsStrafeLeft.FormattingEnabled = True
         Me.txtControlsStrafeLeft.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsStrafeLeft.Location = New System.Drawing.Point(247, 194)
+        Me.txtControlsStrafeLeft.Location = New System.Drawing.Point(262, 194)
         Me.txtControlsStrafeLeft.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsStrafeLeft.MaxDropDownItems = 10
         Me.txtControlsStrafeLeft.MaxLength = 50
         Me.txtControlsStrafeLeft.Name = "txtControlsStrafeLeft"
-        Me.txtControlsStrafeLeft.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsStrafeLeft.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsStrafeLeft.TabIndex = 46
         '
         'Label5
@@ -372,12 +372,12 @@ Partial Class formOptionsControls
         Me.txtControlsStrafeRight.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsStrafeRight.FormattingEnabled = True
         Me.txtControlsStrafeRight.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsStrafeRight.Location = New System.Drawing.Point(247, 254)
+        Me.txtControlsStrafeRight.Location = New System.Drawing.Point(262, 254)
         Me.txtControlsStrafeRight.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsStrafeRight.MaxDropDownItems = 10
         Me.txtControlsStrafeRight.MaxLength = 50
         Me.txtControlsStrafeRight.Name = "txtControlsStrafeRight"
-        Me.txtControlsStrafeRight.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsStrafeRight.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsStrafeRight.TabIndex = 48
         '
         'Label27
@@ -412,12 +412,12 @@ Partial Class formOptionsControls
         Me.txtControlsPanLeft.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsPanLeft.FormattingEnabled = True
         Me.txtControlsPanLeft.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsPanLeft.Location = New System.Drawing.Point(247, 374)
+        Me.txtControlsPanLeft.Location = New System.Drawing.Point(262, 374)
         Me.txtControlsPanLeft.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsPanLeft.MaxDropDownItems = 10
         Me.txtControlsPanLeft.MaxLength = 50
         Me.txtControlsPanLeft.Name = "txtControlsPanLeft"
-        Me.txtControlsPanLeft.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsPanLeft.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsPanLeft.TabIndex = 51
         '
         'Label7
@@ -439,12 +439,12 @@ Partial Class formOptionsControls
         Me.txtControlsPanRight.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsPanRight.FormattingEnabled = True
         Me.txtControlsPanRight.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsPanRight.Location = New System.Drawing.Point(247, 434)
+        Me.txtControlsPanRight.Location = New System.Drawing.Point(262, 434)
         Me.txtControlsPanRight.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsPanRight.MaxDropDownItems = 10
         Me.txtControlsPanRight.MaxLength = 50
         Me.txtControlsPanRight.Name = "txtControlsPanRight"
-        Me.txtControlsPanRight.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsPanRight.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsPanRight.TabIndex = 53
         '
         'Label8
@@ -466,12 +466,12 @@ Partial Class formOptionsControls
         Me.txtControlsTiltUp.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsTiltUp.FormattingEnabled = True
         Me.txtControlsTiltUp.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsTiltUp.Location = New System.Drawing.Point(247, 494)
+        Me.txtControlsTiltUp.Location = New System.Drawing.Point(262, 494)
         Me.txtControlsTiltUp.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsTiltUp.MaxDropDownItems = 10
         Me.txtControlsTiltUp.MaxLength = 50
         Me.txtControlsTiltUp.Name = "txtControlsTiltUp"
-        Me.txtControlsTiltUp.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsTiltUp.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsTiltUp.TabIndex = 55
         '
         'Label9
@@ -493,12 +493,12 @@ Partial Class formOptionsControls
         Me.txtControlsTiltDown.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsTiltDown.FormattingEnabled = True
         Me.txtControlsTiltDown.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsTiltDown.Location = New System.Drawing.Point(247, 554)
+        Me.txtControlsTiltDown.Location = New System.Drawing.Point(262, 554)
         Me.txtControlsTiltDown.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsTiltDown.MaxDropDownItems = 10
         Me.txtControlsTiltDown.MaxLength = 50
         Me.txtControlsTiltDown.Name = "txtControlsTiltDown"
-        Me.txtControlsTiltDown.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsTiltDown.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsTiltDown.TabIndex = 57
         '
         'Label10
@@ -520,12 +520,12 @@ Partial Class formOptionsControls
         Me.txtControlsCamUp.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsCamUp.FormattingEnabled = True
         Me.txtControlsCamUp.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsCamUp.Location = New System.Drawing.Point(727, 14)
+        Me.txtControlsCamUp.Location = New System.Drawing.Point(742, 14)
         Me.txtControlsCamUp.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsCamUp.MaxDropDownItems = 10
         Me.txtControlsCamUp.MaxLength = 50
         Me.txtControlsCamUp.Name = "txtControlsCamUp"
-        Me.txtControlsCamUp.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsCamUp.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsCamUp.TabIndex = 59
         '
         'Label11
@@ -547,12 +547,12 @@ Partial Class formOptionsControls
         Me.txtControlsCamDown.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsCamDown.FormattingEnabled = True
         Me.txtControlsCamDown.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsCamDown.Location = New System.Drawing.Point(727, 74)
+        Me.txtControlsCamDown.Location = New System.Drawing.Point(742, 74)
         Me.txtControlsCamDown.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsCamDown.MaxDropDownItems = 10
         Me.txtControlsCamDown.MaxLength = 50
         Me.txtControlsCamDown.Name = "txtControlsCamDown"
-        Me.txtControlsCamDown.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsCamDown.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsCamDown.TabIndex = 61
         '
         'Label13
@@ -574,12 +574,12 @@ Partial Class formOptionsControls
         Me.txtControlsCamZoomIn.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsCamZoomIn.FormattingEnabled = True
         Me.txtControlsCamZoomIn.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsCamZoomIn.Location = New System.Drawing.Point(727, 134)
+        Me.txtControlsCamZoomIn.Location = New System.Drawing.Point(742, 134)
         Me.txtControlsCamZoomIn.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsCamZoomIn.MaxDropDownItems = 10
         Me.txtControlsCamZoomIn.MaxLength = 50
         Me.txtControlsCamZoomIn.Name = "txtControlsCamZoomIn"
-        Me.txtControlsCamZoomIn.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsCamZoomIn.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsCamZoomIn.TabIndex = 63
         '
         'Label12
@@ -601,12 +601,12 @@ Partial Class formOptionsControls
         Me.txtControlsCamZoomOut.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsCamZoomOut.FormattingEnabled = True
         Me.txtControlsCamZoomOut.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsCamZoomOut.Location = New System.Drawing.Point(727, 194)
+        Me.txtControlsCamZoomOut.Location = New System.Drawing.Point(742, 194)
         Me.txtControlsCamZoomOut.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsCamZoomOut.MaxDropDownItems = 10
         Me.txtControlsCamZoomOut.MaxLength = 50
         Me.txtControlsCamZoomOut.Name = "txtControlsCamZoomOut"
-        Me.txtControlsCamZoomOut.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsCamZoomOut.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsCamZoomOut.TabIndex = 65
         '
         'Label28
@@ -641,12 +641,12 @@ Partial Class formOptionsControls
         Me.txtControlsHotkey.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsHotkey.FormattingEnabled = True
         Me.txtControlsHotkey.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsHotkey.Location = New System.Drawing.Point(727, 314)
+        Me.txtControlsHotkey.Location = New System.Drawing.Point(742, 314)
         Me.txtControlsHotkey.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsHotkey.MaxDropDownItems = 10
         Me.txtControlsHotkey.MaxLength = 50
         Me.txtControlsHotkey.Name = "txtControlsHotkey"
-        Me.txtControlsHotkey.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsHotkey.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsHotkey.TabIndex = 68
         '
         'Label25
@@ -668,12 +668,12 @@ Partial Class formOptionsControls
         Me.txtControlsActionMenu.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsActionMenu.FormattingEnabled = True
         Me.txtControlsActionMenu.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsActionMenu.Location = New System.Drawing.Point(727, 374)
+        Me.txtControlsActionMenu.Location = New System.Drawing.Point(742, 374)
         Me.txtControlsActionMenu.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsActionMenu.MaxDropDownItems = 10
         Me.txtControlsActionMenu.MaxLength = 50
         Me.txtControlsActionMenu.Name = "txtControlsActionMenu"
-        Me.txtControlsActionMenu.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsActionMenu.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsActionMenu.TabIndex = 70
         '
         'Label29
@@ -708,12 +708,12 @@ Partial Class formOptionsControls
         Me.txtControlsInventory.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsInventory.FormattingEnabled = True
         Me.txtControlsInventory.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsInventory.Location = New System.Drawing.Point(727, 494)
+        Me.txtControlsInventory.Location = New System.Drawing.Point(742, 494)
         Me.txtControlsInventory.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsInventory.MaxDropDownItems = 10
         Me.txtControlsInventory.MaxLength = 50
         Me.txtControlsInventory.Name = "txtControlsInventory"
-        Me.txtControlsInventory.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsInventory.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsInventory.TabIndex = 73
         '
         'Label18
@@ -735,12 +735,12 @@ Partial Class formOptionsControls
         Me.txtControlsWorkOrder.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsWorkOrder.FormattingEnabled = True
         Me.txtControlsWorkOrder.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsWorkOrder.Location = New System.Drawing.Point(727, 554)
+        Me.txtControlsWorkOrder.Location = New System.Drawing.Point(742, 554)
         Me.txtControlsWorkOrder.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsWorkOrder.MaxDropDownItems = 10
         Me.txtControlsWorkOrder.MaxLength = 50
         Me.txtControlsWorkOrder.Name = "txtControlsWorkOrder"
-        Me.txtControlsWorkOrder.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsWorkOrder.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsWorkOrder.TabIndex = 75
         '
         'Label23
@@ -762,12 +762,12 @@ Partial Class formOptionsControls
         Me.txtControlsSkills.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsSkills.FormattingEnabled = True
         Me.txtControlsSkills.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsSkills.Location = New System.Drawing.Point(1207, 14)
+        Me.txtControlsSkills.Location = New System.Drawing.Point(1222, 14)
         Me.txtControlsSkills.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsSkills.MaxDropDownItems = 10
         Me.txtControlsSkills.MaxLength = 50
         Me.txtControlsSkills.Name = "txtControlsSkills"
-        Me.txtControlsSkills.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsSkills.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsSkills.TabIndex = 77
         '
         'Label22
@@ -789,12 +789,12 @@ Partial Class formOptionsControls
         Me.txtControlsStats.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsStats.FormattingEnabled = True
         Me.txtControlsStats.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsStats.Location = New System.Drawing.Point(1207, 74)
+        Me.txtControlsStats.Location = New System.Drawing.Point(1222, 74)
         Me.txtControlsStats.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsStats.MaxDropDownItems = 10
         Me.txtControlsStats.MaxLength = 50
         Me.txtControlsStats.Name = "txtControlsStats"
-        Me.txtControlsStats.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsStats.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsStats.TabIndex = 79
         '
         'Label15
@@ -816,12 +816,12 @@ Partial Class formOptionsControls
         Me.txtControlsFinances.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsFinances.FormattingEnabled = True
         Me.txtControlsFinances.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsFinances.Location = New System.Drawing.Point(1207, 134)
+        Me.txtControlsFinances.Location = New System.Drawing.Point(1222, 134)
         Me.txtControlsFinances.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsFinances.MaxDropDownItems = 10
         Me.txtControlsFinances.MaxLength = 50
         Me.txtControlsFinances.Name = "txtControlsFinances"
-        Me.txtControlsFinances.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsFinances.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsFinances.TabIndex = 81
         '
         'Label21
@@ -843,12 +843,12 @@ Partial Class formOptionsControls
         Me.txtControlsStore.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsStore.FormattingEnabled = True
         Me.txtControlsStore.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsStore.Location = New System.Drawing.Point(1207, 194)
+        Me.txtControlsStore.Location = New System.Drawing.Point(1222, 194)
         Me.txtControlsStore.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsStore.MaxDropDownItems = 10
         Me.txtControlsStore.MaxLength = 50
         Me.txtControlsStore.Name = "txtControlsStore"
-        Me.txtControlsStore.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsStore.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsStore.TabIndex = 83
         '
         'Label30
@@ -883,12 +883,12 @@ Partial Class formOptionsControls
         Me.txtControlsToggleChat.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsToggleChat.FormattingEnabled = True
         Me.txtControlsToggleChat.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsToggleChat.Location = New System.Drawing.Point(1207, 314)
+        Me.txtControlsToggleChat.Location = New System.Drawing.Point(1222, 314)
         Me.txtControlsToggleChat.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsToggleChat.MaxDropDownItems = 10
         Me.txtControlsToggleChat.MaxLength = 50
         Me.txtControlsToggleChat.Name = "txtControlsToggleChat"
-        Me.txtControlsToggleChat.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsToggleChat.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsToggleChat.TabIndex = 86
         '
         'Label17
@@ -910,12 +910,12 @@ Partial Class formOptionsControls
         Me.txtControlsToggleInspect.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsToggleInspect.FormattingEnabled = True
         Me.txtControlsToggleInspect.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsToggleInspect.Location = New System.Drawing.Point(1207, 374)
+        Me.txtControlsToggleInspect.Location = New System.Drawing.Point(1222, 374)
         Me.txtControlsToggleInspect.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsToggleInspect.MaxDropDownItems = 10
         Me.txtControlsToggleInspect.MaxLength = 50
         Me.txtControlsToggleInspect.Name = "txtControlsToggleInspect"
-        Me.txtControlsToggleInspect.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsToggleInspect.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsToggleInspect.TabIndex = 88
         '
         'Label16
@@ -937,12 +937,12 @@ Partial Class formOptionsControls
         Me.txtControlsToggleBuildBreak.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsToggleBuildBreak.FormattingEnabled = True
         Me.txtControlsToggleBuildBreak.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsToggleBuildBreak.Location = New System.Drawing.Point(1207, 434)
+        Me.txtControlsToggleBuildBreak.Location = New System.Drawing.Point(1222, 434)
         Me.txtControlsToggleBuildBreak.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsToggleBuildBreak.MaxDropDownItems = 10
         Me.txtControlsToggleBuildBreak.MaxLength = 50
         Me.txtControlsToggleBuildBreak.Name = "txtControlsToggleBuildBreak"
-        Me.txtControlsToggleBuildBreak.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsToggleBuildBreak.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsToggleBuildBreak.TabIndex = 90
         '
         'Label20
@@ -964,12 +964,12 @@ Partial Class formOptionsControls
         Me.txtControlsDiagnostics.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsDiagnostics.FormattingEnabled = True
         Me.txtControlsDiagnostics.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsDiagnostics.Location = New System.Drawing.Point(1207, 494)
+        Me.txtControlsDiagnostics.Location = New System.Drawing.Point(1222, 494)
         Me.txtControlsDiagnostics.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsDiagnostics.MaxDropDownItems = 10
         Me.txtControlsDiagnostics.MaxLength = 50
         Me.txtControlsDiagnostics.Name = "txtControlsDiagnostics"
-        Me.txtControlsDiagnostics.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsDiagnostics.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsDiagnostics.TabIndex = 92
         '
         'Label19
@@ -991,12 +991,12 @@ Partial Class formOptionsControls
         Me.txtControlsDebug.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtControlsDebug.FormattingEnabled = True
         Me.txtControlsDebug.Items.AddRange(New Object() {"---Unassigned---", "Left Mouse Button", "Right Mouse Button", "Middle Mouse Button", "Mouse Scroll Wheel", "A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "F1", "F2", "F3", "F4", "F5", "F6", "F7", "F8", "F9", "F10", "F11", "F12", "0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "Space", "Tab", "Enter", "Backspace", "Escape", "Left Shift", "Right Shift", "Left Ctrl", "Right Ctrl", "Left Alt", "Right Alt", "Caps Lock", "Insert", "Delete", "Page Up", "Page Down", "Up Arrow", "Down Arrow", "Left Arrow", "Right Arrow", "Home", "End", "Num Lock", "Scroll Lock", "Pause", "Print Screen", "Tilde", "Minus", "Equals", "Left Bracket", "Right Bracket", "Semicolon", "Apostrophe", "Comma", "Period", "Slash", "Backslash", "Numpad 0", "Numpad 1", "Numpad 2", "Numpad 3", "Numpad 4", "Numpad 5", "Numpad 6", "Numpad 7", "Numpad 8", "Numpad 9", "Numpad Plus", "Numpad Minus", "Numpad Multiply", "Numpad Divide", "Numpad Enter"})
-        Me.txtControlsDebug.Location = New System.Drawing.Point(1207, 554)
+        Me.txtControlsDebug.Location = New System.Drawing.Point(1222, 554)
         Me.txtControlsDebug.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtControlsDebug.MaxDropDownItems = 10
         Me.txtControlsDebug.MaxLength = 50
         Me.txtControlsDebug.Name = "txtControlsDebug"
-        Me.txtControlsDebug.Size = New System.Drawing.Size(220, 33)
+        Me.txtControlsDebug.Size = New System.Drawing.Size(210, 33)
         Me.txtControlsDebug.TabIndex = 94
         '
         'btnOptionsVideoRestoreDefaults
