@@ -13,6 +13,7 @@ Public Class formModAccessory
     Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
 
     Dim strLanguage As String
+    Dim strNoModelLoaded As String
     Private Sub formModAccessory_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'READ LANGUAGE SETTING----------------------------------------------------
         Dim lines As String()
@@ -116,6 +117,7 @@ Public Class formModAccessory
             picIcon.BackgroundImage = My.Resources.Resources.item_icon_Spanish
         End If
 
+        strNoModelLoaded = lblFileName.Text
         ' Field defaults and the ID are filled on the first timer tick, after Load returns, not
         ' inside Load itself.
         Timer1.Enabled = True
@@ -206,7 +208,7 @@ Public Class formModAccessory
 
         Dim strEngineActiveGroup As String = "40" 'for object engine
 
-        If lblFileName.Text = "No Model Loaded!" Then
+        If lblFileName.Text = strNoModelLoaded Then
             MsgBox("Must load a model file (.mdl)")
             Exit Sub
         End If

@@ -7,6 +7,7 @@ Imports System.IO
 Public Class formModAircooled
     Public sourcePath As String = Nothing
     Private strLanguage As String
+    Private strNoModelLoaded As String
     Private picProfileFile As Image
     Private strSelectedCurrency As String
 
@@ -157,6 +158,7 @@ Public Class formModAircooled
             btnOpenIcon.Text = "Abrirlo"
             picIcon.BackgroundImage = My.Resources.item_icon_Spanish
         End If
+        strNoModelLoaded = lblFileName.Text
     End Sub
 
     ''' <summary>
@@ -249,7 +251,7 @@ Public Class formModAircooled
         Dim currentIndex As Integer
         Dim strArea As String = "9"
 
-        If lblFileName.Text = "No Model Loaded!" Then
+        If lblFileName.Text = strNoModelLoaded Then
             MsgBox("Must load a model file (.mdl)")
             Exit Sub
         End If

@@ -141,6 +141,9 @@ Public Class formModRAM
         Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
             outputFile.WriteLine(txtData5.Text)
         End Using
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+            outputFile.WriteLine(txtData6.Text)
+        End Using
 
         'save the model active group to the game folder
         Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
