@@ -1,0 +1,1110 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class formModChassis
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(formModChassis))
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.btnLoadMDL = New System.Windows.Forms.Button()
+        Me.btnSaveMDL = New System.Windows.Forms.Button()
+        Me.OpenFileDialog1 = New System.Windows.Forms.OpenFileDialog()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.txtData1 = New System.Windows.Forms.ComboBox()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.txtData2 = New System.Windows.Forms.ComboBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txtData3 = New System.Windows.Forms.ComboBox()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.txtData4 = New System.Windows.Forms.ComboBox()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.Label10 = New System.Windows.Forms.Label()
+        Me.txtData5 = New System.Windows.Forms.ComboBox()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.Label12 = New System.Windows.Forms.Label()
+        Me.txtData6 = New System.Windows.Forms.ComboBox()
+        Me.Label13 = New System.Windows.Forms.Label()
+        Me.Label14 = New System.Windows.Forms.Label()
+        Me.txtData7 = New System.Windows.Forms.ComboBox()
+        Me.Label15 = New System.Windows.Forms.Label()
+        Me.Label16 = New System.Windows.Forms.Label()
+        Me.txtData10 = New System.Windows.Forms.ComboBox()
+        Me.Label17 = New System.Windows.Forms.Label()
+        Me.Label18 = New System.Windows.Forms.Label()
+        Me.txtData9 = New System.Windows.Forms.ComboBox()
+        Me.Label19 = New System.Windows.Forms.Label()
+        Me.Label20 = New System.Windows.Forms.Label()
+        Me.txtData8 = New System.Windows.Forms.ComboBox()
+        Me.Label21 = New System.Windows.Forms.Label()
+        Me.picIcon = New System.Windows.Forms.PictureBox()
+        Me.btnOpenIcon = New System.Windows.Forms.Button()
+        Me.Label22 = New System.Windows.Forms.Label()
+        Me.lblProfileName = New System.Windows.Forms.Label()
+        Me.Label23 = New System.Windows.Forms.Label()
+        Me.txtPrice = New System.Windows.Forms.TrackBar()
+        Me.Label24 = New System.Windows.Forms.Label()
+        Me.lblPrice = New System.Windows.Forms.Label()
+        Me.lblFileName = New System.Windows.Forms.Label()
+        Me.lblID = New System.Windows.Forms.Label()
+        Me.Label26 = New System.Windows.Forms.Label()
+        Me.lblLevelValue = New System.Windows.Forms.Label()
+        Me.txtLevel = New System.Windows.Forms.TrackBar()
+        Me.Label28 = New System.Windows.Forms.Label()
+        Me.txtManufacturer = New System.Windows.Forms.TextBox()
+        Me.Label27 = New System.Windows.Forms.Label()
+        Me.txtPartNumber = New System.Windows.Forms.TextBox()
+        Me.Label29 = New System.Windows.Forms.Label()
+        Me.Label30 = New System.Windows.Forms.Label()
+        Me.Label31 = New System.Windows.Forms.Label()
+        Me.Label32 = New System.Windows.Forms.Label()
+        Me.Label33 = New System.Windows.Forms.Label()
+        Me.Label34 = New System.Windows.Forms.Label()
+        Me.Label35 = New System.Windows.Forms.Label()
+        Me.Label36 = New System.Windows.Forms.Label()
+        Me.Label37 = New System.Windows.Forms.Label()
+        Me.Label38 = New System.Windows.Forms.Label()
+        Me.Label39 = New System.Windows.Forms.Label()
+        Me.Label40 = New System.Windows.Forms.Label()
+        Me.Label41 = New System.Windows.Forms.Label()
+        Me.Label42 = New System.Windows.Forms.Label()
+        Me.Label43 = New System.Windows.Forms.Label()
+        Me.Label44 = New System.Windows.Forms.Label()
+        Me.Timer2 = New System.Windows.Forms.Timer(Me.components)
+        Me.Timer3 = New System.Windows.Forms.Timer(Me.components)
+        Me.txtData12 = New System.Windows.Forms.TextBox()
+        Me.Label25 = New System.Windows.Forms.Label()
+        Me.OpenFileDialog2 = New System.Windows.Forms.OpenFileDialog()
+        CType(Me.picIcon, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtPrice, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.txtLevel, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Font = New System.Drawing.Font("Arial Black", 24.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label2.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label2.Location = New System.Drawing.Point(110, 30)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(287, 45)
+        Me.Label2.TabIndex = 15
+        Me.Label2.Text = "Custom Chassis"
+        '
+        'btnLoadMDL
+        '
+        Me.btnLoadMDL.BackColor = System.Drawing.SystemColors.ControlText
+        Me.btnLoadMDL.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnLoadMDL.ForeColor = System.Drawing.Color.Yellow
+        Me.btnLoadMDL.Location = New System.Drawing.Point(513, 491)
+        Me.btnLoadMDL.Name = "btnLoadMDL"
+        Me.btnLoadMDL.Size = New System.Drawing.Size(254, 46)
+        Me.btnLoadMDL.TabIndex = 48
+        Me.btnLoadMDL.Text = "Load Model from File"
+        Me.btnLoadMDL.UseVisualStyleBackColor = False
+        '
+        'btnSaveMDL
+        '
+        Me.btnSaveMDL.BackColor = System.Drawing.SystemColors.ControlText
+        Me.btnSaveMDL.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSaveMDL.ForeColor = System.Drawing.Color.Yellow
+        Me.btnSaveMDL.Location = New System.Drawing.Point(1072, 585)
+        Me.btnSaveMDL.Name = "btnSaveMDL"
+        Me.btnSaveMDL.Size = New System.Drawing.Size(178, 33)
+        Me.btnSaveMDL.TabIndex = 49
+        Me.btnSaveMDL.Text = "Save / Preview"
+        Me.btnSaveMDL.UseVisualStyleBackColor = False
+        Me.btnSaveMDL.Visible = False
+        '
+        'OpenFileDialog1
+        '
+        Me.OpenFileDialog1.FileName = "OpenFileDialog1"
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.BackColor = System.Drawing.Color.Transparent
+        Me.Label6.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label6.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label6.Location = New System.Drawing.Point(510, 121)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(204, 16)
+        Me.Label6.TabIndex = 57
+        Me.Label6.Text = "Typically the size of the chassis"
+        '
+        'txtData1
+        '
+        Me.txtData1.AllowDrop = True
+        Me.txtData1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData1.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData1.FormattingEnabled = True
+        Me.txtData1.Items.AddRange(New Object() {"Server 1RU", "Server 2RU", "ATX Mini Tower", "ATX Mid Tower", "ATX Full Tower", "ATX Super Tower", "MicroATX", "MiniATX"})
+        Me.txtData1.Location = New System.Drawing.Point(250, 111)
+        Me.txtData1.MaxDropDownItems = 5
+        Me.txtData1.MaxLength = 50
+        Me.txtData1.Name = "txtData1"
+        Me.txtData1.Size = New System.Drawing.Size(254, 26)
+        Me.txtData1.TabIndex = 55
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label7.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label7.Location = New System.Drawing.Point(195, 119)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(52, 18)
+        Me.Label7.TabIndex = 56
+        Me.Label7.Text = "Type"
+        '
+        'Timer1
+        '
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.BackColor = System.Drawing.Color.Transparent
+        Me.Label1.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label1.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label1.Location = New System.Drawing.Point(510, 153)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(97, 16)
+        Me.Label1.TabIndex = 60
+        Me.Label1.Text = "Chassis material"
+        '
+        'txtData2
+        '
+        Me.txtData2.AllowDrop = True
+        Me.txtData2.AutoCompleteCustomSource.AddRange(New String() {"Aluminum", "Steel", "Aluminum / Tempered Glass", "Steel / Tempered Glass", "Aluminum / Plastic", "Steel / Plastic", "Aluminum / Steel"})
+        Me.txtData2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData2.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData2.FormattingEnabled = True
+        Me.txtData2.Items.AddRange(New Object() {"Aluminum", "Steel", "Aluminum / Tempered Glass", "Steel / Tempered Glass", "Aluminum / Plastic", "Steel / Plastic", "Aluminum / Steel"})
+        Me.txtData2.Location = New System.Drawing.Point(250, 143)
+        Me.txtData2.MaxDropDownItems = 5
+        Me.txtData2.MaxLength = 50
+        Me.txtData2.Name = "txtData2"
+        Me.txtData2.Size = New System.Drawing.Size(254, 26)
+        Me.txtData2.TabIndex = 58
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label3.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label3.Location = New System.Drawing.Point(120, 151)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(127, 18)
+        Me.Label3.TabIndex = 59
+        Me.Label3.Text = "Chassis Material"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.BackColor = System.Drawing.Color.Transparent
+        Me.Label4.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label4.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label4.Location = New System.Drawing.Point(510, 185)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(122, 16)
+        Me.Label4.TabIndex = 63
+        Me.Label4.Text = "Color of the chassis"
+        '
+        'txtData3
+        '
+        Me.txtData3.AllowDrop = True
+        Me.txtData3.AutoCompleteCustomSource.AddRange(New String() {"2-Tone", "White", "Black", "Grey", "Red", "Orange", "Yellow", "Green", "Blue", "Purple", "Pink", "Gold", "Silver", "Gunmetal", "Titanium"})
+        Me.txtData3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData3.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData3.FormattingEnabled = True
+        Me.txtData3.Items.AddRange(New Object() {"Black", "Grey", "White", "Red", "Orange", "Yellow", "Green", "Blue", "Purple", "Pink", "Gold", "Silver"})
+        Me.txtData3.Location = New System.Drawing.Point(250, 175)
+        Me.txtData3.MaxDropDownItems = 5
+        Me.txtData3.MaxLength = 50
+        Me.txtData3.Name = "txtData3"
+        Me.txtData3.Size = New System.Drawing.Size(254, 26)
+        Me.txtData3.TabIndex = 61
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label5.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label5.Location = New System.Drawing.Point(194, 183)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(54, 18)
+        Me.Label5.TabIndex = 62
+        Me.Label5.Text = "Color"
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.BackColor = System.Drawing.Color.Transparent
+        Me.Label8.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label8.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label8.Location = New System.Drawing.Point(510, 217)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(224, 16)
+        Me.Label8.TabIndex = 66
+        Me.Label8.Text = "Does the chassis have a side panel"
+        '
+        'txtData4
+        '
+        Me.txtData4.AllowDrop = True
+        Me.txtData4.AutoCompleteCustomSource.AddRange(New String() {"2-Tone", "White", "Black", "Grey", "Red", "Orange", "Yellow", "Green", "Blue", "Purple", "Pink", "Gold", "Silver", "Gunmetal", "Titanium"})
+        Me.txtData4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData4.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData4.FormattingEnabled = True
+        Me.txtData4.Items.AddRange(New Object() {"Yes", "No"})
+        Me.txtData4.Location = New System.Drawing.Point(250, 207)
+        Me.txtData4.MaxDropDownItems = 5
+        Me.txtData4.MaxLength = 50
+        Me.txtData4.Name = "txtData4"
+        Me.txtData4.Size = New System.Drawing.Size(254, 26)
+        Me.txtData4.TabIndex = 64
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label9.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label9.Location = New System.Drawing.Point(73, 215)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(175, 18)
+        Me.Label9.TabIndex = 65
+        Me.Label9.Text = "Side Panel Window"
+        '
+        'Label10
+        '
+        Me.Label10.AutoSize = True
+        Me.Label10.BackColor = System.Drawing.Color.Transparent
+        Me.Label10.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label10.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label10.Location = New System.Drawing.Point(510, 249)
+        Me.Label10.Name = "Label10"
+        Me.Label10.Size = New System.Drawing.Size(112, 16)
+        Me.Label10.TabIndex = 69
+        Me.Label10.Text = "How many bays"
+        '
+        'txtData5
+        '
+        Me.txtData5.AllowDrop = True
+        Me.txtData5.AutoCompleteCustomSource.AddRange(New String() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.txtData5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData5.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData5.FormattingEnabled = True
+        Me.txtData5.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.txtData5.Location = New System.Drawing.Point(250, 239)
+        Me.txtData5.MaxDropDownItems = 5
+        Me.txtData5.MaxLength = 50
+        Me.txtData5.Name = "txtData5"
+        Me.txtData5.Size = New System.Drawing.Size(254, 26)
+        Me.txtData5.TabIndex = 67
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label11.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label11.Location = New System.Drawing.Point(80, 247)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(168, 18)
+        Me.Label11.TabIndex = 68
+        Me.Label11.Text = "Internal 3.5"" Bays"
+        '
+        'Label12
+        '
+        Me.Label12.AutoSize = True
+        Me.Label12.BackColor = System.Drawing.Color.Transparent
+        Me.Label12.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label12.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label12.Location = New System.Drawing.Point(510, 281)
+        Me.Label12.Name = "Label12"
+        Me.Label12.Size = New System.Drawing.Size(112, 16)
+        Me.Label12.TabIndex = 72
+        Me.Label12.Text = "How many bays"
+        '
+        'txtData6
+        '
+        Me.txtData6.AllowDrop = True
+        Me.txtData6.AutoCompleteCustomSource.AddRange(New String() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.txtData6.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData6.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData6.FormattingEnabled = True
+        Me.txtData6.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.txtData6.Location = New System.Drawing.Point(250, 271)
+        Me.txtData6.MaxDropDownItems = 5
+        Me.txtData6.MaxLength = 50
+        Me.txtData6.Name = "txtData6"
+        Me.txtData6.Size = New System.Drawing.Size(254, 26)
+        Me.txtData6.TabIndex = 70
+        '
+        'Label13
+        '
+        Me.Label13.AutoSize = True
+        Me.Label13.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label13.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label13.Location = New System.Drawing.Point(69, 279)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(179, 18)
+        Me.Label13.TabIndex = 71
+        Me.Label13.Text = "Internal 5.25"" Bays"
+        '
+        'Label14
+        '
+        Me.Label14.AutoSize = True
+        Me.Label14.BackColor = System.Drawing.Color.Transparent
+        Me.Label14.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label14.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label14.Location = New System.Drawing.Point(510, 313)
+        Me.Label14.Name = "Label14"
+        Me.Label14.Size = New System.Drawing.Size(112, 16)
+        Me.Label14.TabIndex = 75
+        Me.Label14.Text = "How many bays"
+        '
+        'txtData7
+        '
+        Me.txtData7.AllowDrop = True
+        Me.txtData7.AutoCompleteCustomSource.AddRange(New String() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.txtData7.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData7.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData7.FormattingEnabled = True
+        Me.txtData7.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.txtData7.Location = New System.Drawing.Point(250, 303)
+        Me.txtData7.MaxDropDownItems = 5
+        Me.txtData7.MaxLength = 50
+        Me.txtData7.Name = "txtData7"
+        Me.txtData7.Size = New System.Drawing.Size(254, 26)
+        Me.txtData7.TabIndex = 73
+        '
+        'Label15
+        '
+        Me.Label15.AutoSize = True
+        Me.Label15.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label15.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label15.Location = New System.Drawing.Point(79, 311)
+        Me.Label15.Name = "Label15"
+        Me.Label15.Size = New System.Drawing.Size(168, 18)
+        Me.Label15.TabIndex = 74
+        Me.Label15.Text = "Internal 2.5"" Bays"
+        '
+        'Label16
+        '
+        Me.Label16.AutoSize = True
+        Me.Label16.BackColor = System.Drawing.Color.Transparent
+        Me.Label16.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label16.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label16.Location = New System.Drawing.Point(510, 409)
+        Me.Label16.Name = "Label16"
+        Me.Label16.Size = New System.Drawing.Size(112, 16)
+        Me.Label16.TabIndex = 84
+        Me.Label16.Text = "How many bays"
+        '
+        'txtData10
+        '
+        Me.txtData10.AllowDrop = True
+        Me.txtData10.AutoCompleteCustomSource.AddRange(New String() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.txtData10.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData10.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData10.FormattingEnabled = True
+        Me.txtData10.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.txtData10.Location = New System.Drawing.Point(250, 399)
+        Me.txtData10.MaxDropDownItems = 5
+        Me.txtData10.MaxLength = 50
+        Me.txtData10.Name = "txtData10"
+        Me.txtData10.Size = New System.Drawing.Size(254, 26)
+        Me.txtData10.TabIndex = 82
+        '
+        'Label17
+        '
+        Me.Label17.AutoSize = True
+        Me.Label17.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label17.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label17.Location = New System.Drawing.Point(77, 407)
+        Me.Label17.Name = "Label17"
+        Me.Label17.Size = New System.Drawing.Size(171, 18)
+        Me.Label17.TabIndex = 83
+        Me.Label17.Text = "External 2.5"" Bays"
+        '
+        'Label18
+        '
+        Me.Label18.AutoSize = True
+        Me.Label18.BackColor = System.Drawing.Color.Transparent
+        Me.Label18.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label18.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label18.Location = New System.Drawing.Point(510, 377)
+        Me.Label18.Name = "Label18"
+        Me.Label18.Size = New System.Drawing.Size(112, 16)
+        Me.Label18.TabIndex = 81
+        Me.Label18.Text = "How many bays"
+        '
+        'txtData9
+        '
+        Me.txtData9.AllowDrop = True
+        Me.txtData9.AutoCompleteCustomSource.AddRange(New String() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.txtData9.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData9.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData9.FormattingEnabled = True
+        Me.txtData9.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.txtData9.Location = New System.Drawing.Point(250, 367)
+        Me.txtData9.MaxDropDownItems = 5
+        Me.txtData9.MaxLength = 50
+        Me.txtData9.Name = "txtData9"
+        Me.txtData9.Size = New System.Drawing.Size(254, 26)
+        Me.txtData9.TabIndex = 79
+        '
+        'Label19
+        '
+        Me.Label19.AutoSize = True
+        Me.Label19.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label19.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label19.Location = New System.Drawing.Point(66, 375)
+        Me.Label19.Name = "Label19"
+        Me.Label19.Size = New System.Drawing.Size(182, 18)
+        Me.Label19.TabIndex = 80
+        Me.Label19.Text = "External 5.25"" Bays"
+        '
+        'Label20
+        '
+        Me.Label20.AutoSize = True
+        Me.Label20.BackColor = System.Drawing.Color.Transparent
+        Me.Label20.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label20.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label20.Location = New System.Drawing.Point(510, 345)
+        Me.Label20.Name = "Label20"
+        Me.Label20.Size = New System.Drawing.Size(112, 16)
+        Me.Label20.TabIndex = 78
+        Me.Label20.Text = "How many bays"
+        '
+        'txtData8
+        '
+        Me.txtData8.AllowDrop = True
+        Me.txtData8.AutoCompleteCustomSource.AddRange(New String() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9"})
+        Me.txtData8.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtData8.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData8.FormattingEnabled = True
+        Me.txtData8.Items.AddRange(New Object() {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "10"})
+        Me.txtData8.Location = New System.Drawing.Point(250, 335)
+        Me.txtData8.MaxDropDownItems = 5
+        Me.txtData8.MaxLength = 50
+        Me.txtData8.Name = "txtData8"
+        Me.txtData8.Size = New System.Drawing.Size(254, 26)
+        Me.txtData8.TabIndex = 76
+        '
+        'Label21
+        '
+        Me.Label21.AutoSize = True
+        Me.Label21.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label21.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label21.Location = New System.Drawing.Point(77, 343)
+        Me.Label21.Name = "Label21"
+        Me.Label21.Size = New System.Drawing.Size(171, 18)
+        Me.Label21.TabIndex = 77
+        Me.Label21.Text = "External 3.5"" Bays"
+        '
+        'picIcon
+        '
+        Me.picIcon.BackgroundImage = Global.Start_Computer_Repair_Simulator.My.Resources.Resources.item_icon
+        Me.picIcon.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.picIcon.InitialImage = Global.Start_Computer_Repair_Simulator.My.Resources.Resources.default_profile
+        Me.picIcon.Location = New System.Drawing.Point(894, 288)
+        Me.picIcon.Name = "picIcon"
+        Me.picIcon.Size = New System.Drawing.Size(200, 200)
+        Me.picIcon.SizeMode = System.Windows.Forms.PictureBoxSizeMode.StretchImage
+        Me.picIcon.TabIndex = 85
+        Me.picIcon.TabStop = False
+        '
+        'btnOpenIcon
+        '
+        Me.btnOpenIcon.Location = New System.Drawing.Point(1047, 465)
+        Me.btnOpenIcon.Name = "btnOpenIcon"
+        Me.btnOpenIcon.Size = New System.Drawing.Size(47, 23)
+        Me.btnOpenIcon.TabIndex = 86
+        Me.btnOpenIcon.Text = "Open"
+        Me.btnOpenIcon.UseVisualStyleBackColor = True
+        '
+        'Label22
+        '
+        Me.Label22.AutoSize = True
+        Me.Label22.BackColor = System.Drawing.Color.Transparent
+        Me.Label22.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label22.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label22.Location = New System.Drawing.Point(905, 491)
+        Me.Label22.Name = "Label22"
+        Me.Label22.Size = New System.Drawing.Size(175, 16)
+        Me.Label22.TabIndex = 87
+        Me.Label22.Text = "Actual sizing within game"
+        '
+        'lblProfileName
+        '
+        Me.lblProfileName.AutoSize = True
+        Me.lblProfileName.BackColor = System.Drawing.Color.Black
+        Me.lblProfileName.Cursor = System.Windows.Forms.Cursors.Default
+        Me.lblProfileName.Font = New System.Drawing.Font("Verdana", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblProfileName.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.lblProfileName.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.lblProfileName.Location = New System.Drawing.Point(245, 79)
+        Me.lblProfileName.Name = "lblProfileName"
+        Me.lblProfileName.Size = New System.Drawing.Size(277, 29)
+        Me.lblProfileName.TabIndex = 91
+        Me.lblProfileName.Text = "Common Properties"
+        '
+        'Label23
+        '
+        Me.Label23.AutoSize = True
+        Me.Label23.BackColor = System.Drawing.Color.Black
+        Me.Label23.Cursor = System.Windows.Forms.Cursors.Default
+        Me.Label23.Font = New System.Drawing.Font("Verdana", 18.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label23.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.Label23.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Label23.Location = New System.Drawing.Point(866, 79)
+        Me.Label23.Name = "Label23"
+        Me.Label23.Size = New System.Drawing.Size(237, 29)
+        Me.Label23.TabIndex = 95
+        Me.Label23.Text = "Game Properties"
+        '
+        'txtPrice
+        '
+        Me.txtPrice.BackColor = System.Drawing.SystemColors.InfoText
+        Me.txtPrice.LargeChange = 25
+        Me.txtPrice.Location = New System.Drawing.Point(871, 207)
+        Me.txtPrice.Maximum = 1000
+        Me.txtPrice.Minimum = 1
+        Me.txtPrice.Name = "txtPrice"
+        Me.txtPrice.Size = New System.Drawing.Size(254, 45)
+        Me.txtPrice.TabIndex = 96
+        Me.txtPrice.TickFrequency = 25
+        Me.txtPrice.Value = 1
+        '
+        'Label24
+        '
+        Me.Label24.AutoSize = True
+        Me.Label24.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label24.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label24.Location = New System.Drawing.Point(813, 211)
+        Me.Label24.Name = "Label24"
+        Me.Label24.Size = New System.Drawing.Size(52, 18)
+        Me.Label24.TabIndex = 97
+        Me.Label24.Text = "Price"
+        '
+        'lblPrice
+        '
+        Me.lblPrice.AutoSize = True
+        Me.lblPrice.BackColor = System.Drawing.Color.Transparent
+        Me.lblPrice.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPrice.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.lblPrice.Location = New System.Drawing.Point(1126, 213)
+        Me.lblPrice.Name = "lblPrice"
+        Me.lblPrice.Size = New System.Drawing.Size(24, 16)
+        Me.lblPrice.TabIndex = 98
+        Me.lblPrice.Text = "$1"
+        '
+        'lblFileName
+        '
+        Me.lblFileName.AutoSize = True
+        Me.lblFileName.BackColor = System.Drawing.Color.Transparent
+        Me.lblFileName.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblFileName.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.lblFileName.Location = New System.Drawing.Point(512, 540)
+        Me.lblFileName.Name = "lblFileName"
+        Me.lblFileName.Size = New System.Drawing.Size(125, 16)
+        Me.lblFileName.TabIndex = 99
+        Me.lblFileName.Text = "No Model Loaded!"
+        '
+        'lblID
+        '
+        Me.lblID.AutoSize = True
+        Me.lblID.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblID.ForeColor = System.Drawing.Color.White
+        Me.lblID.Location = New System.Drawing.Point(115, 75)
+        Me.lblID.Name = "lblID"
+        Me.lblID.Size = New System.Drawing.Size(89, 24)
+        Me.lblID.TabIndex = 100
+        Me.lblID.Text = "ID = N/A"
+        '
+        'Label26
+        '
+        Me.Label26.AutoSize = True
+        Me.Label26.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label26.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label26.Location = New System.Drawing.Point(741, 119)
+        Me.Label26.Name = "Label26"
+        Me.Label26.Size = New System.Drawing.Size(128, 18)
+        Me.Label26.TabIndex = 102
+        Me.Label26.Text = "Manufacturer"
+        '
+        'lblLevelValue
+        '
+        Me.lblLevelValue.AutoSize = True
+        Me.lblLevelValue.BackColor = System.Drawing.Color.Transparent
+        Me.lblLevelValue.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblLevelValue.ForeColor = System.Drawing.Color.DeepSkyBlue
+        Me.lblLevelValue.Location = New System.Drawing.Point(1126, 245)
+        Me.lblLevelValue.Name = "lblLevelValue"
+        Me.lblLevelValue.Size = New System.Drawing.Size(55, 16)
+        Me.lblLevelValue.TabIndex = 105
+        Me.lblLevelValue.Text = "Level 1"
+        '
+        'txtLevel
+        '
+        Me.txtLevel.BackColor = System.Drawing.SystemColors.InfoText
+        Me.txtLevel.LargeChange = 50
+        Me.txtLevel.Location = New System.Drawing.Point(871, 239)
+        Me.txtLevel.Maximum = 9
+        Me.txtLevel.Minimum = 1
+        Me.txtLevel.Name = "txtLevel"
+        Me.txtLevel.Size = New System.Drawing.Size(254, 45)
+        Me.txtLevel.SmallChange = 10
+        Me.txtLevel.TabIndex = 103
+        Me.txtLevel.Value = 1
+        '
+        'Label28
+        '
+        Me.Label28.AutoSize = True
+        Me.Label28.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label28.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label28.Location = New System.Drawing.Point(811, 243)
+        Me.Label28.Name = "Label28"
+        Me.Label28.Size = New System.Drawing.Size(54, 18)
+        Me.Label28.TabIndex = 104
+        Me.Label28.Text = "Level"
+        '
+        'txtManufacturer
+        '
+        Me.txtManufacturer.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtManufacturer.Location = New System.Drawing.Point(874, 110)
+        Me.txtManufacturer.Name = "txtManufacturer"
+        Me.txtManufacturer.Size = New System.Drawing.Size(252, 26)
+        Me.txtManufacturer.TabIndex = 106
+        Me.txtManufacturer.Text = "Custom"
+        '
+        'Label27
+        '
+        Me.Label27.AutoSize = True
+        Me.Label27.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label27.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label27.Location = New System.Drawing.Point(748, 150)
+        Me.Label27.Name = "Label27"
+        Me.Label27.Size = New System.Drawing.Size(121, 18)
+        Me.Label27.TabIndex = 108
+        Me.Label27.Text = "Part Number"
+        '
+        'txtPartNumber
+        '
+        Me.txtPartNumber.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtPartNumber.Location = New System.Drawing.Point(874, 142)
+        Me.txtPartNumber.Name = "txtPartNumber"
+        Me.txtPartNumber.Size = New System.Drawing.Size(252, 26)
+        Me.txtPartNumber.TabIndex = 109
+        Me.txtPartNumber.Text = "loading"
+        '
+        'Label29
+        '
+        Me.Label29.AutoSize = True
+        Me.Label29.BackColor = System.Drawing.Color.Transparent
+        Me.Label29.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label29.ForeColor = System.Drawing.Color.DimGray
+        Me.Label29.Location = New System.Drawing.Point(1126, 111)
+        Me.Label29.Name = "Label29"
+        Me.Label29.Size = New System.Drawing.Size(14, 13)
+        Me.Label29.TabIndex = 110
+        Me.Label29.Text = "1"
+        '
+        'Label30
+        '
+        Me.Label30.AutoSize = True
+        Me.Label30.BackColor = System.Drawing.Color.Transparent
+        Me.Label30.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label30.ForeColor = System.Drawing.Color.DimGray
+        Me.Label30.Location = New System.Drawing.Point(1126, 143)
+        Me.Label30.Name = "Label30"
+        Me.Label30.Size = New System.Drawing.Size(14, 13)
+        Me.Label30.TabIndex = 111
+        Me.Label30.Text = "2"
+        '
+        'Label31
+        '
+        Me.Label31.AutoSize = True
+        Me.Label31.BackColor = System.Drawing.Color.Transparent
+        Me.Label31.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label31.ForeColor = System.Drawing.Color.DimGray
+        Me.Label31.Location = New System.Drawing.Point(1126, 175)
+        Me.Label31.Name = "Label31"
+        Me.Label31.Size = New System.Drawing.Size(14, 13)
+        Me.Label31.TabIndex = 112
+        Me.Label31.Text = "3"
+        '
+        'Label32
+        '
+        Me.Label32.AutoSize = True
+        Me.Label32.BackColor = System.Drawing.Color.Transparent
+        Me.Label32.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label32.ForeColor = System.Drawing.Color.DimGray
+        Me.Label32.Location = New System.Drawing.Point(813, 229)
+        Me.Label32.Name = "Label32"
+        Me.Label32.Size = New System.Drawing.Size(14, 13)
+        Me.Label32.TabIndex = 113
+        Me.Label32.Text = "4"
+        '
+        'Label33
+        '
+        Me.Label33.AutoSize = True
+        Me.Label33.BackColor = System.Drawing.Color.Transparent
+        Me.Label33.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label33.ForeColor = System.Drawing.Color.DimGray
+        Me.Label33.Location = New System.Drawing.Point(813, 261)
+        Me.Label33.Name = "Label33"
+        Me.Label33.Size = New System.Drawing.Size(14, 13)
+        Me.Label33.TabIndex = 114
+        Me.Label33.Text = "5"
+        '
+        'Label34
+        '
+        Me.Label34.AutoSize = True
+        Me.Label34.BackColor = System.Drawing.Color.Transparent
+        Me.Label34.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label34.ForeColor = System.Drawing.Color.DimGray
+        Me.Label34.Location = New System.Drawing.Point(508, 111)
+        Me.Label34.Name = "Label34"
+        Me.Label34.Size = New System.Drawing.Size(14, 13)
+        Me.Label34.TabIndex = 115
+        Me.Label34.Text = "6"
+        '
+        'Label35
+        '
+        Me.Label35.AutoSize = True
+        Me.Label35.BackColor = System.Drawing.Color.Transparent
+        Me.Label35.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label35.ForeColor = System.Drawing.Color.DimGray
+        Me.Label35.Location = New System.Drawing.Point(508, 143)
+        Me.Label35.Name = "Label35"
+        Me.Label35.Size = New System.Drawing.Size(14, 13)
+        Me.Label35.TabIndex = 116
+        Me.Label35.Text = "7"
+        '
+        'Label36
+        '
+        Me.Label36.AutoSize = True
+        Me.Label36.BackColor = System.Drawing.Color.Transparent
+        Me.Label36.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label36.ForeColor = System.Drawing.Color.DimGray
+        Me.Label36.Location = New System.Drawing.Point(508, 175)
+        Me.Label36.Name = "Label36"
+        Me.Label36.Size = New System.Drawing.Size(14, 13)
+        Me.Label36.TabIndex = 117
+        Me.Label36.Text = "8"
+        '
+        'Label37
+        '
+        Me.Label37.AutoSize = True
+        Me.Label37.BackColor = System.Drawing.Color.Transparent
+        Me.Label37.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label37.ForeColor = System.Drawing.Color.DimGray
+        Me.Label37.Location = New System.Drawing.Point(508, 207)
+        Me.Label37.Name = "Label37"
+        Me.Label37.Size = New System.Drawing.Size(14, 13)
+        Me.Label37.TabIndex = 118
+        Me.Label37.Text = "9"
+        '
+        'Label38
+        '
+        Me.Label38.AutoSize = True
+        Me.Label38.BackColor = System.Drawing.Color.Transparent
+        Me.Label38.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label38.ForeColor = System.Drawing.Color.DimGray
+        Me.Label38.Location = New System.Drawing.Point(508, 239)
+        Me.Label38.Name = "Label38"
+        Me.Label38.Size = New System.Drawing.Size(21, 13)
+        Me.Label38.TabIndex = 119
+        Me.Label38.Text = "10"
+        '
+        'Label39
+        '
+        Me.Label39.AutoSize = True
+        Me.Label39.BackColor = System.Drawing.Color.Transparent
+        Me.Label39.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label39.ForeColor = System.Drawing.Color.DimGray
+        Me.Label39.Location = New System.Drawing.Point(508, 268)
+        Me.Label39.Name = "Label39"
+        Me.Label39.Size = New System.Drawing.Size(21, 13)
+        Me.Label39.TabIndex = 120
+        Me.Label39.Text = "11"
+        '
+        'Label40
+        '
+        Me.Label40.AutoSize = True
+        Me.Label40.BackColor = System.Drawing.Color.Transparent
+        Me.Label40.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label40.ForeColor = System.Drawing.Color.DimGray
+        Me.Label40.Location = New System.Drawing.Point(508, 303)
+        Me.Label40.Name = "Label40"
+        Me.Label40.Size = New System.Drawing.Size(21, 13)
+        Me.Label40.TabIndex = 121
+        Me.Label40.Text = "12"
+        '
+        'Label41
+        '
+        Me.Label41.AutoSize = True
+        Me.Label41.BackColor = System.Drawing.Color.Transparent
+        Me.Label41.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label41.ForeColor = System.Drawing.Color.DimGray
+        Me.Label41.Location = New System.Drawing.Point(508, 332)
+        Me.Label41.Name = "Label41"
+        Me.Label41.Size = New System.Drawing.Size(21, 13)
+        Me.Label41.TabIndex = 122
+        Me.Label41.Text = "13"
+        '
+        'Label42
+        '
+        Me.Label42.AutoSize = True
+        Me.Label42.BackColor = System.Drawing.Color.Transparent
+        Me.Label42.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label42.ForeColor = System.Drawing.Color.DimGray
+        Me.Label42.Location = New System.Drawing.Point(512, 367)
+        Me.Label42.Name = "Label42"
+        Me.Label42.Size = New System.Drawing.Size(21, 13)
+        Me.Label42.TabIndex = 123
+        Me.Label42.Text = "14"
+        '
+        'Label43
+        '
+        Me.Label43.AutoSize = True
+        Me.Label43.BackColor = System.Drawing.Color.Transparent
+        Me.Label43.Font = New System.Drawing.Font("Verdana", 8.25!, System.Drawing.FontStyle.Italic, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label43.ForeColor = System.Drawing.Color.DimGray
+        Me.Label43.Location = New System.Drawing.Point(512, 399)
+        Me.Label43.Name = "Label43"
+        Me.Label43.Size = New System.Drawing.Size(21, 13)
+        Me.Label43.TabIndex = 124
+        Me.Label43.Text = "15"
+        '
+        'Label44
+        '
+        Me.Label44.AutoSize = True
+        Me.Label44.BackColor = System.Drawing.Color.Transparent
+        Me.Label44.Font = New System.Drawing.Font("Verdana", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label44.ForeColor = System.Drawing.Color.White
+        Me.Label44.Location = New System.Drawing.Point(69, 576)
+        Me.Label44.Name = "Label44"
+        Me.Label44.Size = New System.Drawing.Size(990, 16)
+        Me.Label44.TabIndex = 125
+        Me.Label44.Text = "Note:  Any external models/textures may need to be manually copied to ""game_fold" & _
+    "er/meshes/interactive/"", especially if the model does not appear"
+        '
+        'Timer2
+        '
+        Me.Timer2.Interval = 2500
+        '
+        'Timer3
+        '
+        Me.Timer3.Interval = 2500
+        '
+        'txtData12
+        '
+        Me.txtData12.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.txtData12.Location = New System.Drawing.Point(874, 174)
+        Me.txtData12.Name = "txtData12"
+        Me.txtData12.Size = New System.Drawing.Size(252, 26)
+        Me.txtData12.TabIndex = 264
+        Me.txtData12.Text = "https://www.somewhere.com"
+        '
+        'Label25
+        '
+        Me.Label25.AutoSize = True
+        Me.Label25.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label25.ForeColor = System.Drawing.Color.AntiqueWhite
+        Me.Label25.Location = New System.Drawing.Point(791, 183)
+        Me.Label25.Name = "Label25"
+        Me.Label25.Size = New System.Drawing.Size(79, 18)
+        Me.Label25.TabIndex = 263
+        Me.Label25.Text = "Website"
+        '
+        'OpenFileDialog2
+        '
+        Me.OpenFileDialog2.FileName = "OpenFileDialog1"
+        '
+        'formModChassis
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.SystemColors.ActiveCaptionText
+        Me.BackgroundImage = Global.Start_Computer_Repair_Simulator.My.Resources.Resources.Panel1
+        Me.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.ClientSize = New System.Drawing.Size(1262, 630)
+        Me.Controls.Add(Me.txtData12)
+        Me.Controls.Add(Me.Label25)
+        Me.Controls.Add(Me.Label44)
+        Me.Controls.Add(Me.Label43)
+        Me.Controls.Add(Me.Label42)
+        Me.Controls.Add(Me.Label41)
+        Me.Controls.Add(Me.Label40)
+        Me.Controls.Add(Me.Label39)
+        Me.Controls.Add(Me.Label38)
+        Me.Controls.Add(Me.Label37)
+        Me.Controls.Add(Me.Label36)
+        Me.Controls.Add(Me.Label35)
+        Me.Controls.Add(Me.Label34)
+        Me.Controls.Add(Me.Label33)
+        Me.Controls.Add(Me.Label32)
+        Me.Controls.Add(Me.Label31)
+        Me.Controls.Add(Me.Label30)
+        Me.Controls.Add(Me.Label29)
+        Me.Controls.Add(Me.txtPartNumber)
+        Me.Controls.Add(Me.Label27)
+        Me.Controls.Add(Me.txtManufacturer)
+        Me.Controls.Add(Me.lblLevelValue)
+        Me.Controls.Add(Me.txtLevel)
+        Me.Controls.Add(Me.Label28)
+        Me.Controls.Add(Me.Label26)
+        Me.Controls.Add(Me.lblID)
+        Me.Controls.Add(Me.lblFileName)
+        Me.Controls.Add(Me.lblPrice)
+        Me.Controls.Add(Me.txtPrice)
+        Me.Controls.Add(Me.Label24)
+        Me.Controls.Add(Me.Label23)
+        Me.Controls.Add(Me.lblProfileName)
+        Me.Controls.Add(Me.Label22)
+        Me.Controls.Add(Me.btnOpenIcon)
+        Me.Controls.Add(Me.picIcon)
+        Me.Controls.Add(Me.Label16)
+        Me.Controls.Add(Me.txtData10)
+        Me.Controls.Add(Me.Label17)
+        Me.Controls.Add(Me.Label18)
+        Me.Controls.Add(Me.txtData9)
+        Me.Controls.Add(Me.Label19)
+        Me.Controls.Add(Me.Label20)
+        Me.Controls.Add(Me.txtData8)
+        Me.Controls.Add(Me.Label21)
+        Me.Controls.Add(Me.Label14)
+        Me.Controls.Add(Me.txtData7)
+        Me.Controls.Add(Me.Label15)
+        Me.Controls.Add(Me.Label12)
+        Me.Controls.Add(Me.txtData6)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.Label10)
+        Me.Controls.Add(Me.txtData5)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.txtData4)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.txtData3)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.txtData2)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.txtData1)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.btnLoadMDL)
+        Me.Controls.Add(Me.btnSaveMDL)
+        Me.Controls.Add(Me.Label2)
+        Me.DoubleBuffered = True
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.Fixed3D
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.Name = "formModChassis"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Computer Repair Simulator - Mods"
+        CType(Me.picIcon, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtPrice, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.txtLevel, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents btnLoadMDL As System.Windows.Forms.Button
+    Friend WithEvents btnSaveMDL As System.Windows.Forms.Button
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtData1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents txtData2 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtData3 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents txtData4 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents txtData5 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents txtData6 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents txtData7 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents txtData10 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtData9 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtData8 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents picIcon As System.Windows.Forms.PictureBox
+    Friend WithEvents btnOpenIcon As System.Windows.Forms.Button
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents lblProfileName As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents txtPrice As System.Windows.Forms.TrackBar
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents lblPrice As System.Windows.Forms.Label
+    Friend WithEvents lblFileName As System.Windows.Forms.Label
+    Friend WithEvents lblID As System.Windows.Forms.Label
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents lblLevelValue As System.Windows.Forms.Label
+    Friend WithEvents txtLevel As System.Windows.Forms.TrackBar
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents txtManufacturer As System.Windows.Forms.TextBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents txtPartNumber As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Timer2 As System.Windows.Forms.Timer
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents txtData12 As System.Windows.Forms.TextBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+End Class

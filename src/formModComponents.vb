@@ -1,0 +1,295 @@
+Imports System.IO
+Imports System.IO.Compression
+''' <summary>
+''' Form for adding one custom component. It writes the model, icon and each property into
+''' .\meshes\interactive\ and then starts a helper program to preview the item.
+''' </summary>
+Public Class formModComponents
+
+    ''' <summary>
+    ''' Blocks the calling thread, which is the UI thread here, for the given number of
+    ''' milliseconds.
+    ''' </summary>
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+
+    Private Sub formModComponents_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Field defaults and the ID are filled on the first timer tick, after Load returns, not
+        ' inside Load itself.
+        Timer1.Enabled = True
+        Return
+    End Sub
+
+    Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' Disabled first so this setup runs only once.
+        Timer1.Enabled = False
+        txtData1.Text = ""
+        txtData2.Text = ""
+        txtData3.Text = ""
+
+        txtData12.Text = "https://www.fixitgame.example"
+
+        ' READ CURRENCY SETTING --------------------------------------------
+        Dim lines As String()
+        ' The first line names the currency. If it matches none of the names below, lblPrice keeps
+        ' its designer text and txtPrice_Scroll never changes it.
+        lines = System.IO.File.ReadAllLines(".\settings\OptionsCurrency.txt")
+        strSelectedCurrency = lines(0)
+        If strSelectedCurrency = "US Dollar" Then
+            lblPrice.Text = "$1"
+        End If
+        If strSelectedCurrency = "Euro" Then
+            lblPrice.Text = "€1"
+        End If
+        If strSelectedCurrency = "Canadian Dollar" Then
+            lblPrice.Text = "CAD 1"
+        End If
+        If strSelectedCurrency = "British Pound" Then
+            lblPrice.Text = "£1"
+        End If
+        If strSelectedCurrency = "Japanese Yen" Then
+            lblPrice.Text = "¥1"
+        End If
+
+        Dim strFile As String
+
+        'Get the ID of next item to be added------------------------------------------
+        Dim lines2 As String()
+        ' The index file's first line holds the last ID used. The next item gets that value plus
+        ' one.
+        lines2 = System.IO.File.ReadAllLines(".\meshes\interactive\index_component.txt")
+        strFile = lines2(0)
+        Dim intID As Integer
+        ' CInt throws if the first line is not a number.
+        intID = CInt(strFile)
+        intID = intID + 1
+        strFile = intID.ToString
+        lblID.Text = "ID = " & strFile
+        ' The prefix is fixed, not zero-padded to a width. A stored 7 gives ID 8 and "COMP-008",
+        ' while a stored 99 gives "COMP-00100".
+        txtPartNumber.Text = "COMP-00" & strFile
+
+    End Sub
+
+    Private Sub txtPrice_Scroll(sender As Object, e As EventArgs) Handles txtPrice.Scroll
+        Dim price1 As Integer
+        Dim price1Str As String
+        price1 = txtPrice.Value
+        price1Str = price1.ToString()
+
+        If strSelectedCurrency = "US Dollar" Then
+            lblPrice.Text = "$" & price1Str
+        End If
+        If strSelectedCurrency = "Euro" Then
+            lblPrice.Text = "€" & price1Str
+        End If
+        If strSelectedCurrency = "Canadian Dollar" Then
+            lblPrice.Text = "CAD " & price1Str
+        End If
+        If strSelectedCurrency = "British Pound" Then
+            lblPrice.Text = "£" & price1Str
+        End If
+        If strSelectedCurrency = "Japanese Yen" Then
+            lblPrice.Text = "¥" & price1Str
+        End If
+    End Sub
+
+    Private Sub btnSaveMDL_Click_1(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
+        ' Hidden while the save runs so a second click cannot start another one. Timer2_Tick shows
+        ' it again.
+        btnSaveMDL.Visible = False
+
+        Dim MDLfilename As String = "error.mdl"
+        Dim PNGfilename As String
+
+        Dim strEngineActiveGroup As String = "35"
+
+        If lblFileName.Text = "No Model Loaded!" Then
+            MsgBox("Must load a model file (.mdl)")
+            Exit Sub
+        End If
+
+        'Read current Index in File---------------------------------------------------------
+        Dim ID As Integer
+        Dim lines As String()
+        Dim strValue As String
+
+        lines = System.IO.File.ReadAllLines(".\meshes\interactive\index_component.txt")
+        strValue = lines(0)
+        ID = Integer.Parse(strValue)
+        ' Same next-ID rule as Timer1_Tick: stored value plus one.
+        ID = ID + 1
+
+        MDLfilename = "component" & ID.ToString & ".mdl"
+        PNGfilename = "component" & ID.ToString & ".png"
+
+        'Copy MLD model file
+        Try
+            ' Any copy failure is ignored and the data files below are still written.
+            File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & MDLfilename)
+        Catch ex As Exception
+
+        End Try
+
+        'Copy PNG icon file
+        Try
+            picIcon.Image.Save(".\meshes\interactive\" & PNGfilename, System.Drawing.Imaging.ImageFormat.Bmp)
+        Catch ex As Exception
+
+        End Try
+
+        'write index_component.txt
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\index_component.txt"))
+            ' Storing the new ID here makes it the last used ID for the next save and for the
+            ' re-read below.
+            outputFile.WriteLine(ID)
+        End Using
+
+        'Write to dataStorage1 (manufacturer) -----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+            ' Each dataStorage file is overwritten with one line that holds only the current
+            ' item's value.
+            outputFile.WriteLine(txtManufacturer.Text)
+        End Using
+
+        'Write to dataStorage2 (part number)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+            outputFile.WriteLine(txtPartNumber.Text)
+        End Using
+
+        'Write to dataStorage3 (website)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+            outputFile.WriteLine(txtData12.Text)
+        End Using
+
+        'Write to dataStorage4 (price)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+            ' Written as the plain trackbar number, 1 to 10000, with no currency sign.
+            outputFile.WriteLine(txtPrice.Value)
+        End Using
+
+        'Write to dataStorage5 (Level)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+            ' Level range is 1 to 9, set by the trackbar.
+            outputFile.WriteLine(txtLevel.Value)
+        End Using
+
+        'Write to dataStorage6 (extra1)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+            outputFile.WriteLine(txtData1.Text)
+        End Using
+
+        'Write to dataStorage7 (extra2)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+            outputFile.WriteLine(txtData2.Text)
+        End Using
+
+        'Write to dataStorage8 (extra3)-----------------------------------------------------
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+            outputFile.WriteLine(txtData3.Text)
+        End Using
+
+        'Save integer to engine file
+        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+            outputFile.WriteLine(strEngineActiveGroup)
+        End Using
+
+        'Get current ID number and show it!---------------------------------------------------------
+        Dim strFile As String
+
+        'Get the ID of next item to be added------------------------------------------
+        Dim lines2 As String()
+        ' Re-read after the write above, so the display moves on to the following ID. Saving item
+        ' 8 shows "ID = 9" and "COMP-009".
+        lines2 = System.IO.File.ReadAllLines(".\meshes\interactive\index_component.txt")
+        strFile = lines2(0)
+        Dim intID As Integer
+        intID = CInt(strFile)
+        intID = intID + 1
+        strFile = intID.ToString
+        lblID.Text = "ID = " & strFile
+        txtPartNumber.Text = "COMP-00" & strFile
+        ' The helper is started on the next Timer2 tick, after this handler has returned.
+        Timer2.Enabled = True
+
+    End Sub
+
+    Private Sub btnLoadMDL_Click_1(sender As Object, e As EventArgs) Handles btnLoadMDL.Click
+        OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
+        If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
+            ' sourcePath changes only when the dialog returns OK.
+            sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+        End If
+
+        ' Runs even if the dialog was cancelled.
+        lblFileName.Text = OpenFileDialog2.FileName
+    End Sub
+
+    Public sourcePath As String = Nothing
+    Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
+
+
+        OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
+        If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
+            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            ' The size limit is checked after the image has already been loaded.
+            If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
+                MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                Exit Sub
+            End If
+
+            ' Just to make sure this is not a locked file, let's do this!
+            Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            picIcon.Image = Image.FromStream(fs)
+            fs.Close()
+
+
+            picIcon.Image = picProfileFile
+            ' Save appears only once an icon is chosen, so picIcon.Image is set before
+            ' btnSaveMDL_Click_1 saves it.
+            btnSaveMDL.Visible = True
+
+        End If
+    End Sub
+
+    Private picProfileFile As Image
+
+    Private strSelectedCurrency As String
+    ''' <summary>
+    ''' Updates the level caption as the trackbar moves.
+    ''' </summary>
+    Private Sub txtLevel_Scroll(sender As Object, e As EventArgs) Handles txtLevel.Scroll
+        Dim Level1 As Integer
+        Dim Level1Str As String
+        Level1 = txtLevel.Value
+        Level1Str = Level1.ToString()
+        lblLevelValue.Text = "Level " & Level1Str
+    End Sub
+
+    Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        Timer2.Enabled = False
+        Try
+            ' The existing file must go first, because CopyFile does not overwrite an existing
+            ' destination. A failed delete is ignored.
+            My.Computer.FileSystem.DeleteFile(".\acknex.dll")
+        Catch ex As Exception
+
+        End Try
+        Sleep(500)
+        ' Unlike the delete, a failure here is not caught.
+        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Sleep(500)
+        '----------------------------------------------------------------------------------------
+        '----------------------- START mini_addhardware.exe -----------------------------
+        '----------------------------------------------------------------------------------------
+        Try
+            ' Only a failure to start the helper is reported. The form does not wait for the
+            ' helper to exit.
+            Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
+        Catch ex As System.Exception
+            MsgBox("Can't find file mini_addhardware.exe")
+        End Try
+
+        ' Shows again the Save button that btnSaveMDL_Click_1 hid.
+        btnSaveMDL.Visible = True
+    End Sub
+End Class
