@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Start_Computer_Repair_Simulator
 
-''' <summary>The options pages (issue 4), driven from General (formOptions, which formLogin's Options button shows).</summary>
+''' <summary>The options pages (issue 4), opened from formLogin's Options button.</summary>
 Public Class OptionsTests
     Inherits GameFolderTest
 
@@ -17,13 +17,16 @@ Public Class OptionsTests
         Return OpenForm(Of T)()
     End Function
 
-    Private Shared Function OpenGeneral() As formOptions
-        Dim general As formOptions = Forms.formOptions
-        WithDialogs(Sub() general.Show())
-        Return general
+    ''' <summary>A second start of the launcher (no first-run agreement), then its Options button.</summary>
+    Private Function OpenGeneral() As formOptions
+        WriteLine1("init.chs", "launcher initialized")
+        Dim login As formLogin = Forms.formLogin
+        login.Show()
+        Pump(300)
+        Return Go(Of formOptions)(login.btnOptions)
     End Function
 
-    Private Shared Function OpenControls() As formOptionsControls
+    Private Function OpenControls() As formOptionsControls
         Return Go(Of formOptionsControls)(OpenGeneral().btnOptionsControls)
     End Function
 
@@ -220,15 +223,15 @@ Public Class OptionsTests
     ' Job 4: Network, opened directly, shows the saved address and saves a new one.
     <Fact>
     Public Sub NetworkOpenedDirectlySavesAnAddress()
-        WriteLine1("settings\NetworkIPAddress.txt", "192.0.2.7")
+        WriteLine1("settings\NetworkIPAddress.txt", "127.0.0.7")
         Dim network As formOptionsNetwork = Forms.formOptionsNetwork
         network.Show()
         Pump(600)
-        Assert.Equal("192.0.2.7", network.txtNetworkIPAddress.Text)
+        Assert.Equal("127.0.0.7", network.txtNetworkIPAddress.Text)
         Assert.False(network.btnSaveChanges.Visible)
-        network.txtNetworkIPAddress.Text = "192.0.2.8"
+        network.txtNetworkIPAddress.Text = "127.0.0.8"
         network.btnSaveChanges.PerformClick()
-        Assert.Equal("192.0.2.8", Line1("settings\NetworkIPAddress.txt"))
+        Assert.Equal("127.0.0.8", Line1("settings\NetworkIPAddress.txt"))
         Assert.False(network.btnSaveChanges.Visible)
     End Sub
 End Class
