@@ -53,8 +53,6 @@ Public Class ModsTests
 
     Public Sub New()
         WriteLine1("init.chs", "launcher initialized")
-        WriteLine1("settings\OptionsLanguage.txt", "English")
-        WriteLine1("settings\OptionsCurrency.txt", "US Dollar")
         Directory.CreateDirectory(GamePath("in"))
         modelFile = GamePath("in\model.mdl")
         File.WriteAllText(modelFile, "test model")
@@ -94,13 +92,7 @@ Public Class ModsTests
 
     Private Sub Choose(editor As Form, button As String, file As String)
         If editor.Controls.Find(button, True).Length = 0 Then Return
-        ' Mono's dialog refuses a file while it shows a missing start folder: the game folder is entered first
-        ' (the files sit in a subfolder of it, so the dialog draws no thumbnails).
-        WithDialogs(Sub() Ctl(Of Button)(editor, button).PerformClick(),
-                    Sub(t, d)
-                        ChooseFile(d, GameDir)
-                        ChooseFile(d, file)
-                    End Sub)
+        WithDialogs(Sub() Ctl(Of Button)(editor, button).PerformClick(), Sub(t, d) ChooseFile(d, file))
     End Sub
 
     Private Function LogLines() As String()

@@ -179,11 +179,12 @@ Public Module Ui
         walk(dialog)
         Dim nameBox = all.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle <> ComboBoxStyle.DropDownList AndAlso Not c.Text.Contains("("))
         Dim okButton = all.OfType(Of Button)().First(Function(b) b.Text = "Open" OrElse b.Text = "Save")
-        ' The folder first (the dialog may start in a folder that no longer exists), then the file.
-        nameBox.Text = Path.GetDirectoryName(fullPath)
+        ' Mono's dialog refuses any name while the folder it shows no longer exists, so it is first
+        ' sent to the root (a folder without pictures: its thumbnail thread outlives the dialog).
+        nameBox.Text = Path.GetPathRoot(fullPath)
         okButton.PerformClick()
-        Pump(300)
-        nameBox.Text = Path.GetFileName(fullPath)
+        Pump(100)
+        nameBox.Text = fullPath
         okButton.PerformClick()
     End Sub
 
