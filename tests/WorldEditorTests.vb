@@ -3,7 +3,7 @@ Imports System.Drawing
 
 ''' <summary>
 ''' Mods hub -> World Editor (the eight importers), Convert Level, the game-level list and Loading
-''' Screens. The hub is opened from its default instance formModsAHW, as after Mods -> I accept.
+''' Screens. The hub is reached as a user reaches it: formLogin -> Mods -> I accept.
 ''' </summary>
 Public Class WorldEditorTests
     Inherits GameFolderTest
@@ -15,8 +15,13 @@ Public Class WorldEditorTests
     End Function
 
     Private Function OpenFromHub(Of T As Form)(button As String) As T
-        Dim hub As formModsAHW = Forms.formModsAHW
-        hub.Show()
+        WriteLine1("init.chs", "launcher initialized")
+        Dim login As formLogin = Forms.formLogin
+        login.Show()
+        Pump(300)
+        login.btnMods.PerformClick()
+        OpenForm(Of formModWarning)().btnAccept.PerformClick()
+        Dim hub = OpenForm(Of formModsAHW)()
         Ctl(Of Button)(hub, button).PerformClick()
         Pump(300)
         Return OpenForm(Of T)()
@@ -26,12 +31,6 @@ Public Class WorldEditorTests
     Private Sub WriteSlot(p As Integer, s As Integer, name As String)
         For Each k In Kinds
             WriteLine1("custom\worlds\profile" & p & "\slot" & s & k & ".txt", If(k = "Name", name, p & "/" & s & "/" & k))
-        Next
-    End Sub
-
-    Private Sub WriteLevelNames()
-        For n = 1 To 25
-            WriteLine1("custom\worlds\scenarios\Level" & n & "Name.txt", "Level " & n)
         Next
     End Sub
 
@@ -92,7 +91,6 @@ Public Class WorldEditorTests
 
     <Fact>
     Public Sub ConvertLevelCopiesSlotOverLevelAndNameShows()
-        WriteLevelNames()
         WriteSlot(2, 3, "Harbour Map")
         Dim f = OpenFromHub(Of formModConvertLevel)("Button16")
         Assert.False(f.txtLevelEditorMap.Enabled)
@@ -114,11 +112,6 @@ Public Class WorldEditorTests
         Pump(800)
         Assert.Contains("Map #7:  Harbour Map", OpenForm(Of formModConvertLevelShowLevels)().lblLevelNames.Text)
         ' The profile screen's level list (combo index N = level N).
-        For n = 1 To 25
-            WriteLine1("custom\worlds\scenarios\Scenario" & n & "Name.txt", "Scenario " & n)
-        Next
-        WriteLine1("settings\OptionsLanguage.txt", "English")
-        WriteLine1("accounts\profile1\profile_1.txt", "n/a")
         Dim profile As formSProfile1 = Forms.formSProfile1
         profile.Show()
         Pump(500)
@@ -160,7 +153,6 @@ Public Class WorldEditorTests
 
     <Fact>
     Public Sub GameLevelListShowsHundredNamesAndCloses()
-        WriteLevelNames()
         Dim f = OpenFromHub(Of formModConvertLevel)("Button16")
         f.Button1.PerformClick()
         Pump(800)
