@@ -12,10 +12,9 @@ Public Class SupportTests
     Private Const SupportUrl As String = "log/update_official/SpecialCodes/Support_Stuff/"
     Private ReadOnly served As String = GameDir & "-served"
 
-    ''' <summary>A second start: the first-run agreement is done and a language is set.</summary>
+    ''' <summary>A second start: the first-run agreement is done.</summary>
     Private Function StartLauncher() As formLogin
         WriteLine1("init.chs", "launcher initialized")
-        WriteLine1("settings\OptionsLanguage.txt", "English")
         Dim login As formLogin = Forms.formLogin
         login.Show()
         Pump(300)
@@ -109,7 +108,6 @@ Public Class SupportTests
             ServeFile(SupportUrl & f & "/support.zip", ZipOf("folder.txt", f))
         Next
         Server("start")
-        WriteLine1("settings\OptionsLanguage.txt", "English")
         Dim codes As formSpecialCodes = Forms.formSpecialCodes
         codes.Show()
         codes.txtCode.Text = code
