@@ -5,15 +5,6 @@ Imports Start_Computer_Repair_Simulator
 Public Class LoginTests
     Inherits GameFolderTest
 
-    ''' <summary>A start after the first one: init.chs exists, so the main window shows at once.</summary>
-    Private Function StartAgain() As formLogin
-        WriteLine1("init.chs", "launcher initialized")
-        Dim login As formLogin = Forms.formLogin
-        login.Show()
-        Pump(500)
-        Return login
-    End Function
-
     <Fact>
     Public Sub FirstRunShowsAgreementUntilAllFourBoxesAreTicked()
         Dim login As formLogin = Forms.formLogin
@@ -47,7 +38,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub SecondStartShowsLicenceVersionsAndScreen()
-        Dim login = StartAgain()
+        Dim login = StartLauncher()
         Assert.Null(OpenForm(Of formAgreement)())
         Assert.True(login.Visible)
         Assert.Equal("S/N: " & Line1("accounts\SERIAL.txt") & " (NORMAL_REGISTRATION)", login.lblLicense.Text)
@@ -68,7 +59,7 @@ Public Class LoginTests
                 w.WriteLine("Spielen")
             End Using
         End Using
-        Dim login = StartAgain()
+        Dim login = StartLauncher()
         login.btnGerman.PerformClick()
         Pump(300)
         Assert.Equal("German", Line1("settings\OptionsLanguage.txt"))
@@ -81,7 +72,7 @@ Public Class LoginTests
     <Fact>
     Public Sub WrongCDKeyIsResetByTheCheckOnTheNextStart()
         WriteLine1("accounts\SERIAL.txt", "12345678901234")
-        Dim login = StartAgain()
+        Dim login = StartLauncher()
         login.Button3.PerformClick()
         Dim keyForm = OpenForm(Of formCDKeyEnter)()
         keyForm.txtCDKey.Text = "1111-2222-3333-4444"
@@ -90,7 +81,7 @@ Public Class LoginTests
         Assert.Equal("1111-2222-3333-4444", Line1("accounts\CD-KEY.txt"))
 
         CloseAll()
-        login = StartAgain()
+        login = StartLauncher()
         Assert.Equal("UNLICENSED SOFTWARE", Line1("accounts\CD-KEY.txt"))
         Assert.True(login.picDemo.Visible)
         Assert.False(login.btnMods.Visible And login.picPro.Visible)
@@ -104,7 +95,7 @@ Public Class LoginTests
                 w.WriteLine("imported")
             End Using
         End Using
-        Dim login = StartAgain()
+        Dim login = StartLauncher()
         WithDialogs(Sub() login.Button2.PerformClick(), Sub(text, dialog) ChooseFile(dialog, crsl))
         Assert.Equal("imported", Line1("imported\readme.txt"))
         Assert.False(File.Exists(GamePath("my.zip")))
@@ -113,7 +104,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub MoreHelpFixesResolutionAndSpeedsUp()
-        Dim login = StartAgain()
+        Dim login = StartLauncher()
         login.chkHelp.Checked = True
         Assert.True(login.btnFixResolution.Visible And login.btnFixSlow.Visible And login.btnSoftwareFolder.Visible And login.cmdFactoryReset.Visible)
         Dim screenSize = Screen.PrimaryScreen.Bounds
@@ -138,7 +129,7 @@ Public Class LoginTests
 
     <Fact>
     Public Sub DocumentsAndLinksLeaveTheMainWindowOpen()
-        Dim login = StartAgain()
+        Dim login = StartLauncher()
         For Each c As Control In {login.btnUserManual, login.Button5, login.Button7, login.Button8, login.butTutorial, login.btnForum}
             CType(c, Button).PerformClick()
         Next

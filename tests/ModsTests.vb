@@ -52,7 +52,6 @@ Public Class ModsTests
     Private ReadOnly iconFile As String
 
     Public Sub New()
-        WriteLine1("init.chs", "launcher initialized")
         Directory.CreateDirectory(GamePath("in"))
         modelFile = GamePath("in\model.mdl")
         File.WriteAllText(modelFile, "test model")
@@ -64,23 +63,6 @@ Public Class ModsTests
         File.WriteAllText(GamePath("sub\add_hardware\acknex.dll"), "add_hardware")
         File.WriteAllText(GamePath("acknex.dll"), "game")
     End Sub
-
-    ''' <summary>formLogin → Mods → I accept, as the user gets there.</summary>
-    Private Function OpenHub() As formModsAHW
-        Dim login As formLogin = Forms.formLogin
-        login.Show()
-        Pump(300)
-        login.btnMods.PerformClick()
-        Pump(100)
-        Dim warning = OpenForm(Of formModWarning)()
-        warning.btnAccept.PerformClick()
-        Pump(100)
-        Return OpenForm(Of formModsAHW)()
-    End Function
-
-    Private Shared Function Ctl(Of T As Control)(f As Control, name As String) As T
-        Return DirectCast(f.Controls.Find(name, True)(0), T)
-    End Function
 
     Private Function OpenEditor(hub As formModsAHW, button As String, form As String) As Form
         Ctl(Of Button)(hub, button).PerformClick()
@@ -119,7 +101,7 @@ Public Class ModsTests
 
     <Fact>
     Public Sub EachHubButtonOpensItsEditorAtIdOne()
-        Dim hub = OpenHub()
+        Dim hub = OpenModsHub()
         For Each row In Editors
             Dim editor = OpenEditor(hub, row(0), row(1))
             Assert.Equal("ID = 1", Ctl(Of Label)(editor, "lblID").Text)
@@ -135,7 +117,7 @@ Public Class ModsTests
 
     <Theory, MemberData(NameOf(EditorRows))>
     Public Sub SaveWritesTheItemAndStartsTheImportTool(button As String, form As String, index As String, prefix As String, part As String, group As String)
-        Dim editor = OpenEditor(OpenHub(), button, form)
+        Dim editor = OpenEditor(OpenModsHub(), button, form)
         Ctl(Of TextBox)(editor, "txtManufacturer").Text = "Maker"
         Choose(editor, "btnLoadMDL", modelFile)
         Choose(editor, "btnOpenIcon", iconFile)
@@ -157,7 +139,7 @@ Public Class ModsTests
     <InlineData("Button5", "formModAccessory", "German")>
     Public Sub SaveWithoutModelIsRefused(button As String, form As String, language As String)
         WriteLine1("settings\OptionsLanguage.txt", language)
-        Dim editor = OpenEditor(OpenHub(), button, form)
+        Dim editor = OpenEditor(OpenModsHub(), button, form)
         Choose(editor, "btnOpenIcon", iconFile)
         Assert.Equal({"Must load a model file (.mdl)"}, Save(editor))
         Assert.Equal("0", Line1("meshes\interactive\index_" & Editors.First(Function(r) r(1) = form)(2) & ".txt"))
@@ -167,7 +149,7 @@ Public Class ModsTests
 
     <Fact>
     Public Sub BackReturnsToMainWindow()
-        Dim hub = OpenHub()
+        Dim hub = OpenModsHub()
         Assert.False(Forms.formLogin.Visible)
         hub.btnBack.PerformClick()
         Pump(100)
@@ -178,7 +160,7 @@ Public Class ModsTests
     <Fact>
     Public Sub IdFollowsTheIndexFileAndEachSaveTakesTheNext()
         WriteLine1("meshes\interactive\index_kvm.txt", "41")
-        Dim editor = OpenEditor(OpenHub(), "btnKVM", "formModKVM")
+        Dim editor = OpenEditor(OpenModsHub(), "btnKVM", "formModKVM")
         Assert.Equal("ID = 42", Ctl(Of Label)(editor, "lblID").Text)
         Choose(editor, "btnLoadMDL", modelFile)
         Choose(editor, "btnOpenIcon", iconFile)
@@ -198,7 +180,7 @@ Public Class ModsTests
     <InlineData("btnCellPhone", "formModChassis", 10)>
     <InlineData("Button11", "formModComponents", 3)>
     Public Sub FieldsAreSavedInOrder(button As String, form As String, fields As Integer)
-        Dim editor = OpenEditor(OpenHub(), button, form)
+        Dim editor = OpenEditor(OpenModsHub(), button, form)
         Ctl(Of TextBox)(editor, "txtData12").Text = "https://example.test"
         Ctl(Of TrackBar)(editor, "txtPrice").Value = 7
         Ctl(Of TrackBar)(editor, "txtLevel").Value = 3

@@ -19,11 +19,7 @@ Public Class OptionsTests
 
     ''' <summary>A second start of the launcher (no first-run agreement), then its Options button.</summary>
     Private Function OpenGeneral() As formOptions
-        WriteLine1("init.chs", "launcher initialized")
-        Dim login As formLogin = Forms.formLogin
-        login.Show()
-        Pump(300)
-        Return Go(Of formOptions)(login.btnOptions)
+        Return Go(Of formOptions)(StartLauncher().btnOptions)
     End Function
 
     Private Function OpenControls() As formOptionsControls

@@ -7,10 +7,9 @@ Public Class PlayTests
 
     ''' <summary>Starts the launcher past its first run, clicks Play, then the slot's button; returns the message boxes seen.</summary>
     Private Function OpenSlot(slot As Integer) As List(Of String)
-        WriteLine1("init.chs", "launcher initialized")
-        Forms.formLogin.Show()
+        Dim login = StartLauncher()
         Return WithDialogs(Sub()
-                               DirectCast(Forms.formLogin, formLogin).btnSingePlayer.PerformClick()
+                               login.btnSingePlayer.PerformClick()
                                Dim play As formPlayS = OpenForm(Of formPlayS)()
                                DirectCast(play.Controls.Find("btnSlot" & slot, True)(0), Button).PerformClick()
                                Pump(400)
@@ -21,10 +20,6 @@ Public Class PlayTests
         Return CallByName(Forms, "formSProfile" & n, CallType.Get)
     End Function
 
-    Private Shared Function Ctl(f As Form, name As String) As Control
-        Return f.Controls.Find(name, True)(0)
-    End Function
-
     Private Sub Named(n As Integer, name As String)
         WriteLine1("accounts\profile" & n & "\profile_" & n & ".txt", name)
     End Sub
@@ -32,9 +27,7 @@ Public Class PlayTests
     <Fact>
     Public Sub PlayShowsThreeSlotsAndBackReturnsToMainWindow()
         Named(2, "Ann")
-        WriteLine1("init.chs", "launcher initialized")
-        Dim login As formLogin = Forms.formLogin
-        login.Show()
+        Dim login = StartLauncher()
         login.btnSingePlayer.PerformClick()
         Dim play As formPlayS = OpenForm(Of formPlayS)()
         Assert.Equal({"Slot 1: New Profile", "Slot 2: Ann", "Slot 3: New Profile"}, {play.btnSlot1.Text, play.btnSlot2.Text, play.btnSlot3.Text})
@@ -80,9 +73,9 @@ Public Class PlayTests
         WriteLine1("accounts\profile" & n & "\profile_robotc.txt", "42")
         WriteLine1("settings\OptionsLanguage.txt", language)
         OpenSlot(n)
-        Assert.True(Ctl(Slot(n), "Label7").Visible AndAlso Ctl(Slot(n), "Label6").Visible)
-        Assert.Equal("42", Ctl(Slot(n), "Label6").Text)
-        Assert.Equal(caption, Ctl(Slot(n), "Label11").Text)
+        Assert.True(Ctl(Of Control)(Slot(n), "Label7").Visible AndAlso Ctl(Of Control)(Slot(n), "Label6").Visible)
+        Assert.Equal("42", Ctl(Of Control)(Slot(n), "Label6").Text)
+        Assert.Equal(caption, Ctl(Of Control)(Slot(n), "Label11").Text)
     End Sub
 
     <Fact>
@@ -161,7 +154,7 @@ Public Class PlayTests
         OpenSlot(1)
         Dim p As formSProfile1 = Forms.formSProfile1
         p.comboLevel.SelectedIndex = index
-        Dim messages = WithDialogs(Sub() DirectCast(Ctl(p, button), Button).PerformClick())
+        Dim messages = WithDialogs(Sub() Ctl(Of Button)(p, button).PerformClick())
 
         Dim log As String = GamePath("engine_standin.log")
         Dim until As Date = Date.Now.AddSeconds(10)

@@ -12,15 +12,6 @@ Public Class SupportTests
     Private Const SupportUrl As String = "log/update_official/SpecialCodes/Support_Stuff/"
     Private ReadOnly served As String = GameDir & "-served"
 
-    ''' <summary>A second start: the first-run agreement is done.</summary>
-    Private Function StartLauncher() As formLogin
-        WriteLine1("init.chs", "launcher initialized")
-        Dim login As formLogin = Forms.formLogin
-        login.Show()
-        Pump(300)
-        Return login
-    End Function
-
     Private Sub ServeFile(urlPath As String, content As Byte())
         Dim target As String = Path.Combine(served, urlPath)
         Directory.CreateDirectory(Path.GetDirectoryName(target))

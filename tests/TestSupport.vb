@@ -47,6 +47,24 @@ Public MustInherit Class GameFolderTest
         File.WriteAllText(GamePath(relative), value & Environment.NewLine)
     End Sub
 
+    ''' <summary>A start after the first one (init.chs exists, so the main window shows at once).</summary>
+    Protected Function StartLauncher() As Start_Computer_Repair_Simulator.formLogin
+        WriteLine1("init.chs", "launcher initialized")
+        Dim login As Start_Computer_Repair_Simulator.formLogin = Forms.formLogin
+        login.Show()
+        Pump(500)
+        Return login
+    End Function
+
+    ''' <summary>formLogin → Mods → I accept: the Add Hardware hub, as the user gets there.</summary>
+    Protected Function OpenModsHub() As Start_Computer_Repair_Simulator.formModsAHW
+        StartLauncher().btnMods.PerformClick()
+        Pump(100)
+        OpenForm(Of Start_Computer_Repair_Simulator.formModWarning)().btnAccept.PerformClick()
+        Pump(100)
+        Return OpenForm(Of Start_Computer_Repair_Simulator.formModsAHW)()
+    End Function
+
     Public Overridable Sub Dispose() Implements IDisposable.Dispose
         Ui.CloseAll()
         Environment.CurrentDirectory = oldDir
@@ -108,6 +126,11 @@ Public Module Ui
             Threading.Thread.Sleep(10)
         Loop While Date.Now < until
     End Sub
+
+    ''' <summary>A control of a form (or of a container) by its name, at any depth.</summary>
+    Public Function Ctl(Of T As Control)(parent As Control, name As String) As T
+        Return DirectCast(parent.Controls.Find(name, True)(0), T)
+    End Function
 
     ''' <summary>An open (shown, not disposed) form of the given type, or Nothing.</summary>
     Public Function OpenForm(Of T As Form)() As T

@@ -10,18 +10,8 @@ Public Class WorldEditorTests
 
     Private Shared ReadOnly Kinds As String() = {"Data", "Intro", "Light", "Music", "Name", "PlayerStart", "Terrain", "Water", "Weather", "Door", "Outlet", "RainBorder", "ScenarioLink"}
 
-    Private Shared Function Ctl(Of T As Control)(f As Form, name As String) As T
-        Return DirectCast(f.Controls.Find(name, True)(0), T)
-    End Function
-
     Private Function OpenFromHub(Of T As Form)(button As String) As T
-        WriteLine1("init.chs", "launcher initialized")
-        Dim login As formLogin = Forms.formLogin
-        login.Show()
-        Pump(300)
-        login.btnMods.PerformClick()
-        OpenForm(Of formModWarning)().btnAccept.PerformClick()
-        Dim hub = OpenForm(Of formModsAHW)()
+        Dim hub = OpenModsHub()
         Ctl(Of Button)(hub, button).PerformClick()
         Pump(300)
         Return OpenForm(Of T)()
