@@ -1,8 +1,9 @@
 #!/usr/bin/env bash
 # STAND-IN for the vendor's download servers (downloads.example, www.launcher-vendor.example,
-# launcher-vendor.example), which can't be had. Debian's `openssl s_server -WWW` serves a folder over
-# HTTPS on port 443 (the URLs in the launcher name no port) with a fresh self-signed certificate for the
-# three names that Mono is told to trust (cert-sync --user), and /etc/hosts points the names at 127.0.0.1.
+# launcher-vendor.example), which can't be had. Python's http.server, wrapped in an ssl context, serves
+# a folder over HTTPS on port 443 (the URLs in the launcher name no port) with a fresh self-signed
+# certificate for the three names that Mono is told to trust (cert-sync --user), and /etc/hosts points
+# the names at 127.0.0.1.
 # Run as root (port 443, /etc/hosts): as the user who runs the launcher, or through sudo by that user
 # (the certificate goes into that user's Mono trust store).
 #
@@ -11,8 +12,8 @@
 #       <folder>/releases/update/updGameVersion.txt   <folder>/releases/update/update.zip
 #   vendor-server.sh stop             stop the server, take the hosts entries and the certificate out again
 #
-# Nothing is served but what is in <folder>; its content is made by the caller. Note: s_server answers a
-# file it does not have with "200 ok" and an error text, not with 404.
+# Nothing is served but what is in <folder>; its content is made by the caller. A file that is not there
+# is answered with 404, as a real server does.
 set -eu
 [ "$(id -u)" = 0 ] || { echo "$0: run as root (port 443, /etc/hosts)" >&2; exit 1; }
 state=/tmp/vendor-server-standin
@@ -47,8 +48,13 @@ start)
     "${sync[@]}" --quiet --user "$state/cert.pem" >/dev/null
     find "$store" -type f | sort | comm -13 "$state/before" - > "$state/trusted"
     echo "127.0.0.1 $names $mark" >> /etc/hosts
-    (cd "$folder" && exec openssl s_server -quiet -WWW -accept 443 \
-        -cert "$state/cert.pem" -key "$state/key.pem" < /dev/null > "$state/log" 2>&1) &
+    python3 -c 'import functools, http.server, ssl, sys
+ctx = ssl.SSLContext(ssl.PROTOCOL_TLS_SERVER)
+ctx.load_cert_chain(sys.argv[1], sys.argv[2])
+handler = functools.partial(http.server.SimpleHTTPRequestHandler, directory=sys.argv[3])
+server = http.server.ThreadingHTTPServer(("127.0.0.1", 443), handler)
+server.socket = ctx.wrap_socket(server.socket, server_side=True, do_handshake_on_connect=False)
+server.serve_forever()' "$state/cert.pem" "$state/key.pem" "$folder" < /dev/null > "$state/log" 2>&1 &
     echo $! > "$state/pid"
     for _ in $(seq 50); do
         if (exec 3<>/dev/tcp/127.0.0.1/443) 2>/dev/null; then exit 0; fi

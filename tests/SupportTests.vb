@@ -49,20 +49,8 @@ Public Class SupportTests
     End Sub
 
     <Fact>
-    Public Sub SupportCodeInstallsServedFiles()
-        ServeFile(SupportUrl & "patch/support.zip", ZipOf("patched.txt", "from support"))
-        Server("start")
-        StartLauncher().btnSupport.PerformClick()
-        Dim codes = OpenForm(Of formSpecialCodes)()
-        codes.txtCode.Text = "patch"
-        Assert.Empty(WithDialogs(Sub() codes.btnSubmit.PerformClick()))
-        Assert.Equal("from support", Line1("patched.txt"))
-        Assert.False(File.Exists(GamePath("support.zip")))
-        Assert.True(codes.IsDisposed)
-    End Sub
-
-    <Fact>
     Public Sub SupportCodeWithNothingServedSaysSo()
+        Server("start")
         StartLauncher().btnSupport.PerformClick()
         Dim codes = OpenForm(Of formSpecialCodes)()
         codes.txtCode.Text = "101"
@@ -99,11 +87,14 @@ Public Class SupportTests
             ServeFile(SupportUrl & f & "/support.zip", ZipOf("folder.txt", f))
         Next
         Server("start")
+        WriteLine1("init.chs", "launcher initialized")
         Dim codes As formSpecialCodes = Forms.formSpecialCodes
         codes.Show()
         codes.txtCode.Text = code
-        codes.btnSubmit.PerformClick()
+        Assert.Empty(WithDialogs(Sub() codes.btnSubmit.PerformClick()))
         Assert.Equal(folder, Line1("folder.txt"))
+        Assert.False(File.Exists(GamePath("support.zip")))
+        Assert.True(codes.IsDisposed)
         Assert.Equal(code = "9005", OpenForm(Of formLogin)() IsNot Nothing)
     End Sub
 
