@@ -2,9 +2,10 @@ Partial Public Class formOptionsControls
     Inherits Form
 
     ''' <summary>
-    ''' Runs each time the Diagnostics key selection changes. It first refuses to go on while any
-    ''' field is marked red. It then compares the new Diagnostics text with every other action's key
-    ''' and marks at most one clash. If no clash is found, it shows the save button.
+    ''' Runs each time the Diagnostics key selection changes. It first clears its own red mark, then
+    ''' refuses to go on while any other field is marked red. It then compares the new Diagnostics
+    ''' text with every other action's key and marks at most one clash. If no clash is found, it shows
+    ''' the save button.
     ''' </summary>
     Private Sub txtControlsDiagnostics_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtControlsDiagnostics.SelectedIndexChanged
         ' Diagnostics' own red mark is reset first, as every other handler resets its own;

@@ -130,7 +130,7 @@ Public Class formSProfile2
             btnBack.Text = "Espalda"
             btnOptionsRestoreDefaults.Text = "Restablecer perfil"
             Label5.Text = "Progreso"
-            Label7.Text = "Pièces de robot"
+            Label7.Text = "Monedas de robot"
             Label9.Text = "Puntos de nivel"
             Label11.Text = "Bono de dinero"
             Label13.Text = "XP Prima"

@@ -163,7 +163,7 @@ Public Class formSProfile3
             btnOptionsRestoreDefaults.Text = "Restablecer perfil"
 
             Label5.Text = "Progreso" 'Progress to next level"
-            Label7.Text = "Pièces de robot" 'Robot Coins"
+            Label7.Text = "Monedas de robot" 'Robot Coins"
             Label9.Text = "Puntos de nivel" 'Points"
             Label11.Text = "Bono de dinero" ' Money Bonus
             Label13.Text = "XP Prima"

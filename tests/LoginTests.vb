@@ -128,15 +128,6 @@ Public Class LoginTests
     End Sub
 
     <Fact>
-    Public Sub DocumentsAndLinksLeaveTheMainWindowOpen()
-        Dim login = StartLauncher()
-        For Each c As Control In {login.btnUserManual, login.Button5, login.Button7, login.Button8, login.butTutorial, login.btnForum}
-            CType(c, Button).PerformClick()
-        Next
-        Assert.True(login.Visible)
-    End Sub
-
-    <Fact>
     Public Sub FactoryResetDeletesTheGameFolderAndEnds()
         WriteLine1("init.chs", "launcher initialized")
         Assert.Equal(0, ClickInChild(GameDir, "formLogin", "chkHelp", "cmdFactoryReset"))

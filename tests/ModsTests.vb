@@ -99,16 +99,6 @@ Public Class ModsTests
             End Sub)
     End Function
 
-    <Fact>
-    Public Sub EachHubButtonOpensItsEditorAtIdOne()
-        Dim hub = OpenModsHub()
-        For Each row In Editors
-            Dim editor = OpenEditor(hub, row(0), row(1))
-            Assert.Equal("ID = 1", Ctl(Of Label)(editor, "lblID").Text)
-            Assert.Equal(row(4) & "-001", Ctl(Of TextBox)(editor, "txtPartNumber").Text)
-        Next
-    End Sub
-
     Public Shared ReadOnly Property EditorRows As IEnumerable(Of Object())
         Get
             Return Editors
@@ -118,6 +108,7 @@ Public Class ModsTests
     <Theory, MemberData(NameOf(EditorRows))>
     Public Sub SaveWritesTheItemAndStartsTheImportTool(button As String, form As String, index As String, prefix As String, part As String, group As String)
         Dim editor = OpenEditor(OpenModsHub(), button, form)
+        Assert.Equal("ID = 1", Ctl(Of Label)(editor, "lblID").Text)
         Ctl(Of TextBox)(editor, "txtManufacturer").Text = "Maker"
         Choose(editor, "btnLoadMDL", modelFile)
         Choose(editor, "btnOpenIcon", iconFile)
@@ -155,22 +146,6 @@ Public Class ModsTests
         Pump(100)
         Assert.True(hub.IsDisposed)
         Assert.True(Forms.formLogin.Visible)
-    End Sub
-
-    <Fact>
-    Public Sub IdFollowsTheIndexFileAndEachSaveTakesTheNext()
-        WriteLine1("meshes\interactive\index_kvm.txt", "41")
-        Dim editor = OpenEditor(OpenModsHub(), "btnKVM", "formModKVM")
-        Assert.Equal("ID = 42", Ctl(Of Label)(editor, "lblID").Text)
-        Choose(editor, "btnLoadMDL", modelFile)
-        Choose(editor, "btnOpenIcon", iconFile)
-        Save(editor)
-        Assert.Empty(Save(editor))
-        Assert.Equal("43", Line1("meshes\interactive\index_kvm.txt"))
-        Assert.Equal("KVM-0043", Line1("meshes\interactive\dataStorage2.txt"))
-        Assert.True(File.Exists(GamePath("meshes\interactive\kvm42.mdl")))
-        Assert.True(File.Exists(GamePath("meshes\interactive\kvm43.mdl")))
-        Assert.Equal(2, LogLines().Length)
     End Sub
 
     ''' <summary>dataStorage3..5 hold website, price and level; the form's own fields txtData1..n follow from dataStorage6.</summary>

@@ -37,6 +37,16 @@ Public Class PlayTests
     End Sub
 
     <Fact>
+    Public Sub SlotListInGermanShowsItsGermanTexts()
+        Named(2, "Ann")
+        WriteLine1("settings\OptionsLanguage.txt", "German")
+        StartLauncher().btnSingePlayer.PerformClick()
+        Dim play As formPlayS = OpenForm(Of formPlayS)()
+        Assert.Equal({"Speicherplatz 1: Neues Profil", "Speicherplatz 2: Ann", "Zurück"}, {play.btnSlot1.Text, play.btnSlot2.Text, play.btnBack.Text})
+        Assert.Equal("Wählen Sie einen Speicherplatz, um fortzufahren oder ein neues Profil zu beginnen.", play.Label1.Text)
+    End Sub
+
+    <Fact>
     Public Sub NamingAnEmptySlotThenReopeningShowsStatsLevelsAndLaunchButtons()
         OpenSlot(1)
         Dim p As formSProfile1 = Forms.formSProfile1
@@ -62,13 +72,13 @@ Public Class PlayTests
     End Sub
 
     <Theory>
-    <InlineData(1, "French", "Bonus d'argent")>
-    <InlineData(1, "Spanish", "Bono de dinero")>
-    <InlineData(2, "French", "Bonus d'argent")>
-    <InlineData(2, "Spanish", "Bono de dinero")>
-    <InlineData(3, "French", "Bonus d'argent")>
-    <InlineData(3, "Spanish", "Bono de dinero")>
-    Public Sub NamedSlotShowsRobotCoinsAndTheMoneyBonusCaptionOfItsLanguage(n As Integer, language As String, caption As String)
+    <InlineData(1, "French", "Bonus d'argent", "Pièces de robot")>
+    <InlineData(1, "Spanish", "Bono de dinero", "Monedas de robot")>
+    <InlineData(2, "French", "Bonus d'argent", "Pièces de robot")>
+    <InlineData(2, "Spanish", "Bono de dinero", "Monedas de robot")>
+    <InlineData(3, "French", "Bonus d'argent", "Pièces de robot")>
+    <InlineData(3, "Spanish", "Bono de dinero", "Monedas de robot")>
+    Public Sub NamedSlotShowsRobotCoinsAndTheMoneyBonusCaptionOfItsLanguage(n As Integer, language As String, caption As String, coinsCaption As String)
         Named(n, "Bo")
         WriteLine1("accounts\profile" & n & "\profile_robotc.txt", "42")
         WriteLine1("settings\OptionsLanguage.txt", language)
@@ -76,6 +86,7 @@ Public Class PlayTests
         Assert.True(Ctl(Of Control)(Slot(n), "Label7").Visible AndAlso Ctl(Of Control)(Slot(n), "Label6").Visible)
         Assert.Equal("42", Ctl(Of Control)(Slot(n), "Label6").Text)
         Assert.Equal(caption, Ctl(Of Control)(Slot(n), "Label11").Text)
+        Assert.Equal(coinsCaption, Ctl(Of Control)(Slot(n), "Label7").Text)
     End Sub
 
     <Fact>

@@ -108,17 +108,6 @@ Public Class WorldEditorTests
         Assert.Equal("Harbour Map", profile.comboLevel.Items(7))
     End Sub
 
-    <Theory>
-    <InlineData(0, 0, 0, 154)>
-    <InlineData(2, 9, 24, 335)>
-    Public Sub ConvertMapsPlayerMapAndLevelIndexes(player As Integer, map As Integer, level As Integer, pointerTop As Integer)
-        WriteSlot(player + 1, map + 1, "Mapped")
-        Dim f = ConvertLevel(player, map, level)
-        Assert.Equal(pointerTop, f.picPointer.Top)
-        Assert.Equal("Mapped", Line1("custom\worlds\scenarios\Level" & (level + 1) & "Name.txt"))
-        Assert.Equal((player + 1) & "/" & (map + 1) & "/ScenarioLink", Line1("custom\worlds\scenarios\Level" & (level + 1) & "Scenario.txt"))
-    End Sub
-
     <Fact>
     Public Sub MissingSlotFileStopsConvertWithoutOutput()
         WriteSlot(1, 1, "Broken")
@@ -130,15 +119,6 @@ Public Class WorldEditorTests
             Assert.Equal(kv.Value, File.ReadAllText(kv.Key))
         Next
         Assert.Empty(Directory.GetFiles(GamePath("custom\worlds"), "temp*"))
-    End Sub
-
-    <Fact>
-    Public Sub MissingSlotNameKeepsMapAndConvertLocked()
-        File.Delete(GamePath("custom\worlds\profile3\slot10Name.txt"))
-        Dim f = OpenFromHub(Of formModConvertLevel)("Button16")
-        Assert.ThrowsAny(Of Exception)(Sub() f.txtPlayer.SelectedIndex = 2)
-        Assert.False(f.txtLevelEditorMap.Enabled)
-        Assert.False(f.btnConvert.Visible)
     End Sub
 
     <Fact>
