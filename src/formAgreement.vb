@@ -111,6 +111,17 @@ Public Class formAgreement
 
     End Sub
 
+    Private Sub DisposeOldControls()
+        Dim oldControls(Me.Controls.Count - 1) As Control
+        Me.Controls.CopyTo(oldControls, 0)
+        Timer1.Dispose()
+        Me.BeginInvoke(New Action(Sub()
+                                      For Each oldControl As Control In oldControls
+                                          oldControl.Dispose()
+                                      Next
+                                  End Sub))
+    End Sub
+
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnEnglish.Click
         strSetLanguage = "English"
         ' The settings folder must already exist.
@@ -120,6 +131,7 @@ Public Class formAgreement
 
         ' Rebuilding the controls resets them to English and unticks every box. Load then reads
         ' the file just written, because it never reads strSetLanguage.
+        DisposeOldControls()
         Me.Controls.Clear()
         Call InitializeComponent()
         formAgreement_Load(e, e)
@@ -133,6 +145,7 @@ Public Class formAgreement
             writer.WriteLine(strSetLanguage)
         End Using
 
+        DisposeOldControls()
         Me.Controls.Clear()
         Call InitializeComponent()
         formAgreement_Load(e, e)
@@ -145,6 +158,7 @@ Public Class formAgreement
             writer.WriteLine(strSetLanguage)
         End Using
 
+        DisposeOldControls()
         Me.Controls.Clear()
         Call InitializeComponent()
         formAgreement_Load(e, e)
@@ -157,6 +171,7 @@ Public Class formAgreement
             writer.WriteLine(strSetLanguage)
         End Using
 
+        DisposeOldControls()
         Me.Controls.Clear()
         Call InitializeComponent()
         formAgreement_Load(e, e)
@@ -169,6 +184,7 @@ Public Class formAgreement
             writer.WriteLine(strSetLanguage)
         End Using
 
+        DisposeOldControls()
         Me.Controls.Clear()
         Call InitializeComponent()
         formAgreement_Load(e, e)
