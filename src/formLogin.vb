@@ -295,7 +295,7 @@ Public Class formLogin
     Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles btnSingePlayer.Click
         formPlayS.Show()
     End Sub
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub btnRefresh_Click(sender As Object, e As EventArgs)
         Dim strAddress() As String = IO.File.ReadAllLines(".\settings\NetworkIPAddress.txt")
