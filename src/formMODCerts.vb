@@ -6,7 +6,7 @@ Public Class formMODCerts
     Private strSelectedCurrency As String
 
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
 
     Private Sub formMODCerts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -140,19 +140,24 @@ Public Class formMODCerts
         Dim dialog_result As DialogResult = OpenFileDialog1.ShowDialog()
 
         If dialog_result = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' Files over 800,000 bytes leave the icon and the Save button unchanged.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
+                picProfileFile.Dispose()
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Return
             End If
+            Dim oldIcon As Image = picIcon.Image
             'This next little piece of code is a workaround to the file-lock issue.
             Dim fs As System.IO.FileStream
             fs = New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             picIcon.Image = Image.FromStream(fs)
             fs.Close()
             'Until here.
+            Dim streamIcon As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save only appears once an icon has been picked.
             btnSaveMDL.Visible = True
         End If
@@ -170,8 +175,15 @@ Public Class formMODCerts
         Catch ex As Exception
         End Try
         Sleep(500)
-        ' CopyFile does not overwrite. If the delete above failed silently, this line throws.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        ' CopyFile does not overwrite. If the delete above failed silently, the copy throws and the
+        ' previewer is not started.
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Return
+        End Try
         Sleep(500)
         Try
             Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
