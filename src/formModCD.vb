@@ -10,7 +10,7 @@ Public Class formModCD
     'declarations 
     Dim strSelectedCurrency As String
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModCD_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -118,6 +118,7 @@ Public Class formModCD
         ' This check depends on the label still showing the exact text set in the designer.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Return
         End If
 
@@ -130,9 +131,12 @@ Public Class formModCD
 
         'copy mdl and icon image
         Try
-            ' A failed copy is caught here and the save carries on.
+            ' A failed copy is caught here and the save stops.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strNewModelName)
         Catch exception1 As Exception
+            MsgBox("Can't copy model file: " & exception1.Message)
+            btnSaveMDL.Visible = True
+            Return
         End Try
 
         Try
@@ -211,8 +215,8 @@ Public Class formModCD
         Dim result As DialogResult = OpenFileDialog2.ShowDialog()
         If result = System.Windows.Forms.DialogResult.OK Then
             sourcePath = GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
@@ -221,20 +225,24 @@ Public Class formModCD
 
         If result = System.Windows.Forms.DialogResult.OK Then
 
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
-
             ' The 800,000-byte limit is checked against the file size on disk.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
 
+            Dim oldProfileFile As System.Drawing.Image = picProfileFile
+            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+
             Dim fs As System.IO.FileStream
             fs = New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             picIcon.Image = System.Drawing.Image.FromStream(fs)
             fs.Close()
+            Dim streamImage As System.Drawing.Image = picIcon.Image
 
             picIcon.Image = picProfileFile
+            streamImage.Dispose()
+            If oldProfileFile IsNot Nothing Then oldProfileFile.Dispose()
             btnSaveMDL.Visible = True
 
         End If
@@ -268,7 +276,11 @@ Public Class formModCD
         ' Sleep blocks the UI thread, so the form does not respond during each 500 ms pause.
         Call Sleep(500)
 
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll", True)
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+        End Try
 
         Call Sleep(500)
 
