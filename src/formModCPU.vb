@@ -2,7 +2,7 @@ Imports System.IO ' for file reading/writing
 
 Public Class formModCPU
     Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" _
-       (ByVal dwMilliseconds As Long)
+       (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Private picProfileFile As Image
     Dim strSelectedCurrency As String
@@ -72,8 +72,8 @@ Public Class formModCPU
         End If
     End Sub
     Private Sub btnSaveMDL_Click_1(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
-        ' The button shows again only when Timer2_Tick finishes or a new icon is opened, including
-        ' after the early exit below.
+        ' The button shows again when Timer2_Tick finishes, when a new icon is opened, or on the
+        ' early exits below.
         btnSaveMDL.Visible = False
 
         Dim strNewMDLFileName As String = "error.mdl"
@@ -83,6 +83,7 @@ Public Class formModCPU
         ' The model check depends on lblFileName still holding its designer text.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
         ' index_cpu.txt holds the last ID used, and the new part takes the next one. If the file
@@ -93,11 +94,13 @@ Public Class formModCPU
         strNewPNGFileName = "cpu" & MYindexNumber.ToString & ".png"
 
         Try
-            ' File.Copy does not overwrite, so an existing target throws, the error is ignored and
-            ' the old file stays.
+            ' File.Copy does not overwrite, so an existing target throws and the save stops.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strNewMDLFileName)
         Catch ex As Exception
             ' probably already exists
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
         Try
             picIcon.Image.Save(".\meshes\interactive\" & strNewPNGFileName, System.Drawing.Imaging.ImageFormat.Bmp)
@@ -176,22 +179,28 @@ Public Class formModCPU
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As Image = picProfileFile
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' Files over 800,000 bytes are rejected, and the save button stays as it was.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
+                picProfileFile = oldImage
             Else
                 Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                 picIcon.Image = Image.FromStream(fs)
                 fs.Close()
-                ' The image kept for display and saving is the one loaded by Image.FromFile.
+                Dim streamImage As Image = picIcon.Image
+                ' The image kept for display and saving is the one loaded from the file's bytes above.
                 picIcon.Image = picProfileFile
+                streamImage.Dispose()
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 btnSaveMDL.Visible = True
             End If
         End If
@@ -214,7 +223,13 @@ Public Class formModCPU
         End Try
         ' Each Sleep blocks the UI thread for 500 ms.
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
