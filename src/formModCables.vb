@@ -9,7 +9,7 @@ Public Class formModCables
 
     Public sourcePath As String = Nothing
 
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Private picProfileFile As Image
     Private strSelectedCurrency As String
 
@@ -88,6 +88,7 @@ Public Class formModCables
         Dim strType As String = "38"
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
         'Get an ID value and increment the value by 1.
@@ -99,10 +100,13 @@ Public Class formModCables
         strFileNamePNG = "cable" & strID & ".png"
         'Save .MDL file
         Try
-            ' File.Copy does not overwrite, so an existing target throws. Any error here is
-            ' ignored, and the remaining steps still run.
+            ' File.Copy does not overwrite, so an existing target throws. Any error here stops
+            ' the save before the remaining steps run.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strFileNameMDL) ' Try to copy.
         Catch ex As Exception
+            MsgBox("Can't copy the model file (.mdl)")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
         'Save .PNG icon file
         Try
@@ -157,22 +161,28 @@ Public Class formModCables
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            If picProfileFile IsNot Nothing AndAlso picProfileFile IsNot picIcon.Image Then picProfileFile.Dispose()
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Dim sizeBytes As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
             If sizeBytes > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
             Else
-                Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                picIcon.Image = System.Drawing.Image.FromStream(fs)
-                fs.Close()
+                Dim oldIcon As Image = picIcon.Image
+                Using fs As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+                    picIcon.Image = System.Drawing.Image.FromStream(fs)
+                    fs.Close()
+                End Using
+                Dim streamIcon As Image = picIcon.Image
                 picIcon.Image = picProfileFile
+                streamIcon.Dispose()
+                If oldIcon IsNot Nothing Then oldIcon.Dispose()
                 ' Save/Preview only becomes available once an icon within the size limit is
                 ' loaded.
                 btnSaveMDL.Visible = True
@@ -196,7 +206,13 @@ Public Class formModCables
         End Try
         ' Each Sleep blocks the UI thread for 500 ms.
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
