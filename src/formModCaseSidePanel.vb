@@ -6,7 +6,7 @@ Public Class formModCaseSidePanel
     Dim picProfileFile As System.Drawing.Image
     Dim strSelectedCurrency As String
 
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     ''' <summary>
     ''' This runs once after Load, because the timer turns itself off first.
@@ -122,10 +122,13 @@ Public Class formModCaseSidePanel
             Try
                 System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strModelFileName)
             Catch ex As Exception
+                MsgBox("Can't copy the model file: " & ex.Message)
+                btnSaveMDL.Visible = True
+                Exit Sub
             End Try
 
-            ' The counter is advanced even when the copy above failed. File.Copy does not
-            ' overwrite, so an existing sidepanelN.mdl makes it fail silently.
+            ' The counter is advanced only when the copy above succeeded. File.Copy does not
+            ' overwrite, so an existing sidepanelN.mdl makes it fail.
             Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_sidepanel.txt"))
                 writer.WriteLine(FileNumber)
             End Using
@@ -193,9 +196,9 @@ Public Class formModCaseSidePanel
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             ' sourcePath changes only when the dialog returns OK.
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
+            btnSaveMDL.Visible = True
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
-        btnSaveMDL.Visible = True
     End Sub
 
     Private Sub txtLevel_Scroll(sender As Object, e As EventArgs) Handles txtLevel.Scroll
@@ -219,7 +222,13 @@ Public Class formModCaseSidePanel
         Sleep(500)
         ' The old acknex.dll must be gone first, because CopyFile without overwrite throws if it
         ' is still there. The delete's failure is ignored, so a missing file is fine.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
