@@ -4,7 +4,7 @@ Public Class formModCatxcable
     Public sourcePath As String = Nothing
     Private picProfileFile As Image
     Private strSelectedCurrency As String
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModCatxcable_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Setup is deferred to the first timer tick so the form is already shown when the settings
@@ -100,6 +100,7 @@ Public Class formModCatxcable
         'Ensure that a model was loaded
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -115,10 +116,13 @@ Public Class formModCatxcable
 
         'Saving the model and the profile icon
         Try
-            ' File.Copy does not overwrite, so an existing target throws and the save goes on
-            ' without a new model file.
+            ' File.Copy does not overwrite, so an existing target throws and the save stops
+            ' without registering the item.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strMDL) 'Model
         Catch ex As Exception
+            MsgBox("Can't copy the model file: " + ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
         Try
             picIcon.Image.Save(".\meshes\interactive\" + strPNG, System.Drawing.Imaging.ImageFormat.Bmp) 'Profile icon
@@ -201,8 +205,8 @@ Public Class formModCatxcable
         If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             ' sourcePath only changes when the dialog returns OK.
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
 
     End Sub
     'Profile icon selection
@@ -211,20 +215,26 @@ Public Class formModCatxcable
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             'sets form's picture to selected file 
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            If picProfileFile IsNot Nothing AndAlso picProfileFile IsNot picIcon.Image Then picProfileFile.Dispose()
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             'if the selected file is larger that about 800kb, displays error message and exits sub
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
+            Dim oldIcon As Image = picIcon.Image
             'opens selected file
-            Dim stream As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-            'passes open file to picDisplay image control
-            picIcon.Image = Image.FromStream(stream)
-            'closes file
-            stream.Close()
+            Using stream As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
+                'passes open file to picDisplay image control
+                picIcon.Image = Image.FromStream(stream)
+                'closes file
+                stream.Close()
+            End Using
             'passes originally selected image back to form so orginal selection can be saved at user request
+            Dim streamIcon As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save appears only after an icon is chosen, so picIcon.Image is set when the save
             ' runs.
             btnSaveMDL.Visible = True
@@ -252,7 +262,13 @@ Public Class formModCatxcable
         End Try
         ' Sleep blocks the UI thread for 500 ms on each call.
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " + ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
