@@ -5,7 +5,7 @@ Public Class formModComputerFull
     Private picProfileFile As Image
     Private strSelectedCurrency As String
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModComputerFull_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -87,6 +87,7 @@ Public Class formModComputerFull
         ' This relies on the label still holding its exact designer text.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Return
         End If
         iP1 = Integer.Parse(IO.File.ReadAllLines(".\meshes\interactive\index_desktop.txt")(0))
@@ -96,17 +97,20 @@ Public Class formModComputerFull
         Dim strP1 As String
         Dim I1 As Integer
         Try
-            ' File.Copy without overwrite throws if the target exists, and the empty Catch hides
-            ' that.
+            ' File.Copy without overwrite throws if the target exists, and the Catch then stops
+            ' the save.
             IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strNewDisk)
         Catch ex As Exception
+            MsgBox("Can't copy model file: " + ex.Message)
+            btnSaveMDL.Visible = True
+            Return
         End Try
         Try
             picIcon.Image.Save(".\meshes\interactive\" + strFinName, System.Drawing.Imaging.ImageFormat.Bmp)
         Catch ex As Exception
         End Try
         ' The index is written only after the model and icon copies, so the next save gets new
-        ' file names. A failed copy is swallowed above and still uses up the number.
+        ' file names. A failed icon save is swallowed above and still uses up the number.
         Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\index_desktop.txt"))
             writer.WriteLine(iP1)
         End Using
@@ -180,24 +184,28 @@ Public Class formModComputerFull
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
-            ' The size is checked only after the file is loaded. Rejecting it leaves the save
+            ' The size is checked before the file is loaded. Rejecting it leaves the save
             ' button in its current state.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Return
             End If
+            Dim oldIcon As Image = picProfileFile
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
             picIcon.Image = Image.FromStream(fs)
             fs.Close()
+            Dim streamImage As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamImage.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Saving stays unavailable until an icon has been accepted.
             btnSaveMDL.Visible = True
         End If
@@ -221,7 +229,13 @@ Public Class formModComputerFull
         End Try
         ' Sleep blocks the UI thread for half a second.
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Return
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
