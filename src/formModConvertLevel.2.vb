@@ -14,8 +14,8 @@ Partial Public Class formModConvertLevel
             ' slot1 to slot10. Any other value stages nothing from this profile.
             If txtLevelEditorMap.SelectedIndex = 0 Then
                 ' An exception from any copy ends the whole block at that point. Files later in
-                ' the list are not staged, and the handler moves on to the output stage without a
-                ' message. If slot1Door.txt does not exist, Data through Weather are staged but
+                ' the list are not staged, and the handler reports the error and skips the output
+                ' stage. If slot1Door.txt does not exist, Data through Weather are staged but
                 ' Door, Outlet, RainBorder and Scenario are not. The file order here matches the
                 ' output list and the delete list below. Because of that, a stop at the same file
                 ' in all three lists touches the same set of temp files. Reordering one list but
@@ -43,6 +43,8 @@ Partial Public Class formModConvertLevel
                     ' and the delete list.
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot1ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -65,6 +67,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot2RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot2ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -87,6 +91,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot3RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot3ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -109,6 +115,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot4RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot4ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -131,6 +139,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot5RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot5ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -153,6 +163,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot6RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot6ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -175,6 +187,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot7RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot7ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -197,6 +211,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot8RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot8ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -219,6 +235,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot9RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot9ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -241,6 +259,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot10RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile1\slot10ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -267,6 +287,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot1RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot1ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -289,6 +311,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot2RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot2ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -310,6 +334,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot3RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot3ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -331,6 +357,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot4RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot4ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -352,6 +380,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot5RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot5ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -374,6 +404,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot6RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot6ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -396,6 +428,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot7RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot7ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -417,6 +451,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot8RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot8ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -439,6 +475,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot9RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot9ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -461,6 +499,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot10RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile2\slot10ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -487,6 +527,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot1RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot1ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -509,6 +551,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot2RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot2ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -530,6 +574,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot3RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot3ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -551,6 +597,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot4RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot4ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -572,6 +620,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot5RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot5ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -594,6 +644,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot6RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot6ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -616,6 +668,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot7RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot7ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -638,6 +692,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot8RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot8ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -659,6 +715,8 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot9RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot9ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
@@ -681,12 +739,14 @@ Partial Public Class formModConvertLevel
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot10RainBorder.txt", ".\custom\worlds\tempRainBorder.txt", True)
                     My.Computer.FileSystem.CopyFile(".\custom\worlds\profile3\slot10ScenarioLink.txt", ".\custom\worlds\tempScenario.txt", True)
                 Catch ex As Exception
+                    MsgBox("The selected world could not be read: " & ex.Message)
+                    GoTo CleanupTemp
 
                 End Try
             End If
         End If
 
-        ' The output stage runs whatever happened during staging. It copies whichever temp files
+        ' The output stage runs after staging unless a staging error was reported. It copies whichever temp files
         ' exist at this moment into the chosen level. Each txtGameLevelOutput index writes the
         ' Level number one higher, so index 0 writes the Level1 files and index 24 writes the
         ' Level25 files. With no selection, or an index above 24, nothing is written, but the temp
@@ -717,6 +777,7 @@ Partial Public Class formModConvertLevel
                 ' source name is not used on the output side.
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level1Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 1 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -739,6 +800,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level2RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level2Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 2 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -760,6 +822,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level3RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level3Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 3 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -781,6 +844,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level4RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level4Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 4 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -802,6 +866,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level5RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level5Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 5 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -823,6 +888,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level6RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level6Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 6 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -845,6 +911,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level7RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level7Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 7 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -866,6 +933,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level8RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level8Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 8 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -887,6 +955,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level9RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level9Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 9 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -909,6 +978,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level10RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level10Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 10 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -931,6 +1001,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level11RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level11Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 11 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -952,6 +1023,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level12RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level12Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 12 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -973,6 +1045,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level13RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level13Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 13 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -994,6 +1067,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level14RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level14Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 14 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1016,6 +1090,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level15RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level15Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 15 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1038,6 +1113,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level16RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level16Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 16 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1059,6 +1135,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level17RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level17Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 17 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1080,6 +1157,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level18RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level18Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 18 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1102,6 +1180,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level19RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level19Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 19 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1123,6 +1202,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level20RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level20Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 20 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1144,6 +1224,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level21RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level21Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 21 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1165,6 +1246,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level22RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level22Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 22 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1186,6 +1268,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level23RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level23Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 23 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1208,6 +1291,7 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level24RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level24Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 24 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
@@ -1230,13 +1314,16 @@ Partial Public Class formModConvertLevel
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempRainBorder.txt", ".\custom\worlds\scenarios\Level25RainBorder.txt", True)
                 My.Computer.FileSystem.CopyFile(".\custom\worlds\tempScenario.txt", ".\custom\worlds\scenarios\Level25Scenario.txt", True)
             Catch ex As Exception
+                MsgBox("Level 25 was not fully written and may hold a mix of old and new files: " & ex.Message)
 
             End Try
         End If
 
-        ' This call runs only after every output copy has returned. The deletes must stay below
+        ' This call runs after every output copy has returned, or directly after a reported
+        ' staging error. The deletes must stay below
         ' the output blocks, because those blocks read the temp files. Moving the deletes earlier
         ' would leave the output stage nothing to copy.
+CleanupTemp:
         Sleep(100)
         ' The first delete that throws ends the cleanup, and the later temp files stay on disk
         ' until a future run overwrites or deletes them. Because the delete order matches the
