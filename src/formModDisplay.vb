@@ -7,7 +7,7 @@ Imports Microsoft.VisualBasic
 Public Class formModDisplay
 
     <DllImport("kernel32", SetLastError:=True)> _
-    Public Shared Sub Sleep(ByVal dwMilliseconds As Long)
+    Public Shared Sub Sleep(ByVal dwMilliseconds As Integer)
     End Sub
 
     Public sourcePath As String = Nothing
@@ -152,6 +152,8 @@ Public Class formModDisplay
 
             MsgBox("Must load a model file (.mdl)")
 
+            btnSaveMDL.Visible = True
+
             Exit Sub
 
         End If
@@ -175,6 +177,12 @@ Public Class formModDisplay
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + loc)
 
         Catch ex As Exception
+
+            MsgBox("Could not copy the model file: " + ex.Message)
+
+            btnSaveMDL.Visible = True
+
+            Exit Sub
 
         End Try
 
@@ -314,9 +322,9 @@ Public Class formModDisplay
 
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
 
-        End If
+            lblFileName.Text = OpenFileDialog2.FileName
 
-        lblFileName.Text = OpenFileDialog2.FileName
+        End If
 
     End Sub
 
@@ -326,23 +334,26 @@ Public Class formModDisplay
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             ' An oversized file exits before the save button is shown.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             End If
 
-            Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+            Using fs As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
 
-            picIcon.Image = System.Drawing.Image.FromStream(fs)
+                picIcon.Image = System.Drawing.Image.FromStream(fs)
 
-            fs.Close()
+            End Using
 
-            ' Replaces the image loaded from the stream, so the image from FromFile is the one
-            ' shown and saved.
+            ' Replaces the image loaded from the stream, so the image read from the file's bytes
+            ' is the one shown and saved.
+            Dim streamImage As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamImage.Dispose()
 
             btnSaveMDL.Visible = True
 
@@ -374,7 +385,13 @@ Public Class formModDisplay
         ' Sleep blocks the UI thread for 500 ms.
         Sleep(500)
 
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
 
