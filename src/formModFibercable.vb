@@ -4,7 +4,7 @@ Public Class formModFibercable
     Dim picProfileFile As Image
     Dim strSelectedCurrency As String
 
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Private Sub formModFibercable_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
     End Sub
@@ -101,8 +101,8 @@ Public Class formModFibercable
     End Sub
 
     Private Sub btnSaveMDL_Click_1(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
-        ' Timer2 shows the button again after the tool starts. The early return below leaves it
-        ' hidden until another icon is opened.
+        ' Timer2 shows the button again after the tool starts. The early returns below show it
+        ' again themselves.
         btnSaveMDL.Visible = False
         'Variables
         Dim mymodelFileName As String = "error.mdl"
@@ -113,6 +113,7 @@ Public Class formModFibercable
         'Make sure a mod model has been selected
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Return
         End If
 
@@ -130,11 +131,13 @@ Public Class formModFibercable
 
         'Copy model to interactive meshes
         Try
-            ' File.Copy without overwrite throws if the target exists. Any failure here is ignored
-            ' and the data files are still written.
+            ' File.Copy without overwrite throws if the target exists. Any failure here stops the
+            ' save before the data files are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & mymodelFileName)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Return
         End Try
 
         'Save Icon
@@ -255,24 +258,28 @@ Public Class formModFibercable
 
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             Me.sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then ' Test result.
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Dim loadedImage As Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' Icons over 800,000 bytes are refused and the Save button stays hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                loadedImage.Dispose()
             Else
                 Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-                picIcon.Image = System.Drawing.Image.FromStream(fs)
+                Dim streamImage As Image = System.Drawing.Image.FromStream(fs)
+                picIcon.Image = streamImage
                 fs.Close()
+                If picProfileFile IsNot Nothing Then picProfileFile.Dispose()
+                picProfileFile = loadedImage
                 picIcon.Image = picProfileFile
+                streamImage.Dispose()
                 ' The Save button is only shown after an icon within the size limit is picked.
                 btnSaveMDL.Visible = True
             End If
@@ -302,7 +309,13 @@ Public Class formModFibercable
 
         ' This blocks the UI thread for half a second.
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Return
+        End Try
 
         Sleep(500)
         Try
