@@ -63,7 +63,7 @@ Public Class formModHD
 
     End Sub
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     ''' <summary>
     ''' A currency name matching none of these leaves the label unchanged.
@@ -109,6 +109,7 @@ Public Class formModHD
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Return
         End If
 
@@ -120,10 +121,13 @@ Public Class formModHD
 
         ' Copy Model
         Try
-            ' File.Copy does not overwrite. Any failure here is ignored, and the text files are
-            ' still written.
+            ' File.Copy does not overwrite. On any failure here the save stops before the text
+            ' files are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strModelName)
         Catch ex As Exception
+            MsgBox(ex.Message)
+            btnSaveMDL.Visible = True
+            Return
         End Try
 
         ' Copy Icon Image
@@ -202,7 +206,7 @@ Public Class formModHD
         strTemp = intTest.ToString
         lblID.Text = "ID = " & strTemp
 
-        txtPartNumber.Text = "HD-00" & strTemp
+        txtPartNumber.Text = "hd-00" & strTemp
 
 
         Timer2.Enabled = True
@@ -215,27 +219,28 @@ Public Class formModHD
         If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
             ' sourcePath is only updated when the dialog is confirmed.
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = (OpenFileDialog2.FileName)
         End If
-
-        lblFileName.Text = (OpenFileDialog2.FileName)
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As System.Drawing.Image = picIcon.Image
             ' A file over 800,000 bytes leaves picIcon as it was, and Save stays hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 ' File too large
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             Else
-                Dim s As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-                picIcon.Image = Drawing.Image.FromStream(s)
-                s.Close()
+                Using s As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
+                    Drawing.Image.FromStream(s).Dispose()
+                End Using
             End If
+            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             picIcon.Image = picProfileFile
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' Save only becomes available after an icon has been accepted.
             btnSaveMDL.Visible = True
         End If
@@ -266,7 +271,13 @@ Public Class formModHD
         ' Each pause blocks the UI thread for 500 ms.
         Sleep(500)
         ' CopyFile does not overwrite, so it throws if the delete above failed.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Return
+        End Try
 
 
         Sleep(500)
