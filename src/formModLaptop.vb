@@ -10,7 +10,7 @@ Public Class formModLaptop
 
 
     Public Declare Sub Sleep Lib "kernel32" _
-  (ByVal dwMilliseconds As Long)
+  (ByVal dwMilliseconds As Integer)
 
 
     Private Sub formModLaptop_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -115,6 +115,7 @@ Public Class formModLaptop
         ' fires.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -130,12 +131,15 @@ Public Class formModLaptop
 
         'Copy MDL file
         Try
-            ' File.Copy does not overwrite, so an existing laptopN.mdl is kept and the error is
-            ' swallowed.
+            ' File.Copy does not overwrite, so an existing laptopN.mdl is kept and the save
+            ' stops.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & defaultFile)
 
         Catch ex As Exception
-            'model file already exists, so skip copy 
+            'model file could not be copied, so stop before the index changes
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'save icon file
@@ -233,8 +237,8 @@ Public Class formModLaptop
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
 
     End Sub
 
@@ -242,19 +246,24 @@ Public Class formModLaptop
 
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As System.Drawing.Image = picIcon.Image
+            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             ' Files over 800,000 bytes are rejected before the icon is shown or saving is enabled.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000L Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             Else
 
                 Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
                 picIcon.Image = Image.FromStream(fs)
                 fs.Close()
+                Dim streamImage As System.Drawing.Image = picIcon.Image
 
                 picIcon.Image = picProfileFile
+                streamImage.Dispose()
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
                 btnSaveMDL.Visible = True
 
@@ -288,7 +297,13 @@ Public Class formModLaptop
         ' Sleep blocks the UI thread for half a second each time.
         Sleep(500)
 
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
 
