@@ -3,7 +3,7 @@ Imports System.IO
 
 Public Class formModMobile
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Public sourcePath As String = Nothing
     Private picProfileFile As Image
@@ -101,6 +101,7 @@ Public Class formModMobile
         ' This relies on lblFileName keeping its designer text until a model is chosen.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -116,7 +117,9 @@ Public Class formModMobile
         Try
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & modelFilename)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
 
@@ -167,7 +170,7 @@ Public Class formModMobile
         Dim MadeNew4 As String = AddVal4.ToString
         lblID.Text = "ID = " & MadeNew4
         ' This reads back the ID just written. If it is now 8, it shows "ID = 9" and "MOB-009".
-        txtPartNumber.Text = "MOB-00" & MadeNew4
+        txtPartNumber.Text = "FURN-00" & MadeNew4
 
 
         ' The helper launch is deferred to Timer2's tick.
@@ -178,8 +181,8 @@ Public Class formModMobile
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If (OpenFileDialog2.ShowDialog() = DialogResult.OK) Then
             sourcePath = IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
@@ -187,11 +190,14 @@ Public Class formModMobile
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) Then
 
 
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As Image = picProfileFile
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             ' The size check runs after the image is already opened.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
+                picProfileFile = oldImage
                 Exit Sub
             End If
 
@@ -199,7 +205,10 @@ Public Class formModMobile
             picIcon.Image = Image.FromStream(strm)
             strm.Close()
 
+            Dim streamImage As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamImage.Dispose()
+            If oldImage IsNot Nothing Then oldImage.Dispose()
             ' Saving becomes available only once an icon is loaded, because the save writes
             ' picIcon.Image.
             btnSaveMDL.Visible = True
@@ -223,7 +232,13 @@ Public Class formModMobile
 
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
