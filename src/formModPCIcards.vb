@@ -11,7 +11,7 @@ Public Class formModPCIcards
     Dim strSelectedCurrency As String
 
     '########### tells the MESH to wait
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModPCIcards_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Loading waits for the first Timer1 tick, so the form can show first. The tick turns the
@@ -85,8 +85,8 @@ Public Class formModPCIcards
     End Sub
     Private Sub btnSaveMDL_Click_1(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
 
-        ' The button stays hidden until Timer2_Tick finishes, so a second click cannot start
-        ' another save in the meantime.
+        ' The button stays hidden until Timer2_Tick finishes or the save stops early, so a second
+        ' click cannot start another save in the meantime.
         btnSaveMDL.Visible = False 'hide button
 
         Dim NameModel As String = "error.mdl"
@@ -98,6 +98,7 @@ Public Class formModPCIcards
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True 'show button
             Exit Sub
         End If
 
@@ -110,9 +111,12 @@ Public Class formModPCIcards
         NameModel_png = "pci" + IDnumber.ToString() + ".png"
 
         Try
-            ' Any copy failure is ignored, and the index and data files below are still written.
+            ' A copy failure stops the save before the index and data files below are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + NameModel)
         Catch ex As Exception
+            MsgBox("Can't copy the model file: " + ex.Message)
+            btnSaveMDL.Visible = True 'show button
+            Exit Sub
         End Try
 
         Try
@@ -176,18 +180,18 @@ Public Class formModPCIcards
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             sourcePath = IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            ' The save handler treats any text except "No Model Loaded!" as a loaded model.
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        ' This runs even when the dialog is cancelled. The save handler treats any text except "No
-        ' Model Loaded!" as a loaded model.
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldIcon As Image = picIcon.Image
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The size limit is checked after the image has already been opened.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
+                picProfileFile.Dispose()
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
             Else
                 Dim stream As FileStream
@@ -196,6 +200,7 @@ Public Class formModPCIcards
                 stream.Close()
 
                 picIcon.Image = picProfileFile
+                If oldIcon IsNot Nothing Then oldIcon.Dispose()
                 ' Saving is only offered once an icon is in picIcon, so the icon save has an image
                 ' to write.
                 btnSaveMDL.Visible = True
@@ -214,15 +219,18 @@ Public Class formModPCIcards
         Timer2.Enabled = False 'disable this so it doesn't repeat over and over
 
         Try
-            ' If this delete fails, the CopyFile below throws, because CopyFile does not overwrite
-            ' an existing file.
+            ' If this delete fails, the CopyFile below throws and is skipped, because CopyFile does
+            ' not overwrite an existing file.
             My.Computer.FileSystem.DeleteFile(".\acknex.dll") 'please check for the existance of the acknex.dll, in case it is being used by another program
         Catch ex As Exception
         End Try
 
         Sleep(500) 'wait .5 seconds
 
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll") ' game will not run without it, the stand alone 'add hardware' app seems to break the game
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll") ' game will not run without it, the stand alone 'add hardware' app seems to break the game
+        Catch ex As Exception
+        End Try
 
         Sleep(500) 'wait .5 seconds
 
