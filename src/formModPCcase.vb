@@ -3,7 +3,7 @@ Imports System.IO.Compression
 
 Public Class formModPCcase
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Dim picProfileFile As System.Drawing.Image
     Public sourcePath As String = Nothing
     Dim strSelectedCurrency As String
@@ -98,6 +98,7 @@ Public Class formModPCcase
         'CHECK - must load a model file first
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -111,9 +112,12 @@ Public Class formModPCcase
         'SAVE MODEL FILE 
         Try
             ' File.Copy does not overwrite. If the target name exists or the source is missing,
-            ' the error is swallowed and the save goes on without a model file.
+            ' the save stops before anything else is written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & newFileName)
         Catch ex As Exception
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'SAVE ICON FILE - if ANY
@@ -206,8 +210,8 @@ Public Class formModPCcase
 
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     'New ICON
@@ -215,7 +219,9 @@ Public Class formModPCcase
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldProfileFile As System.Drawing.Image = picProfileFile
+            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            If oldProfileFile IsNot Nothing AndAlso oldProfileFile IsNot picIcon.Image Then oldProfileFile.Dispose()
 
             ' Icons over 800,000 bytes are rejected, and the Save button stays hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
@@ -253,7 +259,13 @@ Public Class formModPCcase
         Sleep(500)
         ' CopyFile does not overwrite, so the delete above must succeed. If the old acknex.dll is
         ' still there, this line throws.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         'ALL
