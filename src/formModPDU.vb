@@ -6,7 +6,7 @@ Public Class formModPDU
     Private picProfileFile As Image
     Dim strSelectedCurrency As String
 
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
 
     Private Sub formModPDU_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -115,6 +115,7 @@ Public Class formModPDU
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -127,11 +128,13 @@ Public Class formModPDU
         strMDLFileName = "PDU" & intMDLID.ToString & ".mdl"
         strMDLPicFileName = "PDU" & intMDLID.ToString & ".png"
 
-        ' Copy or image failures are swallowed, so the index below still advances.
+        ' A copy failure stops the save. Image failures are swallowed, so the index below still advances.
         Try
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strMDLFileName)
         Catch ex As Exception
-            'do nothing
+            MsgBox("Could not copy the model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -213,16 +216,15 @@ Public Class formModPDU
 
         If OpenFileDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
-
+            lblFileName.Text = (OpenFileDialog2.FileName)
         End If
-        lblFileName.Text = (OpenFileDialog2.FileName)
 
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Dim f As FileInfo
             Dim fileLen As Decimal
             Dim fileSize As Integer
@@ -235,13 +237,18 @@ Public Class formModPDU
             ' unchanged.
             If fileLen > fileSize Then 'check file size
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             Else
 
+                Dim oldIcon As Image = picIcon.Image
                 Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
                 picIcon.Image = System.Drawing.Bitmap.FromStream(fs)
                 fs.Close()
+                Dim streamIcon As Image = picIcon.Image
                 picIcon.Image = picProfileFile
+                streamIcon.Dispose()
+                If oldIcon IsNot Nothing Then oldIcon.Dispose()
                 ' Save becomes available only once an icon is accepted.
                 btnSaveMDL.Visible = True
             End If
@@ -273,7 +280,11 @@ Public Class formModPDU
         ' Blocks the UI thread for half a second on each side of the DLL swap.
         Sleep(500)
 
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't copy acknex.dll")
+        End Try
 
         Sleep(500)
 
