@@ -1,6 +1,6 @@
 Imports System.IO
 Public Class formModPeripherals
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Dim picProfileFile As Image
     Dim strSelectedCurrency As String
@@ -94,6 +94,7 @@ Public Class formModPeripherals
         ' designer text.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -109,7 +110,9 @@ Public Class formModPeripherals
         Try
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strFileMDL)
         Catch ex As Exception
-
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
         Try
             picIcon.Image.Save(".\meshes\interactive\" & strFileICON, System.Drawing.Imaging.ImageFormat.Bmp)
@@ -174,15 +177,14 @@ Public Class formModPeripherals
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             'Grab Path of mdl File:
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
@@ -192,6 +194,7 @@ Public Class formModPeripherals
                 picIcon.Image = Image.FromStream(fs)   'put image into the picbox
                 fs.Close()       ' close the filestream
 
+                picIcon.Image.Dispose()
                 picIcon.Image = picProfileFile
             End If
             ' Save becomes available only after an icon under the size limit has been loaded.
@@ -217,7 +220,13 @@ Public Class formModPeripherals
 
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't copy acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
