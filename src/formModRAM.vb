@@ -3,7 +3,7 @@ Option Strict On
 Imports System.IO
 
 Public Class formModRAM
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Dim picProfileFile As Image
     Dim strSelectedCurrency As String
@@ -78,6 +78,7 @@ Public Class formModRAM
         'check to see if a model was loaded and stop execution if it wasn't
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -93,11 +94,13 @@ Public Class formModRAM
 
         'copy the model file to the game folder
         Try
-            ' A failed copy, for example when the target name already exists, is ignored and
-            ' saving continues.
+            ' A failed copy, for example when the target name already exists, stops the save
+            ' before any index or data file is written.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strMDLfilename)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'copy the profile icon to the game folder
@@ -170,8 +173,8 @@ Public Class formModRAM
         If (OpenFileDialog2.ShowDialog() = DialogResult.OK) Then
             ' sourcePath keeps only the folder of the chosen model.
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
@@ -180,7 +183,6 @@ Public Class formModRAM
 
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) Then
             Dim fileSize As Long
-            picProfileFile = Bitmap.FromFile(OpenFileDialog1.FileName)
             ' only allow the user to open images that are 800,000 bytes or less
             fileSize = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
             ' The limit is checked against the file on disk, not the decoded image. A larger file
@@ -189,13 +191,19 @@ Public Class formModRAM
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             Dim myStream As New FileStream(OpenFileDialog1.FileName,
                                       FileMode.Open,
                                       FileAccess.Read)
-            picIcon.Image = System.Drawing.Bitmap.FromStream(myStream)
-            myStream.Close()
-            ' The displayed image is the one loaded by FromFile, not the one read from the stream.
+            Try
+                picIcon.Image = System.Drawing.Bitmap.FromStream(myStream)
+            Finally
+                myStream.Close()
+            End Try
+            Dim streamImage As Image = picIcon.Image
+            ' The displayed image is the one read from the file's bytes, not the one read from the stream.
             picIcon.Image = picProfileFile
+            streamImage.Dispose()
 
             'make the save button visible
             btnSaveMDL.Visible = True
@@ -219,7 +227,13 @@ Public Class formModRAM
         Sleep(500)
 
         'replace removed file in root game folder with stored copy of the file
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace file acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         ' Launch the add hardware helper
