@@ -3,7 +3,7 @@ Imports System.Media
 Imports System.Timers
 Public Class formModRack
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     Public sourcePath As String = Nothing
     Private picProfileFile As Image
@@ -101,6 +101,7 @@ Public Class formModRack
         ' This check depends on the exact default text set in the designer.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -115,11 +116,13 @@ Public Class formModRack
         strTextureName = "rack" & intBaseID.ToString & ".png"
 
         Try
-            ' File.Copy does not overwrite, so if rack<N>.mdl already exists the error is
-            ' swallowed and the older file stays.
+            ' File.Copy does not overwrite, so if rack<N>.mdl already exists the copy fails and
+            ' nothing is saved.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strModelName)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -221,25 +224,29 @@ Public Class formModRack
 
         If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldProfileFile As Image = picProfileFile
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The size limit is checked on the file length in bytes.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)", MsgBoxStyle.OkOnly)
+                picProfileFile.Dispose()
+                picProfileFile = oldProfileFile
             Else
                 Dim fileStream As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
                 picIcon.Image = Image.FromStream(fileStream)
                 fileStream.Close()
-                ' The image kept in picIcon, and later saved, is the one read by Image.FromFile
+                picIcon.Image.Dispose()
+                ' The image kept in picIcon, and later saved, is the one read from the file's bytes
                 ' above, not the one read from the stream.
                 picIcon.Image = picProfileFile
+                If oldProfileFile IsNot Nothing Then oldProfileFile.Dispose()
 
                 btnSaveMDL.Visible = True
             End If
@@ -269,8 +276,14 @@ Public Class formModRack
         Sleep(500)
 
         'copy acknex.dll
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll",
-        ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll",
+            ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
 
