@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports System.Drawing.Imaging
 Public Class formModRackmounting
     Public sourcePath As String = Nothing
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Private picProfileFile As Drawing.Image 'To load the file.
     Private strSelectedCurrency As String
     Private Sub formModRackmounting_Load(sender As Object, e As EventArgs) Handles Me.Load
@@ -95,6 +95,7 @@ Public Class formModRackmounting
         ' This matches the starting text of lblFileName in the designer.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -110,7 +111,9 @@ Public Class formModRackmounting
         Try
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strItemFile)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file (.mdl)")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'Save icon file to meshes\interactive =======================================================
@@ -186,8 +189,8 @@ Public Class formModRackmounting
         ' Show the dialog and get result.
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
         '=========================================================================================================== 
     End Sub
 
@@ -196,21 +199,24 @@ Public Class formModRackmounting
 
         ' Show the dialog and get result.
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
-
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then 'if file greater than 800kb, throw error.
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
+            Dim oldProfileFile As Drawing.Image = picProfileFile
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             '==================Show file in picIcon.
             Dim img As System.IO.FileStream
             img = New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
             picIcon.Image = System.Drawing.Image.FromStream(img)
             img.Close()
-            ' The image kept is the one from Image.FromFile, which holds the PNG file open while
-            ' that image is in use.
+            Dim imgFromStream As Drawing.Image = picIcon.Image
+            ' The image kept is the one read from the file's bytes, so the PNG file is not held
+            ' open.
             picIcon.Image = picProfileFile
+            imgFromStream.Dispose()
+            If oldProfileFile IsNot Nothing Then oldProfileFile.Dispose()
             btnSaveMDL.Visible = True
         End If
     End Sub
@@ -239,7 +245,13 @@ Public Class formModRackmounting
         Sleep(500)
         ' CopyFile without overwrite throws if acknex.dll is still there, so the delete above must
         ' come first.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
