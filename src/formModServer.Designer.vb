@@ -762,7 +762,7 @@ Partial Class formModServer
         Me.txtData1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         Me.txtData1.Font = New System.Drawing.Font("Verdana", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtData1.FormattingEnabled = True
-        Me.txtData1.Items.AddRange(New Object() {"1RU", "2RU", "3RU", "4RU", "5RU", "6RU", "7RU", "8RU", "9RU", "10RU", "10RU"})
+        Me.txtData1.Items.AddRange(New Object() {"1RU", "2RU", "3RU", "4RU", "5RU", "6RU", "7RU", "8RU", "9RU", "10RU", "11RU"})
         Me.txtData1.Location = New System.Drawing.Point(252, 113)
         Me.txtData1.MaxDropDownItems = 5
         Me.txtData1.MaxLength = 50
