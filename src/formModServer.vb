@@ -3,7 +3,7 @@ Public Class formModServer
     Private picProfileFile As Image
     Private strSelectedCurrency As String
 
-    Public Declare Ansi Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Ansi Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModServer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -111,6 +111,7 @@ Public Class formModServer
         'check if MDL file is loaded
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -128,11 +129,13 @@ Public Class formModServer
 
         'Copy model files to mesh folder
         Try
-            ' File.Copy is called without overwrite. If the target already exists, the exception
-            ' is swallowed and the existing model stays in place.
+            ' File.Copy is called without overwrite. If the target already exists, the save stops
+            ' and the existing model stays in place.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strMDLname)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -211,9 +214,8 @@ Public Class formModServer
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
 
     End Sub
 
@@ -225,9 +227,6 @@ Public Class formModServer
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            ' Load the image and scale it
-            Me.picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
-
             ' Files over 800,000 bytes are rejected, leaving the preview and the save button as
             ' they were.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
@@ -236,11 +235,16 @@ Public Class formModServer
             End If
 
             'prevent locking file or filestream
+            ' Load the image and scale it
             Dim filestream As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-            picIcon.Image = Image.FromStream(filestream)
+            Dim streamImage As Image = Image.FromStream(filestream)
+            Dim oldProfile As Image = Me.picProfileFile
+            Me.picProfileFile = Image.FromStream(New System.IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+            streamImage.Dispose()
             filestream.Close()
 
             picIcon.Image = Me.picProfileFile
+            If oldProfile IsNot Nothing Then oldProfile.Dispose()
 
             btnSaveMDL.Visible = True
 
@@ -268,7 +272,13 @@ Public Class formModServer
 
         ' CopyFile does not overwrite, so it depends on the delete above having removed the old
         ' acknex.dll.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
         Try
