@@ -5,7 +5,7 @@ Public Class formModSilkscreen
     Public sourcePath As String = Nothing
     Private picProfileFile As System.Drawing.Image
     Dim strSelectedCurrency As String
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModSilkscreen_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -77,7 +77,7 @@ Public Class formModSilkscreen
     End Sub
 
     Private Sub btnSaveMDL_Click_1(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
-        ' The Save button stays hidden until Timer2 has launched the preview, so a second click
+        ' The Save button stays hidden until Timer2 has launched the preview or the save stops early, so a second click
         ' can't reuse the same ID.
         btnSaveMDL.Visible = False
         Dim strFilename1 As String = "error.mdl"
@@ -90,6 +90,7 @@ Public Class formModSilkscreen
         'Check if necessary step to Load model is completed
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Return
         End If
 
@@ -102,10 +103,12 @@ Public Class formModSilkscreen
         'Copy mdl from selected folder to game folder
         Try
             ' File.Copy does not overwrite, so a leftover model with this ID makes the copy fail
-            ' silently and the old file stays.
+            ' and the save stops.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strFilename1)
         Catch ex As Exception
-            'do nothing
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Return
         End Try
 
         'Save png above model
@@ -165,7 +168,7 @@ Public Class formModSilkscreen
         IDvalue2 += 1
         line2 = IDvalue2.ToString
         lblID.Text = "ID = " & line2
-        txtPartNumber.Text = "SILK-00" & line2
+        txtPartNumber.Text = "MISS-00" & line2
 
         'Preview the new model
         Timer2.Enabled = True
@@ -176,23 +179,26 @@ Public Class formModSilkscreen
         Me.OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         Dim fFile As System.IO.FileStream
         Me.OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' 800,000 bytes is the largest icon accepted.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
+                picProfileFile.Dispose()
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
             fFile = New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
+            If picIcon.Image IsNot Nothing Then picIcon.Image.Dispose()
             picIcon.Image = Image.FromStream(fFile)
             fFile.Close()
+            picIcon.Image.Dispose()
             picIcon.Image = picProfileFile
             ' Save only becomes available once an icon has been loaded.
             btnSaveMDL.Visible = True
@@ -217,15 +223,19 @@ Public Class formModSilkscreen
         Timer2.Enabled = False
 
         Try
-            ' Delete failure is ignored, but CopyFile below does not overwrite, so it throws if
-            ' the old DLL is still there.
+            ' Delete failure is ignored; CopyFile below overwrites, and a failed copy is
+            ' reported without stopping the preview.
             My.Computer.FileSystem.DeleteFile(".\acknex.dll")
         Catch ex As Exception
 
         End Try
 
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll", True)
+        Catch ex As Exception
+            MsgBox("Can't copy acknex.dll: " & ex.Message)
+        End Try
 
         Sleep(500)
         Try
