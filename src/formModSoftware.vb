@@ -5,7 +5,7 @@ Public Class formModSoftware
     Public sourcePath As String = Nothing
     Private picProfileFile As System.Drawing.Image
     Private strSelectedCurrency As String
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModSoftware_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -82,8 +82,8 @@ Public Class formModSoftware
     End Sub
 
     Private Sub btnSaveMDL_Click_1(sender As Object, e As EventArgs) Handles btnSaveMDL.Click
-        ' The button stays hidden until Timer2 has started the helper, so a second save cannot
-        ' begin before then.
+        ' The button stays hidden until Timer2 has started the helper, or until the save is
+        ' abandoned, so a second save cannot begin before then.
         btnSaveMDL.Visible = False
 
         Dim nameedited As String = "error.mdl"
@@ -93,6 +93,7 @@ Public Class formModSoftware
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
         Else
             'Read index_software.txt
             Dim fileReader As String
@@ -107,10 +108,13 @@ Public Class formModSoftware
             nameimage = "software" & strValueTemp.ToString & ".png"
 
             Try
-                ' File.Copy does not overwrite, so an existing target file makes it throw. The
-                ' empty Catch discards that, and the save goes on.
+                ' File.Copy does not overwrite, so an existing target file makes it throw. A
+                ' failed copy stops the save and shows the button again.
                 File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & nameedited)
             Catch ex As Exception
+                MsgBox(ex.Message)
+                btnSaveMDL.Visible = True
+                Exit Sub
             End Try
 
             Try
@@ -184,25 +188,29 @@ Public Class formModSoftware
 
         If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             ' The size limit is 800,000 bytes, and a larger file leaves the save button hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
             Else
                 Dim MS As FileStream = New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
+                Dim oldIcon As System.Drawing.Image = picIcon.Image
                 picIcon.Image = Image.FromStream(MS)
                 MS.Close()
+                If oldIcon IsNot Nothing Then oldIcon.Dispose()
+                oldIcon = picIcon.Image
                 picIcon.Image = picProfileFile
+                oldIcon.Dispose()
                 btnSaveMDL.Visible = True
             End If
         End If
@@ -230,7 +238,13 @@ Public Class formModSoftware
         Sleep(500)
 
         'SECOND, COPY ACKNEX TO CURRENT FOLDER
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Return
+        End Try
 
         Sleep(500)
 
