@@ -126,6 +126,7 @@ Public Class formModThreads
         If lblFileName.Text = "No Model Loaded!" Then
 
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -144,10 +145,12 @@ Public Class formModThreads
         'Copy model file into interactive folder
 
         Try
-            ' File.Copy does not overwrite, and the empty Catch hides any failure, so the save
-            ' goes on even when the model was not copied.
+            ' File.Copy does not overwrite. If the model was not copied, the save stops here.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strMDLName)
         Catch ex As Exception
+            MsgBox("Could not copy model file: " + ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'Copy image file into interactive folder
@@ -160,7 +163,7 @@ Public Class formModThreads
         'Update textfile with new ID value
 
         Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\index_threads.txt"))
-            ' Written after the copies, so the ID is used up even if either copy failed.
+            ' Written after the copies, so the ID is used up even if the icon copy failed.
             sw.WriteLine(intName)
         End Using
 
@@ -240,17 +243,22 @@ Public Class formModThreads
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
-            picProfileFile = Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As Image = picIcon.Image
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             'Check file size
 
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then    '800,000 bytes (800kb)
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
             Else
                 Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
                 picIcon.Image = Image.FromStream(fs)
                 fs.Close()
+                Dim streamImage As Image = picIcon.Image
                 picIcon.Image = picProfileFile
+                streamImage.Dispose()
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' Save only appears once an icon is accepted, so picIcon.Image is set whenever
                 ' Save can run.
                 btnSaveMDL.Visible = True
@@ -274,6 +282,11 @@ Public Class formModThreads
         Try
             My.Computer.FileSystem.DeleteFile(".\acknex.dll")         'Delete DLL
         Catch ex As Exception
+            If File.Exists(".\acknex.dll") Then
+                MsgBox("Could not replace acknex.dll: " + ex.Message)
+                btnSaveMDL.Visible = True
+                Exit Sub
+            End If
         End Try
 
 
@@ -281,8 +294,8 @@ Public Class formModThreads
         ' one.
         Sleep(500)
 
-        ' CopyFile without overwrite throws if .\acknex.dll still exists, so a delete that failed
-        ' silently above surfaces here as an unhandled error.
+        ' CopyFile without overwrite throws if .\acknex.dll still exists; the handler stops above
+        ' when the old library could not be removed.
         My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")    'Copy new DLL into root folder
 
         Sleep(500)
@@ -306,5 +319,5 @@ Public Class formModThreads
         Timer1.Enabled = True
     End Sub
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 End Class
