@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class formModTool
 
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Private picProfileFile As Image
     Dim strSelectedCurrency As String
@@ -93,6 +93,7 @@ Public Class formModTool
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -111,10 +112,12 @@ Public Class formModTool
 
         Try
             ' File.Copy does not overwrite, so an existing file of the same name stays and the
-            ' error is ignored.
+            ' save stops before the counter is advanced.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & newMDLName)
         Catch ex As Exception
-
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -204,9 +207,8 @@ Public Class formModTool
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
 
@@ -214,8 +216,6 @@ Public Class formModTool
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
-
             ' The limit is on file size in bytes. When it is exceeded, the previous icon and the
             ' save button state stay as they were.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
@@ -223,10 +223,10 @@ Public Class formModTool
                 Exit Sub
             End If
 
-            Dim file = New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-            picIcon.Image = Image.FromStream(file)
-            file.Close()
+            Dim oldIcon As Image = picIcon.Image
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             picIcon.Image = picProfileFile
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save only appears once an icon has been chosen.
             btnSaveMDL.Visible = True
         End If
@@ -248,9 +248,12 @@ Public Class formModTool
         End Try
         ' Each call blocks the UI thread for 500 ms.
         Sleep(500)
-        ' CopyFile does not overwrite by default. If the delete above failed, this throws, and
-        ' nothing here catches it.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        ' CopyFile does not overwrite by default. If the delete above failed, this throws and
+        ' the existing library is kept.
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")
