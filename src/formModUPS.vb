@@ -96,6 +96,7 @@ Public Class formModUPS
         'Check for errors
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -108,10 +109,13 @@ Public Class formModUPS
         Dim strNewIndexValue As String
         Dim intNextIndexValue As Integer
         Try
-            ' File.Copy does not overwrite. If the name already exists the copy throws, the error
-            ' is ignored, and the later steps still run.
+            ' File.Copy does not overwrite. If the name already exists the copy throws and the
+            ' save stops before the later steps.
             IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strNewName)
         Catch ex As Exception
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'Copy Icon .BMP file
@@ -200,24 +204,23 @@ Public Class formModUPS
         If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             'Proceed
             Me.sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
 
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
 
             ' The limit is checked on the file size on disk, not on the image dimensions.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
             Else
-                Dim newimgstream As New IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-                picIcon.Image = Image.FromStream(newimgstream)
-                newimgstream.Close()
+                Dim oldImage As Image = picProfileFile
+                picProfileFile = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
                 picIcon.Image = picProfileFile
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' Save only becomes available after an icon has been accepted.
                 btnSaveMDL.Visible = True
             End If
@@ -243,7 +246,13 @@ Public Class formModUPS
         ' Sleep blocks the UI thread, so the form does not respond for the pause.
         Sleep(500)
         'copy larger dll from addhardware subfolder
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't copy acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         'launch addhardware executable
         Try
