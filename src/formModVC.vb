@@ -4,7 +4,7 @@ Imports System.IO
 
 Public Class formModVC
 
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Public sourcePath As String = Nothing
     Dim picProfileFile As System.Drawing.Image
@@ -118,6 +118,7 @@ Public Class formModVC
         ' This must match the designer text of lblFileName exactly.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -130,10 +131,13 @@ Public Class formModVC
         FILE_NAME5 = "gpu" & FILE_ID.ToString & ".png"
 
         Try
-            ' File.Copy does not overwrite, so an existing gpuN.mdl is kept and the error is
-            ' ignored.
+            ' File.Copy does not overwrite, so an existing gpuN.mdl is kept and the save
+            ' stops.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & FILE_NAME)
         Catch ex As System.Exception
+            MsgBox("Can't copy the model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         ' Save image
@@ -240,8 +244,8 @@ Public Class formModVC
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog = Windows.Forms.DialogResult.OK Then
             sourcePath = GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
 
     End Sub
 
@@ -249,18 +253,23 @@ Public Class formModVC
 
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The size limit is checked after the image is loaded. A file over 800,000 bytes
             ' leaves picIcon unchanged and Save hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
+                picProfileFile.Dispose()
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             Else
-                Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-                picIcon.Image = System.Drawing.Image.FromStream(fs)
-                fs.Close()
+                Dim oldImage As System.Drawing.Image = picIcon.Image
+                Using fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
+                    picIcon.Image = System.Drawing.Image.FromStream(fs)
+                End Using
+                Dim streamImage As System.Drawing.Image = picIcon.Image
 
                 picIcon.Image = picProfileFile
+                streamImage.Dispose()
+                If oldImage IsNot Nothing Then oldImage.Dispose()
 
                 ' Save only appears once an icon is accepted, so picIcon.Image is set before a
                 ' save.
@@ -292,7 +301,13 @@ Public Class formModVC
         End Try
         Sleep(500)
         ' CopyFile without overwrite throws if acknex.dll still exists.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't copy file acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
