@@ -4,7 +4,7 @@ Public Class formModWatercool
     Public sourcePath As String = Nothing         ' Variable storing the path of Source file (to be copied) 
     Dim picProfileFile As Image
     Dim strSelectedCurrency As String
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModWatercool_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -88,6 +88,7 @@ Public Class formModWatercool
         ' Save is refused only while the label still shows its initial text.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -104,9 +105,12 @@ Public Class formModWatercool
         strIconFileName = "watercool" & intIndex.ToString & ".png"
         ' copy the model file to the proper folder
         Try
-            ' File.Copy does not overwrite. Any failure is ignored, and the save carries on.
+            ' File.Copy does not overwrite. A failure stops the save.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strModelFilename)
         Catch ex As Exception
+            MsgBox("Can't copy the model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         ' A failure to save the icon is ignored as well.
@@ -117,7 +121,7 @@ Public Class formModWatercool
         End Try
 
         ' The index is rewritten only after the model and icon copies, and it is written even if
-        ' either copy failed.
+        ' the icon save failed.
         Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\index_watercool.txt"))
             fWrite.WriteLine(intIndex)
         End Using
@@ -187,15 +191,14 @@ Public Class formModWatercool
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog() = Windows.Forms.DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
             ' A file over 800,000 bytes leaves picIcon unchanged and Save hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000L Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
@@ -203,9 +206,7 @@ Public Class formModWatercool
             End If
 
             ' im using these 3 lines in case user moves the file on them while running, we detach to prevent lock
-            Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-            picIcon.Image = Image.FromStream(fs)
-            fs.Close()
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             picIcon.Image = picProfileFile
 
@@ -232,7 +233,11 @@ Public Class formModWatercool
         Catch ex As Exception
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+        End Try
         Sleep(500)
         ' Launch mini_addhardware.exe
         Try
