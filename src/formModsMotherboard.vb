@@ -8,7 +8,7 @@ Public Class formModsMotherboard
     Private picProfileFile As Image 'profile picture memory stream
     Private strSelectedCurrency As String
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModsMotherboard_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -114,6 +114,7 @@ Public Class formModsMotherboard
         ' be changed together.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -125,11 +126,13 @@ Public Class formModsMotherboard
         strImgName = "mb" & intActualID.ToString & ".png"
 
         Try
-            ' The model is copied under the new ID's name. Any copy failure is caught, and the
-            ' save goes on to write the data files.
+            ' The model is copied under the new ID's name. A copy failure stops the save before
+            ' any data file is written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strFileName)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -234,9 +237,9 @@ Public Class formModsMotherboard
             Dim sourceFolder As String = Path.GetDirectoryName(fileName)
 
             sourcePath = sourceFolder ' set source path for later
-        End If
 
-        lblFileName.Text = OpenFileDialog2.FileName
+            lblFileName.Text = OpenFileDialog2.FileName
+        End If
 
 
     End Sub
@@ -245,16 +248,16 @@ Public Class formModsMotherboard
 
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldImage As Image = picProfileFile
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The limit is 800,000 bytes, checked on the file's length on disk.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
+                picProfileFile.Dispose()
+                picProfileFile = oldImage
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
             Else
-                Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-
-                picIcon.Image = Image.FromStream(fs)
-                fs.Close()
                 picIcon.Image = picProfileFile
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' The save button appears only after an icon under the size limit is accepted, so
                 ' picIcon.Image is set whenever a save runs.
                 btnSaveMDL.Visible = True
@@ -278,15 +281,20 @@ Public Class formModsMotherboard
         Timer2.Enabled = False
 
         Try
-            ' The delete failing is ignored, but the copy below does not overwrite and throws if
-            ' the old file is still there.
+            ' The delete failing is ignored; a failing copy below stops the launch.
             My.Computer.FileSystem.DeleteFile(".\acknex.dll")
         Catch ex As Exception
 
         End Try
 
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll", True)
+        Catch ex As Exception
+            MsgBox("Can't update acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
