@@ -3,7 +3,7 @@ Imports System.IO
 Public Class formModsWE_AHWbuilding
 
     Declare Sub Sleep Lib "kernel32" Alias "Sleep" (
-        ByVal dwMilliseconds As Long)
+        ByVal dwMilliseconds As Integer)
 
     Public sourcePath As String = Nothing
 
@@ -62,6 +62,9 @@ Public Class formModsWE_AHWbuilding
                 ' kept.
                 System.IO.File.Copy(OpenFileDialog1.FileName, ".\meshes\interactive_we\" & Model)
             Catch ex As Exception
+                MsgBox("Can't copy model file: " & ex.Message)
+                btnSaveMDL.Visible = True
+                Exit Sub
             End Try
 
             'Set latest MDL value
@@ -107,10 +110,10 @@ Public Class formModsWE_AHWbuilding
         OpenFileDialog1.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog1.FileName)
-        End If
 
-        lblFileName.Text = OpenFileDialog1.FileName
-        btnSaveMDL.Visible = True
+            lblFileName.Text = OpenFileDialog1.FileName
+            btnSaveMDL.Visible = True
+        End If
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
@@ -126,7 +129,13 @@ Public Class formModsWE_AHWbuilding
 
         ' The old dll is deleted first because CopyFile without overwrite fails when the target
         ' exists.
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
 
