@@ -3,7 +3,7 @@ Imports System.IO.Compression
 Public Class formModsWE_AHWdoors
 
 
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
 
     Private Sub formModsWE_AHWdoors_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -52,11 +52,13 @@ Public Class formModsWE_AHWdoors
             idData = "adddoor" & myInt.ToString() & ".mdl"
 
             Try
-                ' File.Copy does not overwrite an existing file, and any failure here is ignored,
-                ' so the index and data files below are still written.
+                ' File.Copy does not overwrite an existing file; on any failure the save stops
+                ' before the index and data files below are written.
                 System.IO.File.Copy(OpenFileDialog1.FileName, ".\meshes\interactive_we\" & idData)
             Catch ex As Exception
-
+                MsgBox("Can't copy model file: " & ex.Message)
+                btnSaveMDL.Visible = True
+                Exit Sub
             End Try
 
 
@@ -95,9 +97,9 @@ Public Class formModsWE_AHWdoors
         OpenFileDialog1.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             sourcePath = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            lblFileName.Text = OpenFileDialog1.FileName
+            btnSaveMDL.Visible = True
         End If
-        lblFileName.Text = OpenFileDialog1.FileName
-        btnSaveMDL.Visible = True
 
     End Sub
 
@@ -113,7 +115,13 @@ Public Class formModsWE_AHWdoors
         Sleep(500)
         ' The delete must come first because CopyFile without overwrite throws if acknex.dll still
         ' exists.
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addwe.exe")
