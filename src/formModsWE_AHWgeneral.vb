@@ -5,7 +5,7 @@ Imports System.IO
 Public Class formModsWE_AHWgeneral
 
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing  'define where they are for copy
     Private Sub txtPrice_Scroll(sender As Object, e As EventArgs) Handles txtSize.Scroll
 
@@ -51,10 +51,12 @@ Public Class formModsWE_AHWgeneral
         fileName = "addgeneral" & i.ToString & ".mdl"
 
         Try
-            ' File.Copy does not overwrite, so an existing target throws; the empty Catch lets the
-            ' data files still be written.
+            ' File.Copy does not overwrite, so an existing target throws and the save stops.
             System.IO.File.Copy(OpenFileDialog1.FileName, ".\meshes\interactive_we\" & fileName)
         Catch ex As Exception
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         ' The stored index moves to the ID just used, so rereading it below shows the following
@@ -94,9 +96,9 @@ Public Class formModsWE_AHWgeneral
         OpenFileDialog1.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName((OpenFileDialog1.FileName))
+            lblFileName.Text = OpenFileDialog1.FileName
+            btnSaveMDL.Visible = True
         End If
-        lblFileName.Text = OpenFileDialog1.FileName
-        btnSaveMDL.Visible = True
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
@@ -111,7 +113,13 @@ Public Class formModsWE_AHWgeneral
 
         ' CopyFile does not overwrite an existing file, so the old library has to be deleted
         ' first.
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll, close the running preview and save again")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
         Try
