@@ -1,7 +1,7 @@
 Imports System.IO
 
 Public Class formModsWE_AHWmusic
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Private Sub formModsWE_AHWmusic_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
@@ -50,6 +50,8 @@ Public Class formModsWE_AHWmusic
             File.Copy(OpenFileDialog1.FileName, ".\audio\music\" & savedAs, True)
         Catch ex As Exception
             MsgBox("failed to copy")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'Save text data ID
@@ -114,7 +116,13 @@ Public Class formModsWE_AHWmusic
         Catch ex As Exception
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
