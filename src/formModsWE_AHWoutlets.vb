@@ -1,6 +1,6 @@
 Imports System.IO
 Public Class formModsWE_AHWoutlets
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Private Sub formModsWE_AHWoutlets_Load(sender As Object, e As EventArgs) Handles Me.Load
         Timer1.Enabled = True
@@ -37,10 +37,13 @@ Public Class formModsWE_AHWoutlets
         AllID = AllID + 1
         fileName = "addoutlet" & AllID.ToString & ".mdl"
         Try
-            ' A failed copy, such as an existing target, is ignored and the index still advances.
+            ' A failed copy, such as an existing target, stops the save before the index advances.
             File.Copy(OpenFileDialog1.FileName, ".\meshes\interactive_we\" & fileName)
         Catch ex As Exception
             'File already exists error
+            MsgBox(ex.Message)
+            btnSaveMDL.Visible = True
+            Return
         End Try
         ' Overwrites the index with the new ID, so the next read yields one higher.
         Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addoutlet.txt"))
@@ -73,9 +76,9 @@ Public Class formModsWE_AHWoutlets
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             'Save the root folder
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+            lblFileName.Text = OpenFileDialog1.FileName
+            btnSaveMDL.Visible = True
         End If
-        lblFileName.Text = OpenFileDialog1.FileName
-        btnSaveMDL.Visible = True
     End Sub
 
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
@@ -87,7 +90,13 @@ Public Class formModsWE_AHWoutlets
         End Try
         Sleep(500)
         ' CopyFile does not overwrite, so the old DLL must already be deleted.
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            btnSaveMDL.Visible = True
+            Return
+        End Try
         Sleep(500)
         Try
             Process.Start(My.Application.Info.DirectoryPath & ".\mini_addwe.exe")
