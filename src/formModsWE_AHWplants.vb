@@ -6,7 +6,7 @@ Public Class formModsWE_AHWplants
         lblSize.Text = "Size = " & txtSize.Value
     End Sub
 
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModsWE_AHWplants_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Timer1.Enabled = True
@@ -49,12 +49,14 @@ Public Class formModsWE_AHWplants
 
         'Copy model file to destination folder
         Try
-            ' If a file with this name already exists, it is kept and the save goes on, because
-            ' File.Copy does not overwrite and the error is ignored.
+            ' If a file with this name already exists, File.Copy does not overwrite it and the
+            ' save stops.
             System.IO.File.Copy(OpenFileDialog1.FileName,
                 ".\meshes\interactive_we\" & txtFileName)
         Catch ex As Exception
-
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
 
@@ -117,7 +119,13 @@ Public Class formModsWE_AHWplants
         Catch ex As Exception
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll, it may still be in use")
+            btnSaveMDL.Visible = True
+            Return
+        End Try
         Sleep(500)
         Try
             System.Diagnostics.Process.Start(My.Application.Info.DirectoryPath & ".\mini_addwe.exe")
