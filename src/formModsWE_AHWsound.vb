@@ -5,7 +5,7 @@ Imports System.Convert
 
 Public Class formModsWE_AHWsound
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
 
     Private Sub formModsWE_AHWsound_Load(sender As Object, e As EventArgs) Handles MyBase.Load
@@ -51,6 +51,9 @@ Public Class formModsWE_AHWsound
         Try
             File.Copy(OpenFileDialog1.FileName, ".\audio\sndfx\" + newfilename, True)
         Catch ex As Exception
+            MsgBox("Can't copy the sound file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         ' This overwrites the index with the ID just used, so the re-read below shows the
@@ -87,10 +90,12 @@ Public Class formModsWE_AHWsound
         OpenFileDialog1.FileName = ""
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             sourcePath = Path.GetDirectoryName(OpenFileDialog1.FileName)
-        End If
-        lblFileName.Text = OpenFileDialog1.FileName
+            lblFileName.Text = OpenFileDialog1.FileName
 
-        btnSaveMDL.Visible = True
+            btnSaveMDL.Visible = True
+        Else
+            lblFileName.Text = "No Sound Loaded!"
+        End If
 
     End Sub
 
@@ -105,7 +110,13 @@ Public Class formModsWE_AHWsound
         Sleep(500)
 
         ' The old library is deleted first because this copy does not overwrite.
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace file acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500)
 
