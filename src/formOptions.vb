@@ -17,7 +17,7 @@ Public Class formOptions
     ''' This blocks the calling thread for the given number of milliseconds. Every call here is made
     ''' from the UI thread.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     Private Sub btnBack_Click(sender As Object, e As EventArgs) Handles btnBack.Click
         ' Disposing rather than hiding means a later visit builds a new form, so Load reads the
@@ -598,9 +598,10 @@ Public Class formOptions
     Private Sub btnOptionsGeneralRestoreDefaults_Click(sender As Object, e As EventArgs) Handles btnOptionsGeneralRestoreDefaults.Click
         txtOptionsGeneralDifficulty.SelectedIndex = 1
         txtOptionsGeneralMSM.SelectedIndex = 4
-        ' Setting Value in code does not raise Scroll, so the distance label keeps the text it had
-        ' before the restore.
+        ' Setting Value in code does not raise Scroll, so the handler is called here to refresh
+        ' the distance label.
         txtOptionsGeneralClickDist.Value = 1222
+        txtOptionsGeneralClickDist_Scroll(txtOptionsGeneralClickDist, EventArgs.Empty)
         radioSkyEnabledNo.Checked = True
         txtSkyColorValue.SelectedIndex = 0
         txtWeatherValue.SelectedIndex = 0
