@@ -6,7 +6,7 @@ Imports System.IO
 ''' </summary>
 Public Class formOptionsAudio
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     ''' <summary>
     ''' Set once in Load. Every label update compares it by exact text.
@@ -141,6 +141,8 @@ Public Class formOptionsAudio
     End Sub
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' The timer only delays the load: it stops itself at the start of its first tick.
+        Timer1.Enabled = False
 
         ' Sliders are set to the designer defaults first. If a read below throws, the sliders not
         ' yet reached keep these values.
@@ -220,8 +222,6 @@ Public Class formOptionsAudio
         ' Loading saved values counts as no change, so Save stays hidden until the player drags a
         ' slider.
         btnSaveVideoOptions.Visible = False
-        ' The timer only delays the load: it stops itself at the end of its first tick.
-        Timer1.Enabled = False
     End Sub
 
     Private Sub txtOptionsCDVolume_Scroll(sender As Object, e As EventArgs) Handles txtOptionsCDVolume.Scroll
