@@ -125,6 +125,9 @@ Partial Public Class formOptionsControls
         ' one pair, even when tilt-up equals several actions. The order is Forward, Backward,
         ' StrafeLeft, StrafeRight, PanLeft, PanRight, TiltDown, CamUp, CamDown, then the nested
         ' block under Else.
+        If txtControlsTiltUp.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsTiltUp.Text = txtControlsForward.Text Then
             ' "---Unassigned---" is the no-key entry. Two actions that are both unassigned do not
             ' count as a clash, so nothing is painted red for them.
@@ -389,7 +392,7 @@ Partial Public Class formOptionsControls
             End If
         Else
             ' This is a standalone If, not another ElseIf. The chain starting at CamZoomOut below
-            ' is still evaluated after it, whatever this check finds.
+            ' is evaluated after it only when this check finds no match.
             If txtControlsTiltUp.Text = txtControlsCamZoomIn.Text Then
                 ' Unlike the other branches, an unassigned match here leaves the whole method.
                 ' Nothing below runs, including the chain that can show the save button.
@@ -422,6 +425,7 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
+                Exit Sub
             End If
             ' Second chain, from CamZoomOut through Debug. It keeps the same first-match-wins rule
             ' and ends in the branch taken when nothing matched.
