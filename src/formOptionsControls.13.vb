@@ -122,6 +122,9 @@ Partial Public Class formOptionsControls
         ' The tests form one If/ElseIf chain, so only the first matching action is marked, even
         ' when this key also equals later ones. For example, if this box, forward and backward all
         ' hold the same key, this box and forward turn red and backward stays white.
+        If txtControlsCamUp.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsCamUp.Text = txtControlsForward.Text Then
             ' Two boxes that both read the unassigned marker do not count as a clash. The handler
             ' exits without changing any colour or the save button, and the remaining comparisons
@@ -394,15 +397,13 @@ Partial Public Class formOptionsControls
             txtControlsDebug.BackColor = Color.White
         Else
             ' Zoom-in is tested with a separate If, not an ElseIf. The zoom-out chain below runs
-            ' after this test whatever it finds, and each branch of that chain sets zoom-in's
-            ' colour again.
+            ' after this test only when it finds no match.
             If txtControlsCamUp.Text = txtControlsCamZoomIn.Text Then
                 ' Exiting here also skips the whole zoom-out chain below, not just this test.
                 If txtControlsCamUp.Text = "---Unassigned---" Then
                     Exit Sub
                 End If
-                ' This box and zoom-in are marked here, but the chain that follows can still
-                ' change zoom-in's colour before the handler ends.
+                ' This box and zoom-in are marked here, and the chain that follows is skipped.
                 txtControlsCamUp.BackColor = Color.Red
                 txtControlsCamZoomIn.BackColor = Color.Red
                 txtControlsPanLeft.BackColor = Color.White
@@ -428,6 +429,7 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
+                Exit Sub
             End If
             ' This starts the second If/ElseIf chain. As in the first, only its first match is
             ' marked.
