@@ -116,6 +116,9 @@ Partial Public Class formOptionsControls
         ' is acted on. For example, if CamDown equals both Forward and Store, only Forward is
         ' marked. Pairs not involving CamDown are not compared here, so a clash between two other
         ' actions is not detected by this handler.
+        If txtControlsCamDown.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsCamDown.Text = txtControlsForward.Text Then
             ' "---Unassigned---" may be shared by any number of actions and is not treated as a
             ' clash. The empty branch still ends the ElseIf chain, so no later binding is compared
