@@ -79,6 +79,9 @@ Partial Public Class formOptionsControls
                 ' Skills and Debug are "Q", only Skills is painted red and Debug is never
                 ' compared. The match is on the displayed text, so two entries count as the same
                 ' key only when their text is identical.
+                If txtControlsCamZoomIn.Text = "---Unassigned---" Then
+                    btnSaveChanges.Visible = True
+                End If
                 If txtControlsCamZoomIn.Text = txtControlsForward.Text Then
                     ' Two fields that are both "---Unassigned---" are not treated as a clash. A
                     ' match on that text still ends the ElseIf chain, though. Nothing is
