@@ -130,6 +130,9 @@ Partial Public Class formOptionsControls
         ' turns red and Store is never looked at. To add an action, add it to the guard list
         ' above, to the white list of every branch, as its own ElseIf, and to the reset list in
         ' the final Else.
+        If txtControlsHotkey.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsHotkey.Text = txtControlsForward.Text Then
             ' Two boxes that both hold the unassigned placeholder are not a clash. The exit comes
             ' before any color is set and without showing the save button, so both stay as they
