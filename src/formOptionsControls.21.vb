@@ -106,6 +106,9 @@ Partial Public Class formOptionsControls
         ' and Inventory turn red, because Inventory is compared before Store. The order here is
         ' not the guard's order; Diagnostics is checked first in the guard but second to last
         ' here.
+        If txtControlsSkills.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsSkills.Text = txtControlsForward.Text Then
             ' "---Unassigned---" is exempt, so any number of bindings may be left without a key.
             ' If both the skills box and this binding hold it, the equality above has already
