@@ -122,6 +122,9 @@ Partial Public Class formOptionsControls
             Exit Sub
         End If
         'If there are already Both keys pressed, then don't allow the others to be changed
+        If txtControlsFinances.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsFinances.Text = txtControlsForward.Text Then
             ' The unassigned test sits inside each branch, not in the ElseIf condition. If
             ' Finances and Forward both read "---Unassigned---", this branch is still taken,
