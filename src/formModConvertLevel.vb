@@ -9,7 +9,7 @@ Partial Public Class formModConvertLevel
     Friend WithEvents txtGameLevelOutput As System.Windows.Forms.ComboBox
     Friend WithEvents lblLevelNames As System.Windows.Forms.Label
     Friend WithEvents picPointer As System.Windows.Forms.PictureBox
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub txtPlayer_SelectedIndexChanged(sender As Object, e As EventArgs) Handles txtPlayer.SelectedIndexChanged
         Dim Map1Name As String

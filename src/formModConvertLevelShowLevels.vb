@@ -26,7 +26,7 @@ Public Class formModConvertLevelShowLevels
         ' the UI thread. The form does not respond to input while the 100 files are being read.
         Timer1.Enabled = True
     End Sub
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
     ''' <summary>
     ''' Reads the 100 name files once, in order, and builds each column's text. Nothing here catches
     ''' exceptions. A missing file or folder throws from ReadAllLines. An empty file gives a

@@ -51,7 +51,7 @@ Partial Public Class formOptionsControls
     ''' the whole wait.
     ''' </summary>
     Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" _
- (ByVal dwMilliseconds As Long)
+ (ByVal dwMilliseconds As Integer)
 
     Dim strLanguage As String
 

@@ -14,7 +14,7 @@ Public Class formOptionsVideo
     ''' Sleep suspends the calling thread. Here that is always the UI thread, so the form freezes
     ''' for each pause.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)  ''''This will create pauses in the code.
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)  ''''This will create pauses in the code.
 
     ''' <summary>
     ''' SelectedIndexChanged is raised by code as well as by the user, so Timer1_Tick and the

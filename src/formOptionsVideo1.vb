@@ -405,7 +405,7 @@ Public Class formOptionsVideo1
 
     End Sub
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
 
     ''' <summary>

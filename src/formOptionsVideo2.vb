@@ -5,7 +5,7 @@
 Public Class formOptionsVideo2
     Dim strLanguage As String
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     ''' <summary>
     ''' Each page button shows the target form's default instance and then disposes this one, so

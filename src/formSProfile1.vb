@@ -14,7 +14,7 @@ Public Class formSProfile1
     ''' Win32 Sleep. It blocks the calling thread, here the UI thread, for the given number of
     ''' milliseconds.
     ''' </summary>
-    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     ''' <summary>
     ''' Load only starts Timer1, and all file reading happens in the first tick after Load has

@@ -15,7 +15,7 @@ Public Class formSProfile2
     ''' Blocks the calling thread, here the UI thread, for the given number of milliseconds. The
     ''' launch handlers use it around the DLL swap.
     ''' </summary>
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formSProfile2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' With the designer's default interval of 100 ms, the first tick fires shortly after the

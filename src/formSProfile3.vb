@@ -25,7 +25,7 @@ Public Class formSProfile3
     ''' This blocks the calling thread for the given number of milliseconds. The launch handlers
     ''' call it on the UI thread, so the form does not repaint during the pause.
     ''' </summary>
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     ''' <summary>
     ''' This is a one-shot load. The timer is switched off first because the MessageBox and MsgBox

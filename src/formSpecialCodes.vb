@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.IO.Compression
 
 Public Class formSpecialCodes
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
 
     Private Sub btnSubmit_Click(sender As Object, e As EventArgs) Handles btnSubmit.Click
         If txtCode.Text = "patch" Then
