@@ -118,11 +118,13 @@ Public Class formOptionsMovement
 
     End Sub
     ''' <summary>
-    ''' Runs once, about 250 ms after Load turns the timer on, and turns itself off at the end.
+    ''' Runs once, about 250 ms after Load turns the timer on, and turns itself off at the start.
     ''' Every value is reset to a default first, so a missing match in a settings file leaves that
     ''' default in place.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' The timer only delays the load: it stops itself at the start of its first tick.
+        Timer1.Enabled = False
         'Default Settings
         txtOptionsMovementType1.SelectedIndex = 0
         txtOptionsMovementType2.SelectedIndex = 0
@@ -206,7 +208,6 @@ Public Class formOptionsMovement
         ' Setting SelectedIndex above raises SelectedIndexChanged, which shows the save button.
         ' Hiding it here keeps loaded values from looking like unsaved changes.
         btnSaveChanges.Visible = False
-        Timer1.Enabled = False
     End Sub
     Private Sub btnSaveChanges_Click(sender As Object, e As EventArgs) Handles btnSaveChanges.Click
         SaveOptions()

@@ -247,6 +247,8 @@ Public Class formOptionsVideo1
     ''' that matches no item therefore leaves that default in place.
     ''' </summary>
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        ' The timer only delays the load: it stops itself at the start of its first tick.
+        Timer1.Enabled = False
 
         ' These indices must stay in step with btnOptionsVideoRestoreDefaults_Click. Worked
         ' values: AlphaSort 2 = "Sort by XY", MipMapping 3 = "Anisotropic MipMapping", Anisotropy
@@ -268,7 +270,7 @@ Public Class formOptionsVideo1
 
         ' Only the first line of each file is read. A missing file or folder throws. An empty file
         ' gives an empty array, so index 0 throws. In either case the later settings are not
-        ' loaded and Timer1.Enabled = False is never reached.
+        ' loaded.
         Dim AutoMaterialList() As String = System.IO.File.ReadAllLines(".\settings\OptionsAutoMaterial.txt")
         Dim AutoMaterial As String = AutoMaterialList(0)
 
@@ -389,7 +391,6 @@ Public Class formOptionsVideo1
         btnSaveVideoOptions.Visible = False
 
 
-        Timer1.Enabled = False
 
 
     End Sub
