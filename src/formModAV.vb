@@ -4,7 +4,7 @@ Public Class formModAV
     Dim picProfileFile As Image
     Dim strSelectedCurrency As String
 
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModAV_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Setup runs on the first tick after Load. Timer1_Tick disables the timer, so it runs only
@@ -88,6 +88,7 @@ Public Class formModAV
         ' default text means no model was picked.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)", MsgBoxStyle.OkOnly, Nothing)
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -103,9 +104,12 @@ Public Class formModAV
 
         Try
             ' File.Copy does not overwrite here. Any failed copy, including one onto an existing
-            ' file, is ignored and the save goes on.
+            ' file, stops the save.
             System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & DefaultValue)
         Catch ex As Exception
+            MsgBox("Can't copy the model file: " & ex.Message, MsgBoxStyle.OkOnly, Nothing)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -178,9 +182,8 @@ Public Class formModAV
         Me.OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If (Me.OpenFileDialog2.ShowDialog = System.Windows.Forms.DialogResult.OK) Then
             Me.sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
 
 
     End Sub
@@ -191,20 +194,25 @@ Public Class formModAV
 
         If OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
             Dim myFileSize As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
 
             ' Icons over 800,000 bytes are rejected before they are shown.
             If myFileSize > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)", MsgBoxStyle.OkOnly, Nothing)
+                picProfileFile.Dispose()
                 Exit Sub
             End If
+            Dim oldIcon As Image = picIcon.Image
 
             Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             picIcon.Image = System.Drawing.Image.FromStream(fs)
             fs.Close()
+            Dim streamIcon As Image = picIcon.Image
 
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save only appears after an icon is loaded, so picIcon.Image is set by the time Save
             ' runs.
             btnSaveMDL.Visible = True
@@ -232,7 +240,13 @@ Public Class formModAV
         ' Sleep blocks the UI thread for 500 ms.
         Sleep(500)
         ' CopyFile without overwrite needs the earlier delete to have removed the target first.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message, MsgBoxStyle.OkOnly, Nothing)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             Process.Start(My.Application.Info.DirectoryPath & ".\mini_addhardware.exe")

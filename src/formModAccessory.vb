@@ -10,7 +10,7 @@ Public Class formModAccessory
     ''' Blocks the calling thread, which is the UI thread here, for the given number of
     ''' milliseconds.
     ''' </summary>
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Dim strLanguage As String
     Dim strNoModelLoaded As String
@@ -210,6 +210,7 @@ Public Class formModAccessory
 
         If lblFileName.Text = strNoModelLoaded Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -229,10 +230,12 @@ Public Class formModAccessory
 
         'Copy MLD model file
         Try
-            ' Any copy failure is ignored and the data files below are still written.
+            ' Any copy failure stops the save before the data files below are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & MDLfilename)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'Copy PNG icon file
@@ -324,10 +327,8 @@ Public Class formModAccessory
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             ' sourcePath changes only when the dialog returns OK.
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        ' Runs even if the dialog was cancelled.
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Public sourcePath As String = Nothing
@@ -336,20 +337,25 @@ Public Class formModAccessory
 
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The size limit is checked after the image has already been loaded.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             End If
+            Dim oldIcon As Image = picIcon.Image
 
             ' Just to make sure this is not a locked file, let's do this!
             Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             picIcon.Image = Image.FromStream(fs)
             fs.Close()
+            Dim streamIcon As Image = picIcon.Image
 
 
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save appears only once an icon is chosen, so picIcon.Image is set before
             ' btnSaveMDL_Click_1 saves it.
             btnSaveMDL.Visible = True
@@ -381,8 +387,13 @@ Public Class formModAccessory
 
         End Try
         Sleep(500)
-        ' Unlike the delete, a failure here is not caught.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         '----------------------------------------------------------------------------------------
         '----------------------- START mini_addhardware.exe -----------------------------

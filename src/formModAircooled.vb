@@ -253,6 +253,7 @@ Public Class formModAircooled
 
         If lblFileName.Text = strNoModelLoaded Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -269,10 +270,12 @@ Public Class formModAircooled
 
         Try
             ' Copy does not overwrite, so an existing aircool file makes it throw. Any failure
-            ' here is ignored and the data files are still written.
+            ' here stops the save before the data files are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strName)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file: " + ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -369,9 +372,8 @@ Public Class formModAircooled
         If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             'take the folder path
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
@@ -379,18 +381,23 @@ Public Class formModAircooled
 
         ' Save/Preview starts hidden and becomes visible only after an icon has been accepted.
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The limit is 800,000 bytes of file size, checked after the image has already been
             ' read.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             End If
+            Dim oldIcon As Image = picIcon.Image
 
             Dim s As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
             picIcon.Image = Image.FromStream(s)
             s.Close()
+            Dim streamIcon As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             btnSaveMDL.Visible = True
         End If
     End Sub
@@ -419,8 +426,13 @@ Public Class formModAircooled
         ' Sleep blocks the UI thread, so the form freezes for about one second in total across
         ' both calls.
         Sleep(500)
-        ' Unlike the delete, a failure here is not caught and propagates out of the tick.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " + ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             Process.Start(My.Application.Info.DirectoryPath + ".\mini_addhardware.exe")

@@ -3,7 +3,7 @@ Imports System.IO.Compression
 
 Public Class formModChassis
 
-    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Dim picProfileFile As System.Drawing.Image
     Public sourcePath As String = Nothing
     Dim strSelectedCurrency As String
@@ -98,6 +98,7 @@ Public Class formModChassis
         'CHECK - must load a model file first
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -111,9 +112,12 @@ Public Class formModChassis
         'SAVE MODEL FILE 
         Try
             ' File.Copy does not overwrite. If the target name exists or the source is missing,
-            ' the error is swallowed and the save goes on without a model file.
+            ' the save stops here.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & newFileName)
         Catch ex As Exception
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'SAVE ICON FILE - if ANY
@@ -206,8 +210,8 @@ Public Class formModChassis
 
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     'New ICON
@@ -215,19 +219,24 @@ Public Class formModChassis
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldIcon As System.Drawing.Image = picIcon.Image
+            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
             ' Icons over 800,000 bytes are rejected, and the Save button stays hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             Else
                 Dim fs As System.IO.FileStream
                 fs = New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
                 picIcon.Image = System.Drawing.Image.FromStream(fs)
                 fs.Close()
+                Dim streamIcon As System.Drawing.Image = picIcon.Image
 
                 picIcon.Image = picProfileFile
+                streamIcon.Dispose()
+                If oldIcon IsNot Nothing Then oldIcon.Dispose()
                 ' Save only becomes available after a valid icon is loaded.
                 btnSaveMDL.Visible = True
             End If
@@ -253,7 +262,13 @@ Public Class formModChassis
         Sleep(500)
         ' CopyFile does not overwrite, so the delete above must succeed. If the old acknex.dll is
         ' still there, this line throws.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
 
         'ALL

@@ -10,7 +10,7 @@ Public Class formModComponents
     ''' Blocks the calling thread, which is the UI thread here, for the given number of
     ''' milliseconds.
     ''' </summary>
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModComponents_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Field defaults and the ID are filled on the first timer tick, after Load returns, not
@@ -105,6 +105,7 @@ Public Class formModComponents
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -124,10 +125,12 @@ Public Class formModComponents
 
         'Copy MLD model file
         Try
-            ' Any copy failure is ignored and the data files below are still written.
+            ' Any copy failure stops the save before the data files below are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & MDLfilename)
         Catch ex As Exception
-
+            MsgBox("Can't copy the model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         'Copy PNG icon file
@@ -218,10 +221,8 @@ Public Class formModComponents
         If OpenFileDialog2.ShowDialog() = DialogResult.OK Then
             ' sourcePath changes only when the dialog returns OK.
             sourcePath = Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        ' Runs even if the dialog was cancelled.
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Public sourcePath As String = Nothing
@@ -230,10 +231,12 @@ Public Class formModComponents
 
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Dim oldIcon As Image = picIcon.Image
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The size limit is checked after the image has already been loaded.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
+                picProfileFile.Dispose()
                 Exit Sub
             End If
 
@@ -241,9 +244,12 @@ Public Class formModComponents
             Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
             picIcon.Image = Image.FromStream(fs)
             fs.Close()
+            Dim streamIcon As Image = picIcon.Image
 
 
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save appears only once an icon is chosen, so picIcon.Image is set before
             ' btnSaveMDL_Click_1 saves it.
             btnSaveMDL.Visible = True
@@ -275,8 +281,13 @@ Public Class formModComponents
 
         End Try
         Sleep(500)
-        ' Unlike the delete, a failure here is not caught.
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         '----------------------------------------------------------------------------------------
         '----------------------- START mini_addhardware.exe -----------------------------

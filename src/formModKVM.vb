@@ -5,7 +5,7 @@ Public Class formModKVM
   Dim picProfileFile As Image
   Dim strSelectedCurrency As String
 
-  Public Declare Ansi Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+  Public Declare Ansi Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
   Private Sub formModKVM_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     ' The remaining setup runs on the first Timer1 tick, after the form has loaded.
@@ -100,6 +100,7 @@ Public Class formModKVM
     ' The only model check is this label text, which btnLoadMDL_Click_1 sets.
     If lblFileName.Text = "No Model Loaded!" Then
       MsgBox("Must load a model file (.mdl)")
+      btnSaveMDL.Visible = True
       Exit Sub
     End If
 
@@ -115,10 +116,13 @@ Public Class formModKVM
 
     'save mdl file
     Try
-      ' If a file of this name already exists, the copy throws and the error is ignored, so the
+      ' If a file of this name already exists, the copy throws and nothing more is saved, so the
       ' existing file stays.
       File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strOldFileName)
     Catch ex As Exception
+      MsgBox("Can't save model file: " & ex.Message)
+      btnSaveMDL.Visible = True
+      Exit Sub
     End Try
     'save image file
     Try
@@ -200,18 +204,13 @@ Public Class formModKVM
 
     If (OpenFileDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
       sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+      lblFileName.Text = OpenFileDialog2.FileName
     End If
-
-
-    lblFileName.Text = OpenFileDialog2.FileName
   End Sub
   Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
     OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
     If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-
-      'Set pictureFile to selected file
-      picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
 
       'Do nothing if icon over 800kb
       Dim fileLength As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
@@ -221,19 +220,28 @@ Public Class formModKVM
         Exit Sub
       End If
 
+      'Set pictureFile to selected file
+      picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+
       'Open file into a filestream
       Dim fs As System.IO.FileStream
+      Dim oldIcon As Image = picIcon.Image
       fs = New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
-      'Show picture. For some reason if it is not shown first it will not save later
-      picIcon.Image = System.Drawing.Image.FromStream(fs)
-
-      'Close file filestream
-      fs.Close()
+      Try
+        'Show picture. For some reason if it is not shown first it will not save later
+        picIcon.Image = System.Drawing.Image.FromStream(fs)
+      Finally
+        'Close file filestream
+        fs.Close()
+      End Try
+      Dim streamIcon As Image = picIcon.Image
 
 
       'Show picture again in picIcon. For some reason if it is not shown first it will not save later
       picIcon.Image = picProfileFile
+      streamIcon.Dispose()
+      If oldIcon IsNot Nothing Then oldIcon.Dispose()
 
       'show the save profile button
       btnSaveMDL.Visible = True
@@ -266,7 +274,13 @@ Public Class formModKVM
     'copy templates dll
     fileName = ".\sub\add_hardware\acknex.dll"
     destFile = ".\acknex.dll"
-    My.Computer.FileSystem.CopyFile(fileName, destFile)
+    Try
+      My.Computer.FileSystem.CopyFile(fileName, destFile)
+    Catch ex As Exception
+      MsgBox("Can't replace acknex.dll: " & ex.Message)
+      btnSaveMDL.Visible = True
+      Exit Sub
+    End Try
 
     'fix errors with incompatible DLL
     Sleep(500) 'allow other sleep command over timer to work more accurately

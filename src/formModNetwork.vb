@@ -5,7 +5,7 @@ Public Class formModNetwork
   Dim picProfileFile As Image
   Dim strSelectedCurrency As String
 
-  Public Declare Ansi Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+  Public Declare Ansi Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
   Private Sub formModNetwork_Load(sender As Object, e As EventArgs) Handles MyBase.Load
     ' The remaining setup runs on the first Timer1 tick, after the form has loaded.
@@ -100,6 +100,7 @@ Public Class formModNetwork
     ' The only model check is this label text, which btnLoadMDL_Click_1 sets.
     If lblFileName.Text = "No Model Loaded!" Then
       MsgBox("Must load a model file (.mdl)")
+      btnSaveMDL.Visible = True
       Exit Sub
     End If
 
@@ -115,10 +116,13 @@ Public Class formModNetwork
 
     'save mdl file
     Try
-      ' If a file of this name already exists, the copy throws and the error is ignored, so the
+      ' If a file of this name already exists, the copy throws and the save stops, so the
       ' existing file stays.
       File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strOldFileName)
     Catch ex As Exception
+      MsgBox("Can't copy model file")
+      btnSaveMDL.Visible = True
+      Exit Sub
     End Try
     'save image file
     Try
@@ -200,10 +204,8 @@ Public Class formModNetwork
 
     If (OpenFileDialog2.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
       sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+      lblFileName.Text = OpenFileDialog2.FileName
     End If
-
-
-    lblFileName.Text = OpenFileDialog2.FileName
   End Sub
   Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
     OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
@@ -211,7 +213,7 @@ Public Class formModNetwork
     If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
       'Set pictureFile to selected file
-      picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+      picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
 
       'Do nothing if icon over 800kb
       Dim fileLength As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
@@ -226,7 +228,9 @@ Public Class formModNetwork
       fs = New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
 
       'Show picture. For some reason if it is not shown first it will not save later
+      Dim oldIcon As Image = picIcon.Image
       picIcon.Image = System.Drawing.Image.FromStream(fs)
+      Dim streamIcon As Image = picIcon.Image
 
       'Close file filestream
       fs.Close()
@@ -234,6 +238,8 @@ Public Class formModNetwork
 
       'Show picture again in picIcon. For some reason if it is not shown first it will not save later
       picIcon.Image = picProfileFile
+      streamIcon.Dispose()
+      If oldIcon IsNot Nothing Then oldIcon.Dispose()
 
       'show the save profile button
       btnSaveMDL.Visible = True
@@ -266,7 +272,13 @@ Public Class formModNetwork
     'copy templates dll
     fileName = ".\sub\add_hardware\acknex.dll"
     destFile = ".\acknex.dll"
-    My.Computer.FileSystem.CopyFile(fileName, destFile)
+    Try
+      My.Computer.FileSystem.CopyFile(fileName, destFile)
+    Catch ex As Exception
+      MsgBox("Can't replace acknex.dll")
+      btnSaveMDL.Visible = True
+      Exit Sub
+    End Try
 
     'fix errors with incompatible DLL
     Sleep(500) 'allow other sleep command over timer to work more accurately

@@ -11,7 +11,7 @@ Public Class formModPCB
     Dim strSelectedCurrency As String
 
     '########### tells the MESH to wait
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     Private Sub formModPCB_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Loading waits for the first Timer1 tick, so the form can show first. The tick turns the
@@ -98,6 +98,7 @@ Public Class formModPCB
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -110,9 +111,12 @@ Public Class formModPCB
         NameModel_png = "pcb" + IDnumber.ToString() + ".png"
 
         Try
-            ' Any copy failure is ignored, and the index and data files below are still written.
+            ' Any copy failure stops the save before the index and data files below are written.
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + NameModel)
         Catch ex As Exception
+            MsgBox("Can't copy model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         Try
@@ -176,26 +180,27 @@ Public Class formModPCB
         OpenFileDialog2.Filter = "MDL Files (*.mdl)|*.mdl"
         If OpenFileDialog2.ShowDialog = DialogResult.OK Then
             sourcePath = IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-
-        ' This runs even when the dialog is cancelled. The save handler treats any text except "No
-        ' Model Loaded!" as a loaded model.
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' The size limit is checked after the image has already been opened.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
             Else
                 Dim stream As FileStream
                 stream = New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
+                Dim oldIcon As Image = picIcon.Image
                 picIcon.Image = Image.FromStream(stream)
                 stream.Close()
+                Dim streamIcon As Image = picIcon.Image
 
                 picIcon.Image = picProfileFile
+                streamIcon.Dispose()
+                If oldIcon IsNot Nothing Then oldIcon.Dispose()
                 ' Saving is only offered once an icon is in picIcon, so the icon save has an image
                 ' to write.
                 btnSaveMDL.Visible = True
@@ -222,7 +227,13 @@ Public Class formModPCB
 
         Sleep(500) 'wait .5 seconds
 
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll") ' game will not run without it, the stand alone 'add hardware' app seems to break the game
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll") ' game will not run without it, the stand alone 'add hardware' app seems to break the game
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
 
         Sleep(500) 'wait .5 seconds
 

@@ -1,7 +1,7 @@
 Imports System.IO
 
 Public Class formModPowerSupply
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Public sourcePath As String = Nothing
     Private picProfileFile As Image
     Private strSelectedCurrency As String
@@ -77,6 +77,7 @@ Public Class formModPowerSupply
         '*If no files are loaded, show an error message
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
+            btnSaveMDL.Visible = True
             Exit Sub
         End If
 
@@ -91,6 +92,9 @@ Public Class formModPowerSupply
             'copy mdl to directory
             File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & sourceFILENAME)
         Catch ex As Exception
+            MsgBox("Can't copy model file")
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
         'Save picture file under the .png name
         Try
@@ -189,23 +193,27 @@ Public Class formModPowerSupply
         If (OpenFileDialog2.ShowDialog() = DialogResult.OK) Then
             ' sourcePath changes only when the dialog returns OK.
             sourcePath = System.IO.Path.GetDirectoryName(OpenFileDialog2.FileName)
+            lblFileName.Text = OpenFileDialog2.FileName
         End If
-        lblFileName.Text = OpenFileDialog2.FileName
     End Sub
 
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) Then
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
             ' If the file is over 800,000 bytes, the previous icon stays and Save is not enabled.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
             Dim fs As New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)
+            Dim oldIcon As Image = picIcon.Image
             picIcon.Image = Image.FromStream(fs)
             fs.Close()
+            Dim streamIcon As Image = picIcon.Image
             picIcon.Image = picProfileFile
+            streamIcon.Dispose()
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save is offered only once an icon has been chosen. A model is checked for on click.
             btnSaveMDL.Visible = True
         End If
@@ -230,7 +238,13 @@ Public Class formModPowerSupply
         'wait 0.5 second
         Sleep(500)
         'copy acknex to main folder
-        My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_hardware\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll")
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         ' Sleep blocks the UI thread for half a second each time.
         Sleep(500)
         'open mini_addhardware.exe

@@ -1,7 +1,7 @@
 Imports System.IO
 Public Class formModsWorldEditorAHPlane
     Public sourcePath As String = Nothing
-    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Long)
+    Declare Sub Sleep Lib "kernel32" Alias "Sleep" (ByVal dwMilliseconds As Integer)
     Private Sub txtPrice_Scroll(sender As Object, e As EventArgs) Handles txtSize.Scroll
         lblSize.Text = "Size = " & txtSize.Value
     End Sub
@@ -44,10 +44,13 @@ Public Class formModsWorldEditorAHPlane
         nubby = nubby + 1
         mdlFileNameFULL = "addplane" & nubby.ToString() & ".mdl"
         Try
-            ' The copy never overwrites. If the target exists, the error is swallowed and the
-            ' older file is kept, but the index still advances.
+            ' The copy never overwrites. If the target exists, the older file is kept and the
+            ' save stops before the index advances.
             System.IO.File.Copy(OpenFileDialog1.FileName, ".\meshes\interactive_we\" & mdlFileNameFULL)
         Catch ex As Exception
+            MsgBox("Can't copy model file: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
         End Try
 
         ' This rewrites the whole index file with only the new number.
@@ -96,7 +99,13 @@ Public Class formModsWorldEditorAHPlane
         End Try
         Sleep(500)
         ' This copy does not overwrite, so it throws if the delete above failed.
-        My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\add_we\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            btnSaveMDL.Visible = True
+            Exit Sub
+        End Try
         Sleep(500)
         Try
             Process.Start(My.Application.Info.DirectoryPath & ".\mini_addwe.exe")
