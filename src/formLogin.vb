@@ -1202,6 +1202,17 @@ Public Class formLogin
         End Try
     End Sub
 
+    Private Sub DisposeOldControls()
+        Dim oldControls(Me.Controls.Count - 1) As Control
+        Me.Controls.CopyTo(oldControls, 0)
+        components.Dispose()
+        Me.BeginInvoke(New Action(Sub()
+                                      For Each oldControl As Control In oldControls
+                                          oldControl.Dispose()
+                                      Next
+                                  End Sub))
+    End Sub
+
     Private Sub btnEnglish_Click(sender As Object, e As EventArgs) Handles btnEnglish.Click
         strSetLanguage = "English"
         Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
@@ -1210,6 +1221,7 @@ Public Class formLogin
         End Using
 
         Me.Refresh()
+        DisposeOldControls()
         Me.Controls.Clear()
         InitializeComponent()
         Me.pnlLogin_Load(e, e)
@@ -1271,6 +1283,7 @@ Public Class formLogin
             sw.WriteLine(strSetLanguage)
         End Using
 
+        DisposeOldControls()
         Me.Controls.Clear()
         InitializeComponent()
         Me.pnlLogin_Load(e, e)
@@ -1329,6 +1342,7 @@ Public Class formLogin
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
+        DisposeOldControls()
         Me.Controls.Clear()
         InitializeComponent()
         Me.pnlLogin_Load(e, e)
@@ -1388,6 +1402,7 @@ Public Class formLogin
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
+        DisposeOldControls()
         Me.Controls.Clear()
         InitializeComponent()
         Me.pnlLogin_Load(e, e)
@@ -1446,6 +1461,7 @@ Public Class formLogin
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
+        DisposeOldControls()
         Me.Controls.Clear()
         InitializeComponent()
         Me.pnlLogin_Load(e, e)
