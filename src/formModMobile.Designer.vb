@@ -240,14 +240,14 @@ Partial Class formModMobile
         'txtLevel
         '
         Me.txtLevel.BackColor = System.Drawing.SystemColors.InfoText
-        Me.txtLevel.LargeChange = 50
+        Me.txtLevel.LargeChange = 1
         Me.txtLevel.Location = New System.Drawing.Point(1306, 368)
         Me.txtLevel.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtLevel.Maximum = 9
         Me.txtLevel.Minimum = 1
         Me.txtLevel.Name = "txtLevel"
         Me.txtLevel.Size = New System.Drawing.Size(381, 69)
-        Me.txtLevel.SmallChange = 10
+        Me.txtLevel.SmallChange = 1
         Me.txtLevel.TabIndex = 513
         Me.txtLevel.Value = 1
         '

@@ -318,13 +318,13 @@ Partial Class formModUPS
         'txtLevel
         '
         Me.txtLevel.BackColor = System.Drawing.SystemColors.InfoText
-        Me.txtLevel.LargeChange = 50
+        Me.txtLevel.LargeChange = 1
         Me.txtLevel.Location = New System.Drawing.Point(871, 239)
         Me.txtLevel.Maximum = 9
         Me.txtLevel.Minimum = 1
         Me.txtLevel.Name = "txtLevel"
         Me.txtLevel.Size = New System.Drawing.Size(254, 45)
-        Me.txtLevel.SmallChange = 10
+        Me.txtLevel.SmallChange = 1
         Me.txtLevel.TabIndex = 309
         Me.txtLevel.Value = 1
         '
