@@ -104,6 +104,9 @@ Partial Public Class formOptionsControls
         'Check for duplicate key assignments (turn red if found and reset other conflicting boxes to white):
 
         'Movement Specific
+        If txtControlsCamZoomOut.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsCamZoomOut.Text = txtControlsForward.Text Then
 
             'Check for KB and Mouse legencies (may be wrong)

@@ -48,6 +48,9 @@ Partial Public Class formOptionsControls
         If txtControlsToggleBuildBreak.BackColor = Color.Red Then : MsgBox("Duplicate Key Assignments Detected!  Correct them first.") : Exit Sub : End If
         If txtControlsDebug.BackColor = Color.Red Then : MsgBox("Duplicate Key Assignments Detected!  Correct them first.") : Exit Sub : End If
 
+        If txtControlsPanRight.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsPanRight.Text = txtControlsForward.Text Then
             ' Two unassigned boxes do not count as a clash. When pan-right and the matched box are
             ' both "---Unassigned---", this branch does nothing. No colours change, and no later

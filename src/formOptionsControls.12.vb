@@ -152,6 +152,9 @@ Partial Public Class formOptionsControls
         ' boxes sharing a key, only Tilt Down and the earliest match are marked. For example, if
         ' Tilt Down, Forward and Store all hold "X", Tilt Down and Forward turn red and Store
         ' stays white.
+        If txtControlsTiltDown.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsTiltDown.Text = txtControlsForward.Text Then
             ' Any number of boxes may hold "---Unassigned---". If Tilt Down holds it and an
             ' earlier box in the chain does too, that branch is still taken and does nothing. No

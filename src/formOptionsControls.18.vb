@@ -116,6 +116,9 @@ Partial Public Class formOptionsControls
         ' decides the outcome. Only that one pair is flagged, and later fields are not compared.
         ' Example: if Forward and Store both hold the same key, only Forward turns red. The string
         ' comparison follows the file's Option Compare setting.
+        If txtControlsActionMenu.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsActionMenu.Text = txtControlsForward.Text Then
             ' Two fields that both hold "---Unassigned---" do not clash. Because the outer ElseIf
             ' has already matched, the chain still ends here. No field is recoloured and the save

@@ -152,6 +152,9 @@ Partial Public Class formOptionsControls
         ' if Backward and Stats both show the picked key, Backward and the inventory box turn red
         ' and Stats is never compared. To reach this point, every other box has passed the guard
         ' above, so none of them is red on entry.
+        If txtControlsInventory.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsInventory.Text = txtControlsForward.Text Then
             ' "---Unassigned---" is never treated as a clash. When both texts are that value, this
             ' inner If is skipped. Because the outer match has already ended the chain, nothing

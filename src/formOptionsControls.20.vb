@@ -80,6 +80,8 @@ Partial Public Class formOptionsControls
 
 
                 'No duplicate key assignments found if it gets here
+            ElseIf txtControlsWorkOrder.Text = "---Unassigned---" Then
+                btnSaveChanges.Visible = True
             ElseIf txtControlsWorkOrder.Text = txtControlsForward.Text Then
                 ' Texts are compared in a fixed order and the first equal one wins; later bindings
                 ' are not compared on this call. Two boxes that both read ---Unassigned--- are not

@@ -78,6 +78,9 @@ Partial Public Class formOptionsControls
         ' Store, ToggleChat, ToggleInspect, ToggleBuildBreak, Diagnostics, Debug. If Stats matches
         ' two actions, only the earlier one in that order is marked. The later one is found only
         ' after the first pair is resolved.
+        If txtControlsStats.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsStats.Text = txtControlsForward.Text Then
             ' Two actions left at "---Unassigned---" have equal text but do not count as a clash,
             ' so nothing is coloured. The match still ends the chain. Later comparisons are

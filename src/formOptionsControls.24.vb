@@ -48,6 +48,9 @@ Partial Public Class formOptionsControls
         If txtControlsDebug.BackColor = Color.Red Then MsgBox("Duplicate Key Assignments Detected!  Correct them first.") : Exit Sub
 
         ' Check whether the store key is already used by another function
+        If txtControlsStore.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsStore.Text = txtControlsForward.Text Then
             ' Comparison is on the displayed text. Only the first matching branch runs, so if the
             ' store key equals several functions, only the one earliest in this chain is marked

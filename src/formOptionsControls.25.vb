@@ -109,6 +109,8 @@ Partial Public Class formOptionsControls
         ElseIf txtControlsDebug.BackColor = Color.Red Then
             MsgBox("Duplicate Key Assignments Detected!  Correct them first.")
             Exit Sub
+        ElseIf txtControlsToggleChat.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
         ElseIf txtControlsToggleChat.Text = txtControlsForward.Text Then
             ' This placeholder text marks an empty binding. Two unassigned bindings compare equal
             ' but are not treated as a clash. In that case this branch does nothing: colors stay

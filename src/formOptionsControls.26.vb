@@ -100,6 +100,8 @@ Partial Public Class formOptionsControls
         ElseIf txtControlsDebug.BackColor = Drawing.Color.Red Then
             MsgBox("Duplicate Key Assignments Detected!  Correct them first.")
             Exit Sub
+        ElseIf txtControlsToggleInspect.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
         ElseIf txtControlsToggleInspect.Text = txtControlsForward.Text Then
             ' Two bindings that both read "---Unassigned---" are not a clash. When the inspect box
             ' and this binding are both unassigned, the branch is still taken and ends the chain.

@@ -238,6 +238,9 @@ Partial Public Class formOptionsControls
         ' Each comparison down to CamDown is a separate If that ends in Return. The first action
         ' in this order whose text equals the new key is the one marked. Any later action holding
         ' the same key stays white until that first clash is resolved.
+        If txtControlsToggleBuildBreak.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsToggleBuildBreak.Text = txtControlsForward.Text Then
             'ctrl key is being used elsewhere
 

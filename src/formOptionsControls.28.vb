@@ -120,6 +120,8 @@ Partial Public Class formOptionsControls
         If txtControlsDebug.BackColor = Color.Red Then
             MsgBox("Duplicate Key Assignments Detected!  Correct them first.")
             Exit Sub
+        ElseIf txtControlsDiagnostics.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
         ElseIf txtControlsDiagnostics.Text = txtControlsForward.Text Then
             ' Two actions that are both unassigned share this placeholder text, which is not a
             ' clash. The handler leaves without marking anything and without showing the save

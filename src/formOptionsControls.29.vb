@@ -126,6 +126,9 @@ Partial Public Class formOptionsControls
         ' order whose text equals the debug text is marked, even if several actions share that
         ' key. Example: if the debug key is "F1" and both Forward and Stats are "F1", only Forward
         ' turns red.
+        If txtControlsDebug.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsDebug.Text = txtControlsForward.Text Then
             ' Two fields that both read "---Unassigned---" do not count as a clash. The jump goes
             ' to the end of the sub and leaves every field and the save button unchanged. Because

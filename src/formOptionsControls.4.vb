@@ -541,6 +541,9 @@ Partial Public Class formOptionsControls
                 ' Forward's key is compared with the others in this fixed order and only the first
                 ' match is marked. If Backward and Store both share Forward's key, only Backward
                 ' turns red on this call.
+                If txtControlsForward.Text = "---Unassigned---" Then
+                    btnSaveChanges.Visible = True
+                End If
                 If txtControlsForward.Text = txtControlsBackward.Text Then
                     ' "---Unassigned---" stands for no key, and two actions with that text do not
                     ' count as a clash. Exiting here leaves every color unchanged and skips the

@@ -130,6 +130,9 @@ Partial Public Class formOptionsControls
 
         'Duplicate Hotkey check
 
+        If txtControlsBackward.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsBackward.Text = txtControlsForward.Text Then
             ' A match on "---Unassigned---" is not a clash, and this branch does nothing. Because
             ' ElseIf stops at the first match, no later action is compared, no box is recoloured

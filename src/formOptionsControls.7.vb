@@ -52,6 +52,9 @@ Partial Public Class formOptionsControls
         ' then CamZoomIn, then CamZoomOut through Debug. Each branch paints this field and its
         ' match red and the other 23 fields white. Adding an action means adding it to the guards
         ' above, to every branch's white list, and to the final reset.
+        If txtControlsStrafeLeft.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsStrafeLeft.Text = txtControlsForward.Text Then
             ' The sentinel lets any number of actions stay unassigned without counting as a clash.
             ' When the shared text is the sentinel, this branch changes nothing and the chain ends
@@ -345,10 +348,11 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
+                Exit Sub
             End If
             ' This starts a new If rather than continuing the ElseIf chain, so the
-            ' CamZoomOut-to-Debug checks below run after the CamZoomIn check above, whether or not
-            ' that check marked a pair.
+            ' CamZoomOut-to-Debug checks below run after the CamZoomIn check above only when that
+            ' check marked no pair.
             If txtControlsStrafeLeft.Text = txtControlsCamZoomOut.Text Then
                 If txtControlsStrafeLeft.Text <> "---Unassigned---" Then
                     ' Only a match with CamZoomOut reaches this point. The CamZoomIn rule at the

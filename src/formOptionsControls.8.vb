@@ -48,6 +48,9 @@ Partial Public Class formOptionsControls
         ' displayed Text, not on the selected index. A binding added to the form needs its own
         ' guard above, an entry in every branch's whitening list, its own ElseIf here and a line
         ' in the final Else, or it is never checked.
+        If txtControlsStrafeRight.Text = "---Unassigned---" Then
+            btnSaveChanges.Visible = True
+        End If
         If txtControlsStrafeRight.Text = txtControlsForward.Text Then
             ' The unassigned placeholder may sit in many fields at once and is not treated as a
             ' conflict. Exiting here skips the rest of the chain, changes no colors and leaves

@@ -75,6 +75,8 @@ Partial Public Class formOptionsControls
                 MsgBox("Duplicate Key Assignments Detected!  Correct them first.")
             ElseIf txtControlsDebug.BackColor = Color.Red Then
                 MsgBox("Duplicate Key Assignments Detected!  Correct them first.")
+            ElseIf txtControlsPanLeft.Text = "---Unassigned---" Then
+                btnSaveChanges.Visible = True
             ElseIf txtControlsPanLeft.Text = txtControlsForward.Text Then 'do not let any controls be the same
                 ' Two boxes that both read "---Unassigned---" do not count as a clash, so nothing
                 ' is marked. The chain still ends at this branch. When Pan Left is unassigned, the
