@@ -122,6 +122,7 @@ Public Class ModsTests
         Assert.Equal("add_hardware", File.ReadAllText(GamePath("acknex.dll")))
         Assert.Equal("mini_addhardware.exe | meshes\interactive\ENGINEactiveGroup.txt=" & group, LogLines().Single())
         Assert.Equal("ID = 2", Ctl(Of Label)(editor, "lblID").Text)
+        Assert.Equal(part & "-002", Ctl(Of TextBox)(editor, "txtPartNumber").Text)
     End Sub
 
     <Theory>
@@ -131,11 +132,27 @@ Public Class ModsTests
     Public Sub SaveWithoutModelIsRefused(button As String, form As String, language As String)
         WriteLine1("settings\OptionsLanguage.txt", language)
         Dim editor = OpenEditor(OpenModsHub(), button, form)
+        ' The model dialog is opened and cancelled first.
+        WithDialogs(Sub() Ctl(Of Button)(editor, "btnLoadMDL").PerformClick(), Sub(t, d) CType(d.CancelButton, Button).PerformClick())
         Choose(editor, "btnOpenIcon", iconFile)
         Assert.Equal({"Must load a model file (.mdl)"}, Save(editor))
+        Assert.True(Ctl(Of Button)(editor, "btnSaveMDL").Visible)
         Assert.Equal("0", Line1("meshes\interactive\index_" & Editors.First(Function(r) r(1) = form)(2) & ".txt"))
         Assert.False(File.Exists(GamePath("meshes\interactive\ENGINEactiveGroup.txt")))
         Assert.Empty(LogLines())
+    End Sub
+
+    ' A model file of the next ID already in place (File.Copy does not overwrite): the save stops.
+    <Fact>
+    Public Sub SaveOverExistingModelFileIsRefused()
+        File.WriteAllText(GamePath("meshes\interactive\cd1.mdl"), "older model")
+        Dim editor = OpenEditor(OpenModsHub(), "btnComputerCDDVD", "formModCD")
+        Choose(editor, "btnLoadMDL", modelFile)
+        Choose(editor, "btnOpenIcon", iconFile)
+        Assert.StartsWith("Can't copy model file: ", Save(editor).Single())
+        Assert.Equal("0", Line1("meshes\interactive\index_cd.txt"))
+        Assert.Empty(LogLines())
+        Assert.True(Ctl(Of Button)(editor, "btnSaveMDL").Visible)
     End Sub
 
     <Fact>

@@ -190,17 +190,20 @@ Public Class OptionsTests
         Next
     End Sub
 
-    ' The clash rules: "---Unassigned---" never clashes; a third action on "Mouse Scroll Wheel"
-    ' clashes with zoom in, though zoom in and zoom out share it.
+    ' The clash rules: "---Unassigned---" never clashes, and a second unassigned action can be saved
+    ' ("Save" clicks Save, which hides it); a third action on "Mouse Scroll Wheel" clashes with zoom
+    ' in, though zoom in and zoom out share it; a zoom-in clash stays marked when zoom out differs.
     <Theory>
-    <InlineData("Forward=---Unassigned---;Backward=---Unassigned---", "")>
-    <InlineData("Hotkey=Mouse Scroll Wheel", "CamZoomIn;Hotkey")>
-    Public Sub ClashRules(assignments As String, red As String)
+    <InlineData("Forward=---Unassigned---;Save;Backward=---Unassigned---", "", True)>
+    <InlineData("Hotkey=Mouse Scroll Wheel", "CamZoomIn;Hotkey", False)>
+    <InlineData("CamZoomIn=K;Save;StrafeLeft=K", "CamZoomIn;StrafeLeft", False)>
+    Public Sub ClashRules(assignments As String, red As String, saveShown As Boolean)
         Dim page = OpenControls()
         For Each a In assignments.Split(";"c)
-            Box(page, a.Split("="c)(0)).SelectedItem = a.Split("="c)(1)
+            If a = "Save" Then page.btnSaveChanges.PerformClick() Else Box(page, a.Split("="c)(0)).SelectedItem = a.Split("="c)(1)
         Next
         Assert.Equal(red, RedBoxes(page))
+        Assert.Equal(saveShown, page.btnSaveChanges.Visible)
     End Sub
 
     ' Job 4: General's More Options opens the second General page, whose navigation leads back.

@@ -108,13 +108,17 @@ Public Class WorldEditorTests
         Assert.Equal("Harbour Map", profile.comboLevel.Items(7))
     End Sub
 
-    <Fact>
-    Public Sub MissingSlotFileStopsConvertWithoutOutput()
+    ' A missing file early (Data) or late (Door) in the slot's list: the level keeps all its files.
+    <Theory>
+    <InlineData("Data")>
+    <InlineData("Door")>
+    Public Sub MissingSlotFileStopsConvertWithoutOutput(missing As String)
         WriteSlot(1, 1, "Broken")
-        File.Delete(GamePath("custom\worlds\profile1\slot1Data.txt"))
+        File.Delete(GamePath("custom\worlds\profile1\slot1" & missing & ".txt"))
         File.WriteAllText(GamePath("custom\worlds\scenarios\Level1Name.txt"), "Level 1" & vbLf)
         Dim before = Directory.GetFiles(GamePath("custom\worlds\scenarios"), "Level1*").ToDictionary(Function(p) p, Function(p) File.ReadAllText(p))
-        ConvertLevel(0, 0, 0)
+        Dim seen = WithDialogs(Sub() ConvertLevel(0, 0, 0))
+        Assert.StartsWith("The selected world could not be read: ", seen.Single())
         For Each kv In before
             Assert.Equal(kv.Value, File.ReadAllText(kv.Key))
         Next
