@@ -417,6 +417,7 @@ Partial Public Class formOptionsControls
             txtControlsToggleInspect.BackColor = Color.White
             txtControlsToggleBuildBreak.BackColor = Color.White
             txtControlsDiagnostics.BackColor = Color.White
+            Exit Sub
         End If
 
         ' Second chain, covering the remaining actions. It is reached only when no branch above
