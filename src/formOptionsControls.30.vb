@@ -31,6 +31,7 @@ Partial Public Class formOptionsControls
         txtControlsToggleInspect.BackColor = Color.White
         txtControlsToggleBuildBreak.BackColor = Color.White
         txtControlsDiagnostics.BackColor = Color.White
+        txtControlsDebug.BackColor = Color.White
     End Sub
 
     ''' <summary>
@@ -160,6 +161,11 @@ Partial Public Class formOptionsControls
         End If
 
         If txtControlsDebug.BackColor = Color.Red Then
+            MsgBox("Duplicate Key Assignments Detected!")
+            Exit Sub
+        End If
+
+        If txtControlsDiagnostics.BackColor = Color.Red Then
             MsgBox("Duplicate Key Assignments Detected!")
             Exit Sub
         End If
