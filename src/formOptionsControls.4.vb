@@ -855,12 +855,11 @@ Partial Public Class formOptionsControls
                         txtControlsToggleBuildBreak.BackColor = Color.White
                         txtControlsDiagnostics.BackColor = Color.White
                         txtControlsDebug.BackColor = Color.White
-                        ' Only this branch sets CamZoomIn red again after whitening it. When
-                        ' CamZoomIn holds "Mouse Scroll Wheel", it stays flagged alongside Forward
-                        ' and CamZoomOut, so the red checks at the top stop the next change to
-                        ' Forward.
+                        ' CamZoomIn stays white here even when it holds "Mouse Scroll Wheel",
+                        ' because reaching this branch means its key differs from Forward's, so
+                        ' only Forward and CamZoomOut are flagged.
                         If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
-                            txtControlsCamZoomIn.BackColor = Color.Red
+                            txtControlsCamZoomIn.BackColor = Color.White
                             Exit Sub
                         End If
                     ElseIf txtControlsForward.Text = txtControlsHotkey.Text Then
