@@ -135,8 +135,8 @@ Partial Public Class formOptionsControls
         End If
         If txtControlsBackward.Text = txtControlsForward.Text Then
             ' A match on "---Unassigned---" is not a clash, and this branch does nothing. Because
-            ' ElseIf stops at the first match, no later action is compared, no box is recoloured
-            ' and the save button is left as it was. An unassigned Backward therefore ends the
+            ' ElseIf stops at the first match, no later action is compared and no box is recoloured;
+            ' the save button was shown just above. An unassigned Backward therefore ends the
             ' handler at the first action in this order that is also unassigned. Only if no other
             ' action is unassigned does it reach the final Else and show the save button.
             If txtControlsBackward.Text = "---Unassigned---" Then
@@ -499,9 +499,9 @@ Partial Public Class formOptionsControls
                     ' Worked case: Backward, CamZoomIn and CamZoomOut all on "Mouse Scroll Wheel"
                     ' end with all three red. If all three share any other value, only Backward
                     ' and CamZoomOut stay red and CamZoomIn ends white. The test looks only at
-                    ' CamZoomIn's own text. So CamZoomIn also turns red when it holds "Mouse
-                    ' Scroll Wheel" while Backward matches CamZoomOut on a different key.
-                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                    ' CamZoomIn's text and requires it to equal Backward's, so CamZoomIn stays
+                    ' white when Backward matches CamZoomOut on a different key.
+                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsBackward.Text Then
                         txtControlsCamZoomIn.BackColor = Color.Red
                         Exit Sub   'dont let it blank the txtboxes
                     End If
