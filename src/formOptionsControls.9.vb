@@ -79,10 +79,8 @@ Partial Public Class formOptionsControls
                 btnSaveChanges.Visible = True
             ElseIf txtControlsPanLeft.Text = txtControlsForward.Text Then 'do not let any controls be the same
                 ' Two boxes that both read "---Unassigned---" do not count as a clash, so nothing
-                ' is marked. The chain still ends at this branch. When Pan Left is unassigned, the
-                ' first box that is also unassigned stops the comparisons, and neither the white
-                ' reset nor the save button in the final Else runs. The same holds for every
-                ' branch below.
+                ' is marked. An unassigned Pan Left never reaches this branch or those below:
+                ' the test just above shows the save button and ends the chain.
                 If txtControlsPanLeft.Text <> "---Unassigned---" Then
                     ' Both boxes of the clash are marked together. Example: Pan Left and Forward
                     ' both read the same key, so Pan Left and Forward turn red and the other 23
