@@ -372,13 +372,9 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
-                ' Only the zoom-out branch checks a third box. When pan-right equals zoom-out and
-                ' zoom-in holds "Mouse Scroll Wheel", zoom-in is turned red as well, leaving three
-                ' red boxes: pan-right, zoom-out and zoom-in. This test has to come after the
-                ' assignments above, because one of them sets zoom-in to white and would otherwise
-                ' overwrite the red. Any of the three red boxes then trips the guard at the top on
-                ' the next change.
-                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                ' PanRight's key, so it stays white when PanRight matches zoom-out on a different key.
+                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsPanRight.Text Then
                     txtControlsCamZoomIn.BackColor = Color.Red
                     Exit Sub
                 End If

@@ -456,11 +456,9 @@ Partial Public Class formOptionsControls
                     txtControlsToggleBuildBreak.BackColor = Color.White
                     txtControlsDiagnostics.BackColor = Color.White
                     txtControlsDebug.BackColor = Color.White
-                    ' The list above has just painted CamZoomIn white. When CamZoomIn holds "Mouse
-                    ' Scroll Wheel", it is turned red again, so three boxes end up red after a
-                    ' zoom-out clash. CamZoomIn then also blocks the next tilt-up change at its
-                    ' guard. No other key text gets this treatment.
-                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                    ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                    ' TiltUp's key, so it stays white when TiltUp matches zoom-out on a different key.
+                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsTiltUp.Text Then
                         txtControlsCamZoomIn.BackColor = Color.Red
                     End If
                 End If

@@ -469,11 +469,9 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
-                ' This runs after Zoom In was set white above, so Zoom In turns red again whenever
-                ' its text is exactly "Mouse Scroll Wheel". In that case the branch leaves three
-                ' boxes red: Tilt Down, Zoom Out and Zoom In. Moving this check above the white
-                ' reset would let the reset undo it.
-                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                ' TiltDown's key, so it stays white when TiltDown matches zoom-out on a different key.
+                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsTiltDown.Text Then
                     txtControlsCamZoomIn.BackColor = Color.Red
                 End If
             End If

@@ -464,11 +464,9 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
-                ' Zoom-in is turned red again whenever its text is "Mouse Scroll Wheel", even when
-                ' that differs from this box. This overrides the white set a few lines above. For
-                ' example, if this box and zoom-out share one key and zoom-in is set to the scroll
-                ' wheel, three boxes end up red.
-                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                ' CamUp's key, so it stays white when CamUp matches zoom-out on a different key.
+                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsCamUp.Text Then
                     txtControlsCamZoomIn.BackColor = Color.Red
                 End If
             ElseIf txtControlsCamUp.Text = txtControlsHotkey.Text Then

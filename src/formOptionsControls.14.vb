@@ -470,13 +470,9 @@ Partial Public Class formOptionsControls
                 txtControlsToggleBuildBreak.BackColor = Color.White
                 txtControlsDiagnostics.BackColor = Color.White
                 txtControlsDebug.BackColor = Color.White
-                ' Zoom-in is also marked whenever it holds "Mouse Scroll Wheel". It was compared
-                ' earlier in the chain, so reaching this branch means its text differs from
-                ' CamDown's. The extra red comes from this rule alone, not from a match. Three
-                ' controls are then red. Both zoom bindings must stop being red before the guard
-                ' lets a camera-down change through again, while CamDown clears its own red at the
-                ' top.
-                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                ' CamDown's key, so it stays white when CamDown matches zoom-out on a different key.
+                If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsCamDown.Text Then
                     txtControlsCamZoomIn.BackColor = Color.Red
                     Exit Sub
                 End If

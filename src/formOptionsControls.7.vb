@@ -382,11 +382,9 @@ Partial Public Class formOptionsControls
                     txtControlsToggleBuildBreak.BackColor = Color.White
                     txtControlsDiagnostics.BackColor = Color.White
                     txtControlsDebug.BackColor = Color.White
-                    ' This runs after CamZoomIn was whitened a few lines up, so this red mark is
-                    ' the one that stays. CamZoomIn turns red whenever it holds "Mouse Scroll
-                    ' Wheel", even when its text differs from this field's. If all three fields
-                    ' share that key, all three end red.
-                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                    ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                    ' StrafeLeft's key, so it stays white when StrafeLeft matches zoom-out on a different key.
+                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsStrafeLeft.Text Then
                         txtControlsCamZoomIn.BackColor = Color.Red
                     End If
                 End If

@@ -361,11 +361,9 @@ Partial Public Class formOptionsControls
             txtControlsToggleBuildBreak.BackColor = Color.White
             txtControlsDiagnostics.BackColor = Color.White
             txtControlsDebug.BackColor = Color.White
-            ' In this branch alone, zoom-in is re-marked red after the whitening when it reads
-            ' "Mouse Scroll Wheel", so three fields can end up red. This line must stay after the
-            ' zoom-in whitening line above or it would be undone. While zoom-in is red, the guard
-            ' at the top refuses the next strafe-right change until that mark is cleared.
-            If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then txtControlsCamZoomIn.BackColor = Color.Red
+            ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+            ' StrafeRight's key, so it stays white when StrafeRight matches zoom-out on a different key.
+            If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsStrafeRight.Text Then txtControlsCamZoomIn.BackColor = Color.Red
         ElseIf txtControlsStrafeRight.Text = txtControlsHotkey.Text Then
             If txtControlsStrafeRight.Text = "---Unassigned---" Then Exit Sub
             txtControlsStrafeRight.BackColor = Color.Red

@@ -397,12 +397,9 @@ Partial Public Class formOptionsControls
                     txtControlsToggleBuildBreak.BackColor = Color.White
                     txtControlsDiagnostics.BackColor = Color.White
                     txtControlsDebug.BackColor = Color.White
-                    ' When Zoom In reads "Mouse Scroll Wheel", this branch ends with three red
-                    ' boxes instead of two. Example: Pan Left and Zoom Out both read the same key
-                    ' and Zoom In reads "Mouse Scroll Wheel", so Pan Left, Zoom Out and Zoom In
-                    ' are red and the other 22 boxes are white. Zoom In's text differs from Pan
-                    ' Left's here, as it was compared above.
-                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
+                    ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                    ' PanLeft's key, so it stays white when PanLeft matches zoom-out on a different key.
+                    If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsPanLeft.Text Then
                         txtControlsCamZoomIn.BackColor = Color.Red
                     End If
                 End If
