@@ -239,11 +239,11 @@ Public Class formOptionsVideo
         End Using
 
 
-        ' The clamp runs after OptionsResolution.txt has already been written. An empty box makes
-        ' Integer.Parse throw FormatException, so only that first file is updated, and when called
-        ' from the Save button btnBack stays disabled. Typing is limited to four digits, so the
+        ' The clamp runs after OptionsResolution.txt has already been written. An empty box is
+        ' treated as below the minimum. Typing is limited to four digits, so the
         ' largest typed value is 9999, which cannot overflow Integer.
-        If Integer.Parse(txtOptionsVideoResX.Text) < 300 Then    ''''The resolution text boxes will limit the numbers to keep sizes reasonable for testing.
+        Dim iParsed As Integer
+        If Not Integer.TryParse(txtOptionsVideoResX.Text, iParsed) OrElse iParsed < 300 Then    ''''The resolution text boxes will limit the numbers to keep sizes reasonable for testing.
             txtOptionsVideoResX.Text = 300
             MessageBox.Show("Minimum X 300")
         End If
@@ -253,7 +253,7 @@ Public Class formOptionsVideo
             txtOptionsVideoResX.Text = 3840
             MessageBox.Show("Maximum X 3840")
         End If
-        If Integer.Parse(txtOptionsVideoResY.Text) < 300 Then
+        If Not Integer.TryParse(txtOptionsVideoResY.Text, iParsed) OrElse iParsed < 300 Then
             txtOptionsVideoResY.Text = 300
             MessageBox.Show("Minimum Y 300")
         End If
