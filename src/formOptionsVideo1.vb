@@ -554,6 +554,7 @@ Public Class formOptionsVideo1
         txtOptionsShaders.SelectedIndex = 2
 
         SaveOptionsVideo()
+        btnSaveVideoOptions.Visible = False
 
     End Sub
 
