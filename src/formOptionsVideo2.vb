@@ -251,6 +251,7 @@ Public Class formOptionsVideo2
     Private Sub btnOptionsVideoRestoreDefaults_Click(sender As Object, e As EventArgs) Handles btnOptionsVideoRestoreDefaults.Click
         'Call video page3 defaults
         txtOptionsRenderDistance.Value = 50
+        txtOptionsRenderDistance_Scroll(txtOptionsRenderDistance, EventArgs.Empty)
         txtOptionsAspectRatio.SelectedIndex = 0
         txtOptionsOnScreenGui.SelectedIndex = 0
         Call SaveOptionsVideo()
