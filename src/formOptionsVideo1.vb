@@ -543,6 +543,7 @@ Public Class formOptionsVideo1
         txtOptionsVideoAutoMaterial.SelectedIndex = 0
         txtOptionsAlphaSort.SelectedIndex = 2
         txtOptionsAlphaRef.Value = 255
+        txtOptionsAlphaRef_Scroll(txtOptionsAlphaRef, EventArgs.Empty)
         txtOptionsAlphaType.SelectedIndex = 0
         txtOptionsMipMapping.SelectedIndex = 3
         txtOptionsAnisotropy.SelectedIndex = 2

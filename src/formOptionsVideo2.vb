@@ -245,8 +245,7 @@ Public Class formOptionsVideo2
     End Sub
 
     ''' <summary>
-    ''' The defaults are written to disk at once. Setting SelectedIndex here also makes the save
-    ''' button visible.
+    ''' The defaults are written to disk at once, and the save button is hidden again.
     ''' </summary>
     Private Sub btnOptionsVideoRestoreDefaults_Click(sender As Object, e As EventArgs) Handles btnOptionsVideoRestoreDefaults.Click
         'Call video page3 defaults
@@ -255,6 +254,7 @@ Public Class formOptionsVideo2
         txtOptionsAspectRatio.SelectedIndex = 0
         txtOptionsOnScreenGui.SelectedIndex = 0
         Call SaveOptionsVideo()
+        btnSaveVideoOptions.Visible = False
     End Sub
 
     ''' <summary>
