@@ -77,7 +77,8 @@ Public Class OptionsTests
         Assert.False(controls.btnSaveChanges.Visible)
     End Sub
 
-    ' Job 2: a change saved on each page is in its file and comes back when the page reopens.
+    ' Job 2: a change saved on each page is in its file and comes back when the page reopens; an
+    ' emptied resolution box is saved as the minimum.
     <Fact>
     Public Sub SaveChangesOnEachPageWritesTheFileAndReopensWithIt()
         Dim general = OpenGeneral()
@@ -85,7 +86,8 @@ Public Class OptionsTests
         general.btnSaveGeneralOptions.PerformClick()
         Dim video = Go(Of formOptionsVideo)(general.btnOptionsVideo)
         video.txtOptionsFPS.SelectedItem = "2"
-        video.btnSaveVideoOptions.PerformClick()
+        video.txtOptionsVideoResX.Text = ""
+        Assert.Equal({"Minimum X 300"}, WithDialogs(Sub() video.btnSaveVideoOptions.PerformClick()).ToArray())
         Dim video1 = Go(Of formOptionsVideo1)(video.btnMoreVideoOptions)
         video1.txtOptionsVsync.SelectedItem = "On"
         video1.btnSaveVideoOptions.PerformClick()
@@ -103,8 +105,8 @@ Public Class OptionsTests
         controls.txtControlsForward.SelectedItem = "Q"
         controls.btnSaveChanges.PerformClick()
 
-        Assert.Equal({"Hard", "2", "On", "1.777", "20", "No", "Q"},
-                     {Line1("settings\OptionsDifficulty.txt"), Line1("settings\OptionsFPS.txt"), Line1("settings\OptionsVsync.txt"),
+        Assert.Equal({"Hard", "2", "300", "On", "1.777", "20", "No", "Q"},
+                     {Line1("settings\OptionsDifficulty.txt"), Line1("settings\OptionsFPS.txt"), Line1("settings\OptionsResolutionX.txt"), Line1("settings\OptionsVsync.txt"),
                       Line1("settings\OptionsResolutionAspect.txt"), Line1("settings\OptionsMusicVolume.txt"),
                       Line1("settings\OptionsMovementType3.txt"), Line1("settings\OptionsControlsForward.txt")})
 
@@ -192,11 +194,14 @@ Public Class OptionsTests
 
     ' The clash rules: "---Unassigned---" never clashes, and a second unassigned action can be saved
     ' ("Save" clicks Save, which hides it); a third action on "Mouse Scroll Wheel" clashes with zoom
-    ' in, though zoom in and zoom out share it; a zoom-in clash stays marked when zoom out differs.
+    ' in, though zoom in and zoom out share it; a zoom-in clash stays marked when zoom out differs;
+    ' a zoom-out clash on another key leaves zoom in white; Debug's clash with CamDown stays marked.
     <Theory>
     <InlineData("Forward=---Unassigned---;Save;Backward=---Unassigned---", "", True)>
     <InlineData("Hotkey=Mouse Scroll Wheel", "CamZoomIn;Hotkey", False)>
     <InlineData("CamZoomIn=K;Save;StrafeLeft=K", "CamZoomIn;StrafeLeft", False)>
+    <InlineData("CamZoomOut=K;Save;Forward=K", "CamZoomOut;Forward", False)>
+    <InlineData("Debug=Page Down", "CamDown;Debug", False)>
     Public Sub ClashRules(assignments As String, red As String, saveShown As Boolean)
         Dim page = OpenControls()
         For Each a In assignments.Split(";"c)
