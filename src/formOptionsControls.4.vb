@@ -855,11 +855,10 @@ Partial Public Class formOptionsControls
                         txtControlsToggleBuildBreak.BackColor = Color.White
                         txtControlsDiagnostics.BackColor = Color.White
                         txtControlsDebug.BackColor = Color.White
-                        ' CamZoomIn stays white here even when it holds "Mouse Scroll Wheel",
-                        ' because reaching this branch means its key differs from Forward's, so
-                        ' only Forward and CamZoomOut are flagged.
-                        If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" Then
-                            txtControlsCamZoomIn.BackColor = Color.White
+                        ' Zoom-in is marked as well only when it holds "Mouse Scroll Wheel" and that is also
+                        ' Forward's key, so it stays white when Forward matches zoom-out on a different key.
+                        If txtControlsCamZoomIn.Text = "Mouse Scroll Wheel" AndAlso txtControlsCamZoomIn.Text = txtControlsForward.Text Then
+                            txtControlsCamZoomIn.BackColor = Color.Red
                             Exit Sub
                         End If
                     ElseIf txtControlsForward.Text = txtControlsHotkey.Text Then
