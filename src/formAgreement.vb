@@ -92,7 +92,7 @@ Public Class formAgreement
         ' All four boxes must be ticked. Ticking only the terms box never proceeds.
         If chkIagree.Checked = True And chkIP.Checked = True And chkEmail.Checked = True And chkCDKEY.Checked = True Then
             ' Overwrites any earlier signature file.
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\EULA_signature.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\EULA_signature.txt")
 
                 writer.WriteLine(varID)
             End Using
@@ -125,7 +125,7 @@ Public Class formAgreement
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles btnEnglish.Click
         strSetLanguage = "English"
         ' The settings folder must already exist.
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             writer.WriteLine(strSetLanguage)
         End Using
 
@@ -141,7 +141,7 @@ Public Class formAgreement
 
     Private Sub btnGerman_Click(sender As Object, e As EventArgs) Handles btnGerman.Click
         strSetLanguage = "German"
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             writer.WriteLine(strSetLanguage)
         End Using
 
@@ -154,7 +154,7 @@ Public Class formAgreement
 
     Private Sub btnJapanese_Click(sender As Object, e As EventArgs) Handles btnJapanese.Click
         strSetLanguage = "Japanese"
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             writer.WriteLine(strSetLanguage)
         End Using
 
@@ -167,7 +167,7 @@ Public Class formAgreement
 
     Private Sub btnFrench_Click(sender As Object, e As EventArgs) Handles btnFrench.Click
         strSetLanguage = "French"
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             writer.WriteLine(strSetLanguage)
         End Using
 
@@ -180,7 +180,7 @@ Public Class formAgreement
 
     Private Sub btnSpanish_Click(sender As Object, e As EventArgs) Handles btnSpanish.Click
         strSetLanguage = "Spanish"
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             writer.WriteLine(strSetLanguage)
         End Using
 

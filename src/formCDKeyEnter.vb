@@ -7,7 +7,7 @@ Imports System.IO
 Public Class formCDKeyEnter
 
     Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSave.Click
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\CD-KEY.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\accounts\CD-KEY.txt")
             'We are writing to a text 
             sw.WriteLine(txtCDKey.Text)
         End Using

@@ -39,7 +39,7 @@ Public Class formLogin
         Dim appPath As String = (System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().CodeBase)) 'get the path
         appPath = appPath.Remove(0, 6)
         Try
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\software_path.txt"))
+            Using sw As StreamWriter = New StreamWriter(".\software_path.txt")
                 'We are writing to a text 
                 sw.WriteLine(appPath) 'Writing this application path
             End Using
@@ -61,14 +61,14 @@ Public Class formLogin
         End Try
         If strLoadUserName = "-1" Or strLoadUserName = "" Or strLoadUserName = "0" Then
             Try
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\SERIAL.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\accounts\SERIAL.txt")
                     'We are writing to a text 
                     sw.WriteLine(strSerial)
                 End Using
             Catch ex As Exception
             End Try
             Try
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\CD-KEY.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\accounts\CD-KEY.txt")
                     'We are writing to a text 
                     sw.WriteLine(CDKEY)
                 End Using
@@ -131,7 +131,7 @@ Public Class formLogin
                 If strLanguage = "Spanish" Then MsgBox("Clave del CD inválida")
                 CDKEY = "UNLICENSED SOFTWARE"
                 Try
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\CD-KEY.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\accounts\CD-KEY.txt")
                         'We are writing to a text 
                         sw.WriteLine(CDKEY)
                     End Using
@@ -175,7 +175,7 @@ Public Class formLogin
         Dim licensetype As Integer
         If picPro.Visible = True Then licensetype = 1 Else licensetype = 2
         Try
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\profile_default1.txt"))
+            Using sw As StreamWriter = New StreamWriter(".\accounts\profile_default1.txt")
                 'We are writing to a text 
                 sw.WriteLine(licensetype)
             End Using
@@ -380,7 +380,7 @@ Public Class formLogin
         Dim strInit As String = "launcher initialized"
         Try
             If My.Computer.FileSystem.FileExists(".\init.chs") = False Then
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\init.chs"))
+                Using sw As StreamWriter = New StreamWriter(".\init.chs")
                     'We are writing to a text 
                     sw.WriteLine(strInit)
                 End Using
@@ -394,12 +394,12 @@ Public Class formLogin
                 If width = 2560 And height = 1440 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1920x1080"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -407,12 +407,12 @@ Public Class formLogin
                 If width = 2560 And height = 1600 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1920x1080"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -420,12 +420,12 @@ Public Class formLogin
                 If width = 3840 And height = 2160 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1920x1080"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -433,12 +433,12 @@ Public Class formLogin
                 If width = 3440 And height = 1440 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1920x1080"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -446,12 +446,12 @@ Public Class formLogin
                 If width = 640 And height = 480 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "640x480"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -459,12 +459,12 @@ Public Class formLogin
                 If width = 800 And height = 600 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "800x600"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -473,12 +473,12 @@ Public Class formLogin
                 If width = 1024 And height = 768 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1024x768"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -487,12 +487,12 @@ Public Class formLogin
                 If width = 1280 And height = 960 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1280x960"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -500,12 +500,12 @@ Public Class formLogin
                 If width = 1280 And height = 1024 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1280x1024"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -513,12 +513,12 @@ Public Class formLogin
                 If width = 1400 And height = 1050 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1400x1050"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -526,12 +526,12 @@ Public Class formLogin
                 If width = 1600 And height = 1200 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1600x1200"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -541,12 +541,12 @@ Public Class formLogin
                 If width = 848 And height = 480 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "848x480"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -554,12 +554,12 @@ Public Class formLogin
                 If width = 960 And height = 600 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "960x600"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -567,12 +567,12 @@ Public Class formLogin
                 If width = 1088 And height = 612 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1088x612"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -580,12 +580,12 @@ Public Class formLogin
                 If width = 1280 And height = 720 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1280x720"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -594,12 +594,12 @@ Public Class formLogin
                 If width = 1366 And height = 768 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1366x768"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -608,12 +608,12 @@ Public Class formLogin
                 If width = 1600 And height = 900 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1600x900"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -622,12 +622,12 @@ Public Class formLogin
                 If width = 1920 And height = 1080 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1920x1080"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -635,12 +635,12 @@ Public Class formLogin
                 If width = 640 And height = 400 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "640x400"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -648,12 +648,12 @@ Public Class formLogin
                 If width = 960 And height = 600 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "960x600"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -661,12 +661,12 @@ Public Class formLogin
                 If width = 1280 And height = 768 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1280x768"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -674,12 +674,12 @@ Public Class formLogin
                 If width = 1280 And height = 800 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1280x800"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -687,12 +687,12 @@ Public Class formLogin
                 If width = 1600 And height = 1024 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1600x1024"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -700,12 +700,12 @@ Public Class formLogin
                 If width = 1680 And height = 1050 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1680x1050"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -713,12 +713,12 @@ Public Class formLogin
                 If width = 1920 And height = 1200 Then 'Monitor Resolution
                     intChangeScreen = 1
                     SCREENDEFAULT = "1920x1200"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENDEFAULT)
                     End Using
                     SCREENMODE = "Full Screen"
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine(SCREENMODE)
                     End Using
@@ -748,20 +748,20 @@ Public Class formLogin
                         txtResolutionMessage.Text = "Establecido por CRS debido a la compatibilidad"
                     End If
                     'use the variable to set the variable values for options
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolutionX.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolutionX.txt")
                         'We are writing to a text 
                         sw.WriteLine(width - 1)
                     End Using
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolutionY.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolutionY.txt")
                         'We are writing to a text 
                         sw.WriteLine(height - 50)
                     End Using
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                         'We are writing to a text 
                         sw.WriteLine("Window")
                     End Using
 
-                    Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                    Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                         'We are writing to a text 
                         sw.WriteLine("Custom")
                     End Using
@@ -879,12 +879,12 @@ Public Class formLogin
             If width = 640 And height = 480 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "640x480"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -892,12 +892,12 @@ Public Class formLogin
             If width = 800 And height = 600 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "800x600"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -905,12 +905,12 @@ Public Class formLogin
             If width = 1024 And height = 768 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1024x768"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -918,12 +918,12 @@ Public Class formLogin
             If width = 1280 And height = 960 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1280x960"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -931,12 +931,12 @@ Public Class formLogin
             If width = 1280 And height = 1024 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1280x1024"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -944,12 +944,12 @@ Public Class formLogin
             If width = 1400 And height = 1050 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1400x1050"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -957,12 +957,12 @@ Public Class formLogin
             If width = 1600 And height = 1200 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1600x1200"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -972,12 +972,12 @@ Public Class formLogin
             If width = 848 And height = 480 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "848x480"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -985,12 +985,12 @@ Public Class formLogin
             If width = 960 And height = 600 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "960x600"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -998,12 +998,12 @@ Public Class formLogin
             If width = 1088 And height = 612 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1088x612"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1011,12 +1011,12 @@ Public Class formLogin
             If width = 1280 And height = 720 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1280x720"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1025,12 +1025,12 @@ Public Class formLogin
             If width = 1366 And height = 768 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1366x768"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1039,12 +1039,12 @@ Public Class formLogin
             If width = 1600 And height = 900 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1600x900"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1053,12 +1053,12 @@ Public Class formLogin
             If width = 1920 And height = 1080 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1920x1080"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1066,12 +1066,12 @@ Public Class formLogin
             If width = 640 And height = 400 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "640x400"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1079,12 +1079,12 @@ Public Class formLogin
             If width = 960 And height = 600 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "960x600"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1092,12 +1092,12 @@ Public Class formLogin
             If width = 1280 And height = 768 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1280x768"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1105,12 +1105,12 @@ Public Class formLogin
             If width = 1280 And height = 800 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1280x800"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1118,12 +1118,12 @@ Public Class formLogin
             If width = 1600 And height = 1024 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1600x1024"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1131,12 +1131,12 @@ Public Class formLogin
             If width = 1680 And height = 1050 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1680x1050"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1144,12 +1144,12 @@ Public Class formLogin
             If width = 1920 And height = 1200 Then 'Monitor Resolution
                 intChangeScreen = 1
                 SCREENDEFAULT = "1920x1200"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENDEFAULT)
                 End Using
                 SCREENMODE = "Full Screen"
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine(SCREENMODE)
                 End Using
@@ -1179,20 +1179,20 @@ Public Class formLogin
                     txtResolutionMessage.Text = "Establecido por CRS debido a la compatibilidad"
                 End If
                 'use the variable to set the variable values for options
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolutionX.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolutionX.txt")
                     'We are writing to a text 
                     sw.WriteLine(width - 1)
                 End Using
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolutionY.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolutionY.txt")
                     'We are writing to a text 
                     sw.WriteLine(height - 50)
                 End Using
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
                     'We are writing to a text 
                     sw.WriteLine("Window")
                 End Using
 
-                Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+                Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
                     'We are writing to a text 
                     sw.WriteLine("Custom")
                 End Using
@@ -1215,7 +1215,7 @@ Public Class formLogin
 
     Private Sub btnEnglish_Click(sender As Object, e As EventArgs) Handles btnEnglish.Click
         strSetLanguage = "English"
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
@@ -1278,7 +1278,7 @@ Public Class formLogin
 
     Private Sub btnGerman_Click(sender As Object, e As EventArgs) Handles btnGerman.Click
         strSetLanguage = "German"
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
@@ -1338,7 +1338,7 @@ Public Class formLogin
 
     Private Sub btnJapanese_Click(sender As Object, e As EventArgs) Handles btnJapanese.Click
         strSetLanguage = "Japanese"
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
@@ -1398,7 +1398,7 @@ Public Class formLogin
     End Sub
     Private Sub btnFrench_Click(sender As Object, e As EventArgs) Handles btnFrench.Click
         strSetLanguage = "French"
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
@@ -1457,7 +1457,7 @@ Public Class formLogin
     End Sub
     Private Sub btnSpanish_Click(sender As Object, e As EventArgs) Handles btnSpanish.Click
         strSetLanguage = "Spanish"
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsLanguage.txt")
             'We are writing to a text 
             sw.WriteLine(strSetLanguage)
         End Using
@@ -1552,30 +1552,30 @@ Public Class formLogin
             txtResolutionMessage.Text = "Establecido por CRS debido a la compatibilidad"
         End If
         'use the variable to set the variable values for options
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolutionX.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolutionX.txt")
             'We are writing to a text 
             sw.WriteLine(width - 1)
         End Using
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolutionY.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolutionY.txt")
             'We are writing to a text 
             sw.WriteLine(height - 50)
         End Using
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsScreen.txt")
             'We are writing to a text 
             sw.WriteLine("Window")
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\settings\OptionsResolution.txt")
             'We are writing to a text 
             sw.WriteLine("Custom")
         End Using
         Dim strRealizeShadowsToggle As String
         strRealizeShadowsToggle = "Off"
-        Using sw2 As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsShadows.txt"))
+        Using sw2 As StreamWriter = New StreamWriter(".\settings\OptionsShadows.txt")
             'We are writing to a text 
             sw2.WriteLine(strRealizeShadowsToggle)
         End Using
-        Using sw2 As StreamWriter = New StreamWriter(Convert.ToString(".\settings\OptionsCameraFOV.txt"))
+        Using sw2 As StreamWriter = New StreamWriter(".\settings\OptionsCameraFOV.txt")
             'We are writing to a text 
             sw2.WriteLine(5000)
         End Using

@@ -98,29 +98,29 @@ Public Class formMODCerts
         End Try
 
         ' The index is rewritten even when the model or icon copy above failed.
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\index_compliance.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\index_compliance.txt")
             outputFile.WriteLine(strLine3)
         End Using
 
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             outputFile.WriteLine(txtManufacturer.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             outputFile.WriteLine(txtPartNumber.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             outputFile.WriteLine(txtData12.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             outputFile.WriteLine(txtPrice.Value)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             outputFile.WriteLine(txtLevel.Value)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             outputFile.WriteLine(txtData1.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             outputFile.WriteLine(profile_group)
         End Using
 

@@ -286,69 +286,69 @@ Public Class formModAircooled
 
         ' The index file holds the last ID used. It is rewritten here before being re-read below,
         ' so the re-read yields the new value and the form moves on to the next ID.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_aircool.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\index_aircool.txt")
             sw.WriteLine(currentIndex)
         End Using
 
         ' Write data to storage files
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Price is written as the raw slider value with no currency symbol.
             sw.WriteLine(txtPrice.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             sw.WriteLine(txtData2.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             sw.WriteLine(txtData3.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             sw.WriteLine(txtData4.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             sw.WriteLine(txtData5.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             sw.WriteLine(txtData6.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             sw.WriteLine(txtData7.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             sw.WriteLine(txtData8.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             sw.WriteLine(txtData9.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(strArea)
         End Using
 

@@ -145,50 +145,50 @@ Public Class formModCD
         End Try
 
         ' The new ID is stored only after the files are copied, so the next save moves on to cd9.
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_cd.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\index_cd.txt")
             writer.WriteLine(intNewModelIndex)
         End Using
 
         ' Each dataStorageN.txt file holds one field and is overwritten on every save. Files 1 to
         ' 9 hold manufacturer, part number, website, price, level, type, interface, colour and
         ' size.
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(strIsBroken)
         End Using
 

@@ -108,59 +108,59 @@ Public Class formModCPU
             ' probably already exists
         End Try
         ' This overwrites the index with the new ID, so the next save moves on to ID + 1.
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_cpu.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\index_cpu.txt")
             writer.WriteLine(MYindexNumber)
         End Using
         ' Each field goes to its own file, which StreamWriter overwrites. Files 1-5 hold
         ' manufacturer, part number, website, price and level; files 6-15 hold txtData1 to
         ' txtData10 in order.
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             ' The combos are DropDownList, so Text is always one of their listed items.
             writer.WriteLine(txtData1.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             writer.WriteLine(txtData7.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             writer.WriteLine(txtData8.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             writer.WriteLine(txtData9.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage15.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage15.txt")
             writer.WriteLine(txtData10.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(strLoadRemover)
         End Using
 

@@ -114,35 +114,35 @@ Public Class formModCables
         Catch ex As Exception
         End Try
         'Save new ID value as the new highest index value
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_cable.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\index_cable.txt")
             writer.WriteLine(intID)
         End Using
         'Store other values (these will be used by crs.exe, not AddHardware.exe)
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(strType)
         End Using
         'Adjust ID and part number

@@ -129,45 +129,45 @@ Public Class formModCaseSidePanel
 
             ' The counter is advanced only when the copy above succeeded. File.Copy does not
             ' overwrite, so an existing sidepanelN.mdl makes it fail.
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_sidepanel.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\index_sidepanel.txt")
                 writer.WriteLine(FileNumber)
             End Using
 
             ' Each dataStorage file is overwritten and holds one line. 1 manufacturer, 2 part
             ' number, 3 website, 4 price, 5 level, 6 colour, 7 fan slot, 8 attach.
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
                 writer.WriteLine(txtManufacturer.Text)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
                 writer.WriteLine(txtPartNumber.Text)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
                 writer.WriteLine(txtData12.Text)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
                 writer.WriteLine(txtPrice.Value)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
                 writer.WriteLine(txtLevel.Value)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
                 writer.WriteLine(txtData1.Text)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
                 writer.WriteLine(txtData2.Text)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
                 writer.WriteLine(txtData3.Text)
             End Using
 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
                 writer.WriteLine(MeshesStorage)
             End Using
 

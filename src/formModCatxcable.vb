@@ -130,55 +130,55 @@ Public Class formModCatxcable
         End Try
 
         'Saving index total
-        Using writetext7 As New StreamWriter(Convert.ToString(".\meshes\interactive\index_catxcable.txt"))
+        Using writetext7 As New StreamWriter(".\meshes\interactive\index_catxcable.txt")
             ' The counter is stored only after the copies, so the next save uses the following
             ' number.
             writetext7.WriteLine(numString12)
         End Using
 
         'Copies the data into a text file to save
-        Using writetext2 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writetext2 As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             ' Each value goes to its own dataStorageN file, overwritten on every save, and the
             ' numbering sets which field is which.
             writetext2.WriteLine(txtManufacturer.Text)
         End Using
-        Using writetext3 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writetext3 As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writetext3.WriteLine(txtPartNumber.Text)
         End Using
-        Using writetext4 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writetext4 As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writetext4.WriteLine(txtData12.Text)
         End Using
-        Using writetext5 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writetext5 As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writetext5.WriteLine(txtPrice.Value)
         End Using
-        Using writetext6 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writetext6 As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writetext6.WriteLine(txtLevel.Value)
         End Using
-        Using writetext7 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writetext7 As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writetext7.WriteLine(txtData1.Text)
         End Using
-        Using writetext8 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writetext8 As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writetext8.WriteLine(txtData2.Text)
         End Using
-        Using writetext9 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writetext9 As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writetext9.WriteLine(txtData3.Text)
         End Using
-        Using writetext10 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writetext10 As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writetext10.WriteLine(txtData4.Text)
         End Using
-        Using writetext11 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writetext11 As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writetext11.WriteLine(txtData5.Text)
         End Using
-        Using writetext12 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writetext12 As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writetext12.WriteLine(txtData6.Text)
         End Using
-        Using writetext13 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writetext13 As New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             writetext13.WriteLine(txtData7.Text)
         End Using
-        Using writetext14 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writetext14 As New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             writetext14.WriteLine(txtData8.Text)
         End Using
-        Using writetext3 As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writetext3 As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writetext3.WriteLine(strUID)
         End Using
 

@@ -131,61 +131,61 @@ Public Class formModChassis
 
 
         'SAVE NEW ID NUMBER, increase by one
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\index_chassis.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\index_chassis.txt")
             sw.WriteLine(IDnew2)
         End Using
         'SAVE NEW MANUFACTURER
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             sw.WriteLine(txtManufacturer.Text)
         End Using
         'SAVE NEW PART NUMBER
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
         'SAVE NEW WEBSITE
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
         'SAVE NEW PRICE
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             sw.WriteLine(txtPrice.Value)
         End Using
         'SAVE NEW LEVEL
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
         'SAVE NEW VARIABLES
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             sw.WriteLine(txtData1.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             sw.WriteLine(txtData2.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             sw.WriteLine(txtData3.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             sw.WriteLine(txtData4.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             sw.WriteLine(txtData5.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             sw.WriteLine(txtData6.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             sw.WriteLine(txtData7.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             sw.WriteLine(txtData8.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             sw.WriteLine(txtData9.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage15.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\dataStorage15.txt")
             sw.WriteLine(txtData10.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(IDlast)
         End Using
 

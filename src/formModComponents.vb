@@ -141,58 +141,58 @@ Public Class formModComponents
         End Try
 
         'write index_component.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\index_component.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\index_component.txt")
             ' Storing the new ID here makes it the last used ID for the next save and for the
             ' re-read below.
             outputFile.WriteLine(ID)
         End Using
 
         'Write to dataStorage1 (manufacturer) -----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             ' Each dataStorage file is overwritten with one line that holds only the current
             ' item's value.
             outputFile.WriteLine(txtManufacturer.Text)
         End Using
 
         'Write to dataStorage2 (part number)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             outputFile.WriteLine(txtPartNumber.Text)
         End Using
 
         'Write to dataStorage3 (website)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             outputFile.WriteLine(txtData12.Text)
         End Using
 
         'Write to dataStorage4 (price)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Written as the plain trackbar number, 1 to 10000, with no currency sign.
             outputFile.WriteLine(txtPrice.Value)
         End Using
 
         'Write to dataStorage5 (Level)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             ' Level range is 1 to 9, set by the trackbar.
             outputFile.WriteLine(txtLevel.Value)
         End Using
 
         'Write to dataStorage6 (extra1)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             outputFile.WriteLine(txtData1.Text)
         End Using
 
         'Write to dataStorage7 (extra2)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             outputFile.WriteLine(txtData2.Text)
         End Using
 
         'Write to dataStorage8 (extra3)-----------------------------------------------------
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             outputFile.WriteLine(txtData3.Text)
         End Using
 
         'Save integer to engine file
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             outputFile.WriteLine(strEngineActiveGroup)
         End Using
 

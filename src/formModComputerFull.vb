@@ -111,58 +111,58 @@ Public Class formModComputerFull
         End Try
         ' The index is written only after the model and icon copies, so the next save gets new
         ' file names. A failed icon save is swallowed above and still uses up the number.
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\index_desktop.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\index_desktop.txt")
             writer.WriteLine(iP1)
         End Using
         ' Each StreamWriter replaces its file, so these files only ever hold the latest computer.
         ' The numbering is fixed: 1 maker, 2 part number, 3 website, 4 price, 5 level, then 6 to
         ' 15 for txtData1 to txtData10.
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             writer.WriteLine(txtData7.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             writer.WriteLine(txtData8.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             writer.WriteLine(txtData9.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage15.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage15.txt")
             writer.WriteLine(txtData10.Text)
         End Using
-        Using writer = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(infoGroup)
         End Using
 

@@ -196,7 +196,7 @@ Public Class formModDisplay
 
         'Store Text User Inputed data into text files.
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_display.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\index_display.txt")
 
             writer.WriteLine(newFileName)
 
@@ -204,91 +204,91 @@ Public Class formModDisplay
 
         ' Each dataStorageN.txt holds one field, and the StreamWriter replaces the file's contents
         ' on every save.
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
 
             writer.WriteLine(txtManufacturer.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
 
             writer.WriteLine(txtPartNumber.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
 
             writer.WriteLine(txtData12.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
 
             writer.WriteLine(txtPrice.Value)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
 
             writer.WriteLine(txtLevel.Value)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
 
             writer.WriteLine(txtData1.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
 
             writer.WriteLine(txtData2.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
 
             writer.WriteLine(txtData3.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
 
             writer.WriteLine(txtData4.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
 
             writer.WriteLine(txtData5.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
 
             writer.WriteLine(txtData6.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage12.txt")
 
             writer.WriteLine(txtData7.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage13.txt")
 
             writer.WriteLine(txtData8.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage14.txt")
 
             writer.WriteLine(txtData9.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
 
             writer.WriteLine(groupNumber)
 

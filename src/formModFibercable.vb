@@ -149,7 +149,7 @@ Public Class formModFibercable
         End Try
 
         'Save Stuff
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_fibercable.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\index_fibercable.txt")
             writer.WriteLine(intSavedNumber)
 
         End Using
@@ -157,75 +157,75 @@ Public Class formModFibercable
         ' Each dataStorageN file holds one value on one line. 1 is manufacturer, 2 part number, 3
         ' website, 4 price, 5 level, and 6 to 13 are txtData1 to txtData8. Keep this numbering as
         ' written.
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
 
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
 
         End Using
 
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             writer.WriteLine(txtData7.Text)
 
         End Using
 
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             writer.WriteLine(txtData8.Text)
 
         End Using
 
         ' This writes the fixed code held in globals3.
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(globals3)
 
         End Using

@@ -139,58 +139,58 @@ Public Class formModHD
 
 
         ' Write Information
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_hd.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\index_hd.txt")
             ' The index file stores the last ID used, so the next read of it gives N and the next
             ' part becomes N+1.
             writer.WriteLine(intTemp)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
         End Using
 
         ' This form always writes the same group value.
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(strType)
         End Using
 

@@ -132,52 +132,52 @@ Public Class formModKVMTray
 
 
     'save new entry numbers
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\index_kvmtray.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\index_kvmtray.txt")
       outputFile.WriteLine(intNewFileNumber)
     End Using
 
     'save datastorage files
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
       outputFile.WriteLine(txtManufacturer.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
       outputFile.WriteLine(txtPartNumber.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
       outputFile.WriteLine(txtData12.Text) 'website
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
       outputFile.WriteLine(txtPrice.Value) 'price
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
       outputFile.WriteLine(txtLevel.Value) 'level
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
       outputFile.WriteLine(txtData1.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
       outputFile.WriteLine(txtData2.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
       outputFile.WriteLine(txtData3.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
       outputFile.WriteLine(txtData4.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
       outputFile.WriteLine(txtData5.Text)
     End Using
 
-    Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+    Using outputFile As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
       outputFile.WriteLine(strGroupNumber)
     End Using
 

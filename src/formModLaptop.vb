@@ -151,66 +151,66 @@ Public Class formModLaptop
         End Try
 
         'save index number
-        Using outputFile0 As New StreamWriter(Convert.ToString(".\meshes\interactive\index_laptop.txt"))
+        Using outputFile0 As New StreamWriter(".\meshes\interactive\index_laptop.txt")
             ' The index is rewritten only after the model and icon are written, and it holds the
             ' number used for their names.
             outputFile0.WriteLine(numb)
         End Using
 
         'save manufacturer
-        Using outputFile1 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using outputFile1 As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             outputFile1.WriteLine(txtManufacturer.Text)
         End Using
 
         'save part number
-        Using outputFile2 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using outputFile2 As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             outputFile2.WriteLine(txtPartNumber.Text)
         End Using
 
         'save website
-        Using outputFile3 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using outputFile3 As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             outputFile3.WriteLine(txtData12.Text)
         End Using
 
         'save price
-        Using outputFile4 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using outputFile4 As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Only the plain slider number is stored, with no currency sign.
             outputFile4.WriteLine(txtPrice.Value)
         End Using
 
         'save level
-        Using outputFile5 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using outputFile5 As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             outputFile5.WriteLine(txtLevel.Value)
         End Using
 
         'save other data
-        Using outputFile6 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using outputFile6 As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             outputFile6.WriteLine(txtData1.Text)
         End Using
 
-        Using outputFile7 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using outputFile7 As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             outputFile7.WriteLine(txtData2.Text)
         End Using
 
-        Using outputFile8 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using outputFile8 As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             outputFile8.WriteLine(txtData3.Text)
         End Using
 
-        Using outputFile9 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using outputFile9 As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             outputFile9.WriteLine(txtData4.Text)
         End Using
 
-        Using outputFile10 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using outputFile10 As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             outputFile10.WriteLine(txtData5.Text)
         End Using
 
-        Using outputFile11 As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using outputFile11 As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             outputFile11.WriteLine(txtData6.Text)
         End Using
 
 
         'save category setting
-        Using outputFile13 As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using outputFile13 As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             ' Category "16" is written on every save, whatever was picked.
             outputFile13.WriteLine(category)
         End Using

@@ -120,43 +120,43 @@ Public Class formModMediaconverters
 
         ' The index is rewritten with the new ID only after the model and icon copies, so a later
         ' open or save moves on to the next number.
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\index_mediaconverter.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\index_mediaconverter.txt")
             writer.WriteLine(INTstrValueToUseForItem)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
 
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(DefaultValue4)
         End Using
 

@@ -130,36 +130,36 @@ Public Class formModMobile
         End Try
 
         ' Overwritten with the new ID, so the next save uses one higher.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_mobile.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\index_mobile.txt")
             sw.WriteLine(profileIDint)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Only the number (1 to 2000) is stored, without the currency symbol.
             sw.WriteLine(txtPrice.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(simpleNum)
         End Using
 

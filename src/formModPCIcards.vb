@@ -125,41 +125,41 @@ Public Class formModPCIcards
         End Try
 
         '# Update the index
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\index_pci.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\index_pci.txt")
             writer.WriteLine(IDnumber)
         End Using
         '# Update dataStorage1.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage1.txt")
             ' Each StreamWriter replaces its file, so these files only ever hold the latest card.
             ' The file numbers 1 to 7 match the small grey numbers beside the fields.
             writer.WriteLine(txtManufacturer.Text)
         End Using
         '# Update dataStorage2.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
         '# Update dataStorage3.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
         '# Update dataStorage4.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
         '# Update dataStorage5.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
         '# Update dataStorage6.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
         '# Update dataStorage7.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
         '# Update ENGINEactiveGroup.txt
-        Using writer As New System.IO.StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New System.IO.StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(strGroupWithEngine)
         End Using
 

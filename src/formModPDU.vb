@@ -144,53 +144,53 @@ Public Class formModPDU
         End Try
 
         ' Each StreamWriter overwrites its file with a single line.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_pdu.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\index_pdu.txt")
             sw.WriteLine(intMDLID)
         End Using
 
         ' The file numbers follow the field order: 1 maker, 2 part number, 3 website, 4 price, 5
         ' level, 6 to 10 the five dropdowns.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             sw.WriteLine(txtPrice.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             sw.WriteLine(txtData2.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             sw.WriteLine(txtData3.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             sw.WriteLine(txtData4.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             sw.WriteLine(txtData5.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(strGroupNumber)
         End Using
 

@@ -121,41 +121,41 @@ Public Class formModPeripherals
         End Try
         ' The index is rewritten only after the files are copied, because their names were derived
         ' from the old value.
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_periph.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\index_periph.txt")
             writer.WriteLine(intFileVerNum)
         End Using
 
         ' Each field goes to its own numbered file: 1 manufacturer, 2 part number, 3 website, 4
         ' price, 5 level, 6 device, 7 interface.
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
 
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(strAssemblyGroup)
         End Using
 

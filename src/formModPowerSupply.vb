@@ -103,75 +103,75 @@ Public Class formModPowerSupply
         Catch ex As Exception
         End Try
         '*Create new text file to store current item's index number
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_psu.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\index_psu.txt")
             ' The helper reads the index and the dataStorage files written below, so each write
             ' replaces the whole file with a single line.
             writer.WriteLine(x)
         End Using
         '*Create new text file to store current item's manufacturer
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
         '*Create new text file to store current item's part number
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
         '*Create new text file to store current item's website
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
         '*Create new text file to store current item's price value
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Price is written as the bare slider number (1 to 1000), with no currency sign.
             writer.WriteLine(txtPrice.Value)
         End Using
         '*Create new text file to store current item's level value
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             ' Level is the slider value, 1 to 9.
             writer.WriteLine(txtLevel.Value)
         End Using
         '*Create new text file to store current item's custom value 1 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
         '*Create new text file to store current item's custom value 2 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
         '*Create new text file to store current item's custom value 3 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
         '*Create new text file to store current item's custom value 4 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
         '*Create new text file to store current item's custom value 5 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
         End Using
         '*Create new text file to store current item's custom value 6 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
         End Using
         '*Create new text file to store current item's custom value 7 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             writer.WriteLine(txtData7.Text)
         End Using
         '*Create new text file to store current item's custom value 8 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             writer.WriteLine(txtData8.Text)
         End Using
         '*Create new text file to store current item's custom value 9 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             writer.WriteLine(txtData9.Text)
         End Using
         '*Create new text file to store current item's custom value 10 from the 12 available
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage15.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\dataStorage15.txt")
             writer.WriteLine(txtData10.Text)
         End Using
         '*Create new text file to store current item's group value for categories
-        Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             ' This is always "33" for this form.
             writer.WriteLine(categoryGROUP)
         End Using

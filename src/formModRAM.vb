@@ -107,49 +107,49 @@ Public Class formModRAM
         Try : picIcon.Image.Save(".\meshes\interactive\" & strPicFileName, System.Drawing.Imaging.ImageFormat.Bmp) : Catch ex As Exception : End Try
 
         'save the new index file with the new part id
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\index_ram.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\index_ram.txt")
             outputFile.WriteLine(intPartNumber)
         End Using
 
         'save the text data to data text files for the common menu
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             outputFile.WriteLine(txtManufacturer.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             outputFile.WriteLine(txtPartNumber.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             outputFile.WriteLine(txtData12.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             outputFile.WriteLine(txtPrice.Value)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             outputFile.WriteLine(txtLevel.Value)
         End Using
 
         'save the text data to data text files for the specific object menu
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             outputFile.WriteLine(txtData1.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             outputFile.WriteLine(txtData2.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             outputFile.WriteLine(txtData3.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             outputFile.WriteLine(txtData4.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             outputFile.WriteLine(txtData5.Text)
         End Using
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             outputFile.WriteLine(txtData6.Text)
         End Using
 
         'save the model active group to the game folder
-        Using outputFile As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using outputFile As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             outputFile.WriteLine(strMDLactivegroup)
         End Using
 

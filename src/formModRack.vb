@@ -134,69 +134,69 @@ Public Class formModRack
         End Try
 
         'save new incremented baseID to index_rack.txt
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\index_rack.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\index_rack.txt")
             Call sw.WriteLine(intBaseID)
         End Using
 
         'manufacturer
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             Call sw.WriteLine(txtManufacturer.Text)
         End Using
 
         'part number
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             Call sw.WriteLine(txtPartNumber.Text)
         End Using
 
         'website
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             Call sw.WriteLine(txtData12.Text)
         End Using
 
         'price
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Stored as the bare number from 1 to 8000, with no currency sign.
             Call sw.WriteLine(txtPrice.Value)
         End Using
 
         'level
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             Call sw.WriteLine(txtLevel.Value)
         End Using
 
         'dataStorage6 - Rack type
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             Call sw.WriteLine(txtData1.Text)
         End Using
 
         'dataStorage7 - Rack units
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             ' The shown text, such as "4RU", is stored, not the list index.
             Call sw.WriteLine(txtData2.Text)
         End Using
 
         'dataStorage8 - Color
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             Call sw.WriteLine(txtData3.Text)
         End Using
 
         'dataStorage9 - Rail Type
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             Call sw.WriteLine(txtData4.Text)
         End Using
 
         'dataStorage10 - Is it on casters
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             Call sw.WriteLine(txtData5.Text)
         End Using
 
         'dataStorage11 - door type 
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             Call sw.WriteLine(txtData6.Text)
         End Using
 
         'save Engine active group only to ENGINEactiveGroup.txt
-        Using sw As StreamWriter = New StreamWriter(System.Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             Call sw.WriteLine(strProfileGroup)
         End Using
 

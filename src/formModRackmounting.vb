@@ -124,7 +124,7 @@ Public Class formModRackmounting
         End Try
 
         'update id number.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_mounting.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\index_mounting.txt")
             ' The index is written only after the model and icon steps, so the next save moves on
             ' to a new ID.
             sw.WriteLine(i)
@@ -132,36 +132,36 @@ Public Class formModRackmounting
 
         ' Each dataStorage file is overwritten with a single line per save: 1 maker, 2 part
         ' number, 3 website, 4 price, 5 level, 6 type, 7 rack units.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt")) 'Common Properties
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt") 'Common Properties
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             sw.WriteLine(txtPrice.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt")) 'Type
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt") 'Type
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             sw.WriteLine(txtData2.Text)
         End Using
 
         '=========================================================         Group--SUBFOLDER NUMBER SECTION
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(strFolderGroupNumber)
         End Using
 

@@ -145,51 +145,51 @@ Public Class formModServer
         End Try
 
         'Export settings to addhardware script files
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\index_server.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\index_server.txt")
             writer.WriteLine(readText4)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
         ' The file number maps to a field. dataStorage4 holds the raw price slider value (1 to
         ' 20000), and dataStorage5 holds the level (1 to 9).
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage12.txt")
             writer.WriteLine(txtData7.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\dataStorage13.txt")
             writer.WriteLine(txtData8.Text)
         End Using
-        Using writer As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer As New IO.StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(intGroupActive)
         End Using
 

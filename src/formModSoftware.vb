@@ -125,38 +125,38 @@ Public Class formModSoftware
 
 
             'Data storage files
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\index_software.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\index_software.txt")
                 ' This makes the new item's ID the stored last-used ID. The re-read below then
                 ' gives the following ID, so each save moves the counter by exactly one.
                 writer.WriteLine(strValueTemp)
             End Using
             ' Each dataStorageN file holds one field on one line. The N-to-field order is fixed by
             ' these writes.
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
                 writer.WriteLine(txtManufacturer.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
                 writer.WriteLine(txtPartNumber.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
                 writer.WriteLine(txtData12.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
                 writer.WriteLine(txtPrice.Value)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
                 writer.WriteLine(txtLevel.Value)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
                 writer.WriteLine(txtData1.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
                 writer.WriteLine(txtData2.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
                 writer.WriteLine(txtData3.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
                 writer.WriteLine(profileType)
             End Using
 

@@ -162,56 +162,56 @@ Public Class formModThreads
 
         'Update textfile with new ID value
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\index_threads.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\index_threads.txt")
             ' Written after the copies, so the ID is used up even if the icon copy failed.
             sw.WriteLine(intName)
         End Using
 
         'Save common properties
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))        'Manufacturer
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage1.txt")        'Manufacturer
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))        'Part Number
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage2.txt")        'Part Number
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))        'Website
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage3.txt")        'Website
             sw.WriteLine(txtData12.Text)
         End Using
 
         'Save game properties
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))        'Price
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage4.txt")        'Price
             ' Stores the bare slider number (1 to 1000) with no currency symbol. Level is likewise
             ' stored as 1 to 9.
             sw.WriteLine(txtPrice.Value)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))        'Level
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage5.txt")        'Level
             sw.WriteLine(txtLevel.Value)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))        'Distribution
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage6.txt")        'Distribution
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))        'Type of Hardware
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage7.txt")        'Type of Hardware
             sw.WriteLine(txtData2.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))        'Length
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage8.txt")        'Length
             sw.WriteLine(txtData3.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))        'Diameter
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage9.txt")        'Diameter
             sw.WriteLine(txtData4.Text)
         End Using
 
         'Save Category
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))        'Category
+        Using sw As New IO.StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")        'Category
             sw.WriteLine(strCategory)
         End Using
 

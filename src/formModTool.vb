@@ -128,7 +128,7 @@ Public Class formModTool
 
 
         'SAVE ALL DATA
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\index_tool.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\index_tool.txt")
             ' This write is what advances the counter, so it must come after the model and icon
             ' are saved under the same number. The next tool then gets the next number.
             writer.WriteLine(intvalue35)
@@ -136,51 +136,51 @@ Public Class formModTool
 
         ' Each dataStorageN.txt is replaced with one value, so only the latest tool's fields
         ' remain. The file number decides which field is stored where.
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             writer.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             writer.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             writer.WriteLine(txtData12.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             writer.WriteLine(txtPrice.Value)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             writer.WriteLine(txtLevel.Value)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             writer.WriteLine(txtData1.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             writer.WriteLine(txtData2.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             writer.WriteLine(txtData3.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             writer.WriteLine(txtData4.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             writer.WriteLine(txtData5.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             writer.WriteLine(txtData6.Text)
         End Using
 
-        Using writer = New StreamWriter(System.Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using writer = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             writer.WriteLine(newItemType)
         End Using
 

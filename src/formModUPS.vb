@@ -125,65 +125,65 @@ Public Class formModUPS
         End Try
 
         'Update the new ID
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\index_ups.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\index_ups.txt")
             ' The index is written before the numbered files, so it advances even if a later write
             ' fails.
             sw.WriteLine(intNewIndexValue)
         End Using
 
         'create data storage files (12 files) to bin mod items
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage1.txt")
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
         ' Each value goes to a fixed numbered file that is overwritten on every save. Keep the
         ' numbering of these files unchanged.
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage4.txt")
             sw.WriteLine(txtPrice.Value)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage6.txt")
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage7.txt")
             sw.WriteLine(txtData2.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage8.txt")
             sw.WriteLine(txtData3.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage9.txt")
             sw.WriteLine(txtData4.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage10.txt")
             sw.WriteLine(txtData5.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage11.txt")
             sw.WriteLine(txtData6.Text)
         End Using
 
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\dataStorage12.txt")
             sw.WriteLine(txtData7.Text)
         End Using
 
         'add the new UPS to the list
-        Using sw As New IO.StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As New IO.StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(strGroup)
         End Using
 

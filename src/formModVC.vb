@@ -148,81 +148,81 @@ Public Class formModVC
 
         '----------------------------------------------------------------------------------------
         ' Save ID of item
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\index_gpu.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\index_gpu.txt")
             ' The new ID becomes the last used ID, so the next read adds one to it.
             sw.WriteLine(FILE_ID)
         End Using
 
         ' Save company/manufacturer
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             sw.WriteLine(txtManufacturer.Text)
         End Using
 
         ' Save Partnumber
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             sw.WriteLine(txtPartNumber.Text)
         End Using
 
         ' Save website
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             sw.WriteLine(txtData12.Text)
         End Using
 
         ' Save Price
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' Only the raw number is stored, with no currency symbol.
             sw.WriteLine(txtPrice.Value)
         End Using
 
         ' Save Level
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             sw.WriteLine(txtLevel.Value)
         End Using
 
         ' Save other data
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             sw.WriteLine(txtData1.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             sw.WriteLine(txtData2.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             sw.WriteLine(txtData3.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             sw.WriteLine(txtData4.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             sw.WriteLine(txtData5.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             sw.WriteLine(txtData6.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             sw.WriteLine(txtData7.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             sw.WriteLine(txtData8.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             sw.WriteLine(txtData9.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage15.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\dataStorage15.txt")
             sw.WriteLine(txtData10.Text)
         End Using
 
         ' Update group file
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             sw.WriteLine(setTextLine)
         End Using
 

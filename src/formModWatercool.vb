@@ -122,55 +122,55 @@ Public Class formModWatercool
 
         ' The index is rewritten only after the model and icon copies, and it is written even if
         ' the icon save failed.
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\index_watercool.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\index_watercool.txt")
             fWrite.WriteLine(intIndex)
         End Using
         ' now we save all our text boxes to corresponding files so the add hardware app can read them
 
         ' manufacturer
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             fWrite.WriteLine(txtManufacturer.Text)
         End Using
         ' part number
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             fWrite.WriteLine(txtPartNumber.Text)
         End Using
         ' website
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             fWrite.WriteLine(txtData12.Text)
         End Using
         ' price
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             ' The price is written as the raw trackbar value, from 1 to 1000.
             fWrite.WriteLine(txtPrice.Value)
         End Using
         ' level
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             ' The level is the trackbar value, from 1 to 9.
             fWrite.WriteLine(txtLevel.Value)
         End Using
         ' data 1
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             fWrite.WriteLine(txtData1.Text)
         End Using
         ' data 2
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             fWrite.WriteLine(txtData2.Text)
         End Using
         ' data 3
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             fWrite.WriteLine(txtData3.Text)
         End Using
         ' data 4
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             fWrite.WriteLine(txtData4.Text)
         End Using
         ' data 5
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             fWrite.WriteLine(txtData5.Text)
         End Using
         ' This file always receives the fixed value held in intCost.
-        Using fWrite As New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using fWrite As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             fWrite.WriteLine(intCost)
         End Using
         ' show the next index number so user can make another

@@ -144,74 +144,74 @@ Public Class formModsMotherboard
 
         ' The index must be rewritten before it is reread below, so that the ID shown afterwards
         ' moves on to the next free number.
-        Using fileOutput = New StreamWriter(Convert.ToString(".\meshes\interactive\index_mb.txt"))
+        Using fileOutput = New StreamWriter(".\meshes\interactive\index_mb.txt")
             fileOutput.WriteLine(intActualID)
         End Using
 
-        Using fileOutput2 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage1.txt"))
+        Using fileOutput2 = New StreamWriter(".\meshes\interactive\dataStorage1.txt")
             fileOutput2.WriteLine(txtManufacturer.Text)
         End Using
 
-        Using fileOutput3 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage2.txt"))
+        Using fileOutput3 = New StreamWriter(".\meshes\interactive\dataStorage2.txt")
             fileOutput3.WriteLine(txtPartNumber.Text)
         End Using
 
-        Using fileOutput4 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage3.txt"))
+        Using fileOutput4 = New StreamWriter(".\meshes\interactive\dataStorage3.txt")
             fileOutput4.WriteLine(txtData12.Text)
         End Using
 
-        Using fileOutput5 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage4.txt"))
+        Using fileOutput5 = New StreamWriter(".\meshes\interactive\dataStorage4.txt")
             fileOutput5.WriteLine(txtPrice.Value)
         End Using
 
-        Using fileOutput6 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage5.txt"))
+        Using fileOutput6 = New StreamWriter(".\meshes\interactive\dataStorage5.txt")
             fileOutput6.WriteLine(txtLevel.Value)
         End Using
 
         ' dataStorage1 to dataStorage15 each hold one field, matching the small numbers 1 to 15
         ' shown beside the controls. Each save overwrites them.
-        Using fileOutput7 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage6.txt"))
+        Using fileOutput7 = New StreamWriter(".\meshes\interactive\dataStorage6.txt")
             fileOutput7.WriteLine(txtData1.Text) 'form factor
         End Using
 
-        Using fileOutput8 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage7.txt"))
+        Using fileOutput8 = New StreamWriter(".\meshes\interactive\dataStorage7.txt")
             fileOutput8.WriteLine(txtData2.Text) 'cpu socket type
         End Using
 
-        Using fileOutput9 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage8.txt"))
+        Using fileOutput9 = New StreamWriter(".\meshes\interactive\dataStorage8.txt")
             fileOutput9.WriteLine(txtData3.Text) 'hard drive interface
         End Using
 
-        Using fileOutput10 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage9.txt"))
+        Using fileOutput10 = New StreamWriter(".\meshes\interactive\dataStorage9.txt")
             fileOutput10.WriteLine(txtData4.Text) 'ps2 interface
         End Using
 
-        Using fileOutput11 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage10.txt"))
+        Using fileOutput11 = New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             fileOutput11.WriteLine(txtData5.Text) 'cpu type
         End Using
 
-        Using fileOutput12 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage11.txt"))
+        Using fileOutput12 = New StreamWriter(".\meshes\interactive\dataStorage11.txt")
             fileOutput12.WriteLine(txtData6.Text) 'memory slots type
         End Using
 
-        Using fileOutput13 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage12.txt"))
+        Using fileOutput13 = New StreamWriter(".\meshes\interactive\dataStorage12.txt")
             fileOutput13.WriteLine(txtData7.Text) 'max memory
         End Using
 
-        Using fileOutput14 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage13.txt"))
+        Using fileOutput14 = New StreamWriter(".\meshes\interactive\dataStorage13.txt")
             fileOutput14.WriteLine(txtData8.Text) 'has onboard video
         End Using
 
-        Using fileOutput15 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage14.txt"))
+        Using fileOutput15 = New StreamWriter(".\meshes\interactive\dataStorage14.txt")
             fileOutput15.WriteLine(txtData9.Text) 'has usb support
         End Using
 
-        Using fileOutput16 = New StreamWriter(Convert.ToString(".\meshes\interactive\dataStorage15.txt"))
+        Using fileOutput16 = New StreamWriter(".\meshes\interactive\dataStorage15.txt")
             fileOutput16.WriteLine(txtData10.Text) 'has pci support
         End Using
 
         ' This file is rewritten with the same value on every save.
-        Using fileOutput17 = New StreamWriter(Convert.ToString(".\meshes\interactive\ENGINEactiveGroup.txt"))
+        Using fileOutput17 = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
             fileOutput17.WriteLine(CPUFabric)
         End Using
 

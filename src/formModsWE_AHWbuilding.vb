@@ -68,29 +68,29 @@ Public Class formModsWE_AHWbuilding
             End Try
 
             'Set latest MDL value
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addbuilding.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\index_addbuilding.txt")
                 ' Write the index only after the model name is built from it, so the saved number
                 ' matches the copied file name.
                 writer.WriteLine(iMDL)
             End Using
 
             'Save item name
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
                 writer.WriteLine(txtItemName.Text)
             End Using
 
             'Save passable
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe2.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe2.txt")
                 writer.WriteLine(txtPassable.Text)
             End Using
 
             'Save initial size
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe3.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe3.txt")
                 writer.WriteLine(txtSize.Value)
             End Using
 
             'Save New Group Num 
-            Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+            Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
                 writer.WriteLine(TexNum)
             End Using
 

@@ -63,20 +63,20 @@ Public Class formModsWE_AHWdoors
 
 
 
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_adddoor.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive_we\index_adddoor.txt")
                 writer.WriteLine(myInt)
             End Using
 
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
                 writer.WriteLine(txtItemName.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe2.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive_we\dataStoragewe2.txt")
                 writer.WriteLine(txtPassable.Text)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe3.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive_we\dataStoragewe3.txt")
                 writer.WriteLine(txtSize.Value)
             End Using
-            Using writer As New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+            Using writer As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
                 writer.WriteLine(workingData)
             End Using
 

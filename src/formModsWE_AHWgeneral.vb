@@ -61,24 +61,24 @@ Public Class formModsWE_AHWgeneral
 
         ' The stored index moves to the ID just used, so rereading it below shows the following
         ' one.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addgeneral.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive_we\index_addgeneral.txt")
             sw.WriteLine(i)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             sw.WriteLine(txtItemName.Text)
         End Using
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe2.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe2.txt")
             ' DropDownList allows only "No" or "Yes", so one of those words is written.
             sw.WriteLine(txtPassable.Text)
         End Using
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe3.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe3.txt")
             sw.WriteLine(txtSize.Value)
         End Using
 
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
             sw.WriteLine(line)
         End Using
 

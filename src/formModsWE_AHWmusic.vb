@@ -55,18 +55,18 @@ Public Class formModsWE_AHWmusic
         End Try
 
         'Save text data ID
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addmusic.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\index_addmusic.txt")
             'Write actual info here:
             writer.WriteLine(ident)
         End Using
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             'Write actual info here:
             writer.WriteLine(txtItemName.Text)
         End Using
 
 
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")) '1 = teleporter  2 = sign  3 = key =4 mdl 5=soundedit 6 =music
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt") '1 = teleporter  2 = sign  3 = key =4 mdl 5=soundedit 6 =music
             'Write actual info here:
             writer.WriteLine(customURL)
         End Using

@@ -46,19 +46,19 @@ Public Class formModsWE_AHWoutlets
             Return
         End Try
         ' Overwrites the index with the new ID, so the next read yields one higher.
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addoutlet.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\index_addoutlet.txt")
             sw.WriteLine(AllID)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             sw.WriteLine(txtItemName.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe2.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\dataStoragewe2.txt")
             sw.WriteLine(txtPassable.Text)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe3.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\dataStoragewe3.txt")
             sw.WriteLine(txtSize.Value)
         End Using
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
             sw.WriteLine(tpageID)
         End Using
         'reset the ID detecter to reveal new ID

@@ -63,31 +63,31 @@ Public Class formModsWE_AHWplants
         'write changes
 
         ' Save new ID number to file
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addtrees.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\index_addtrees.txt")
             ' This must be written before the refresh below, which reads it back to show the ID
             ' after this one.
             sw.WriteLine(txtID)
         End Using
 
         ' Save Name
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             sw.WriteLine(txtItemName.Text)
         End Using
 
         ' Save passable
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe2.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\dataStoragewe2.txt")
             ' Saves the text "No" or "Yes", not the index.
             sw.WriteLine(txtPassable.Text)
         End Using
 
         ' Save size
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe3.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\dataStoragewe3.txt")
             ' Always from 1 to 200, the trackbar's range.
             sw.WriteLine(txtSize.Value)
         End Using
 
         ' Save Type Value
-        Using sw As New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+        Using sw As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
             sw.WriteLine(txtValue)
         End Using
 

@@ -58,17 +58,17 @@ Public Class formModsWE_AHWsound
 
         ' This overwrites the index with the ID just used, so the re-read below shows the
         ' following free ID.
-        Using writetext As New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addsound.txt"))
+        Using writetext As New StreamWriter(".\meshes\interactive_we\index_addsound.txt")
             writetext.WriteLine(nexID)
         End Using
 
         'Write Name to Storage:'
-        Using writetext As New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+        Using writetext As New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             writetext.WriteLine(txtItemName.Text)
         End Using
 
         'Write g1 file:'
-        Using writetext As New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+        Using writetext As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
             writetext.WriteLine(g1)
         End Using
 

@@ -54,19 +54,19 @@ Public Class formModsWorldEditorAHPlane
         End Try
 
         ' This rewrites the whole index file with only the new number.
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\index_addplane.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\index_addplane.txt")
             writer.WriteLine(nubby)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe1.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             writer.WriteLine(txtItemName.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe2.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe2.txt")
             writer.WriteLine(txtPassable.Text)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\dataStoragewe3.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe3.txt")
             writer.WriteLine(txtSize.Value)
         End Using
-        Using writer As StreamWriter = New StreamWriter(Convert.ToString(".\meshes\interactive_we\ENGINEactiveGroupWE.txt"))
+        Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
             writer.WriteLine(itemID)
         End Using
 

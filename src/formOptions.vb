@@ -650,7 +650,7 @@ Public Class formOptions
         Dim optionsActionTime As String = txtOptionsGeneralActionTime.Text
 
         'save form options
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsDifficulty.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsDifficulty.txt")
             ' A StreamWriter built from a path replaces the whole file, and WriteLine ends it with
             ' a line break. Load reads back only the first line.
             writer.WriteLine(optionsDifficulty)
@@ -661,58 +661,58 @@ Public Class formOptions
         ' alerts to many files under settings being updated at once, and these pauses keep the
         ' writes apart.
         Sleep(250)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsMovementSpeedMod.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsMovementSpeedMod.txt")
             writer.WriteLine(optionsMSM)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsClickDistance.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsClickDistance.txt")
             ' This is the raw track bar value in thousandths of a meter, which Load parses back
             ' with Integer.Parse.
             writer.WriteLine(optionsClickDist)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsEnableSky.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsEnableSky.txt")
             writer.WriteLine(optionsSkyEnabled)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsSkyColor.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsSkyColor.txt")
             writer.WriteLine(optionsSkyColorValue)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsWeather.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsWeather.txt")
             writer.WriteLine(optionsWeatherValue)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsSun.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsSun.txt")
             writer.WriteLine(optionsSunOption)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsShowTrees.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsShowTrees.txt")
             writer.WriteLine(optionsShowTreesOption)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsDayNightCycle.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsDayNightCycle.txt")
             writer.WriteLine(optionsDayNightCycleOption)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsTime.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsTime.txt")
             writer.WriteLine(optionsTimeOption)
         End Using
         Sleep(400)
         ' This file also picks the label language the next time Load runs.
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsLanguage.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsLanguage.txt")
             writer.WriteLine(optionsLanguageOption)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsCurrency.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsCurrency.txt")
             writer.WriteLine(optionsCurrencyOption)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAge.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAge.txt")
             writer.WriteLine(optionsAgeOption)
         End Using
         Sleep(400)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsActionTime.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsActionTime.txt")
             writer.WriteLine(optionsActionTime)
         End Using
         btnBack.Enabled = True

@@ -359,24 +359,24 @@ Public Class formOptionsAudio
         Dim strOptionsClickVolume As Integer = txtOptionsButtonVolume.Value
         ' A StreamWriter opened on a path alone replaces any existing content, so each file holds
         ' only the new value. It throws if the settings folder does not exist.
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsMasterVolume.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsMasterVolume.txt")
             writer.WriteLine(strOptionsMasterVolume)
         End Using
         ' Sleep blocks the UI thread. The four pauses add about 120 ms to every save.
         Sleep(30)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsMusicVolume.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsMusicVolume.txt")
             writer.WriteLine(strOptionsMusicVolume)
         End Using
         Sleep(30)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsSoundVolume.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsSoundVolume.txt")
             writer.WriteLine(strOptionsSoundVolume)
         End Using
         Sleep(30)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsCDVolume.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsCDVolume.txt")
             writer.WriteLine(strOptionsCDVolume)
         End Using
         Sleep(30)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsClickVolume.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsClickVolume.txt")
             writer.WriteLine(strOptionsClickVolume)
         End Using
         ' Hiding Save marks the current slider values as stored.

@@ -49,67 +49,67 @@ Partial Public Class formOptionsControls
 
         ' WriteLine adds a line terminator after the key text. An empty selection still produces a
         ' file that holds only a newline.
-        Using outputFileForward As New StreamWriter(Convert.ToString(".\settings\OptionsControlsForward.txt"))
+        Using outputFileForward As New StreamWriter(".\settings\OptionsControlsForward.txt")
             outputFileForward.WriteLine(txtControlsForward)
         End Using
         Sleep(30)
-        Using outputFileBackward As New StreamWriter(Convert.ToString(".\settings\OptionsControlsBackward.txt"))
+        Using outputFileBackward As New StreamWriter(".\settings\OptionsControlsBackward.txt")
             outputFileBackward.WriteLine(txtControlsBackward)
         End Using
         Sleep(30)
-        Using outputFileStrafeLeft As New StreamWriter(Convert.ToString(".\settings\OptionsControlsStrafeLeft.txt"))
+        Using outputFileStrafeLeft As New StreamWriter(".\settings\OptionsControlsStrafeLeft.txt")
             outputFileStrafeLeft.WriteLine(txtControlsStrafeLeft)
         End Using
         Sleep(30)
-        Using outputFileStrafeRight As New StreamWriter(Convert.ToString(".\settings\OptionsControlsStrafeRight.txt"))
+        Using outputFileStrafeRight As New StreamWriter(".\settings\OptionsControlsStrafeRight.txt")
             outputFileStrafeRight.WriteLine(txtControlsStrafeRight)
         End Using
         Sleep(30)
-        Using outputFilePanLeft As New StreamWriter(Convert.ToString(".\settings\OptionsControlsPanLeft.txt"))
+        Using outputFilePanLeft As New StreamWriter(".\settings\OptionsControlsPanLeft.txt")
             outputFilePanLeft.WriteLine(txtControlsPanLeft)
         End Using
         Sleep(30)
-        Using outputFilePanRight As New StreamWriter(Convert.ToString(".\settings\OptionsControlsPanRight.txt"))
+        Using outputFilePanRight As New StreamWriter(".\settings\OptionsControlsPanRight.txt")
             outputFilePanRight.WriteLine(txtControlsPanRight)
         End Using
         Sleep(30)
-        Using outputFileTiltUp As New StreamWriter(Convert.ToString(".\settings\OptionsControlsTiltUp.txt"))
+        Using outputFileTiltUp As New StreamWriter(".\settings\OptionsControlsTiltUp.txt")
             outputFileTiltUp.WriteLine(txtControlsTiltUp)
         End Using
         Sleep(30)
-        Using outputFileTiltDown As New StreamWriter(Convert.ToString(".\settings\OptionsControlsTiltDown.txt"))
+        Using outputFileTiltDown As New StreamWriter(".\settings\OptionsControlsTiltDown.txt")
             outputFileTiltDown.WriteLine(txtControlsTiltDown)
         End Using
         Sleep(30)
-        Using outputFileCamUp As New StreamWriter(Convert.ToString(".\settings\OptionsControlsCamUp.txt"))
+        Using outputFileCamUp As New StreamWriter(".\settings\OptionsControlsCamUp.txt")
             outputFileCamUp.WriteLine(txtControlsCamUp)
         End Using
         Sleep(30)
-        Using outputFileCamDown As New StreamWriter(Convert.ToString(".\settings\OptionsControlsCamDown.txt"))
+        Using outputFileCamDown As New StreamWriter(".\settings\OptionsControlsCamDown.txt")
             outputFileCamDown.WriteLine(txtControlsCamDown)
         End Using
         Sleep(30)
-        Using outputFileCamZoomIn As New StreamWriter(Convert.ToString(".\settings\OptionsControlsCamZoomIn.txt"))
+        Using outputFileCamZoomIn As New StreamWriter(".\settings\OptionsControlsCamZoomIn.txt")
             outputFileCamZoomIn.WriteLine(txtControlsCamZoomIn)
         End Using
         Sleep(30)
-        Using outputFileCamZoomOut As New StreamWriter(Convert.ToString(".\settings\OptionsControlsCamZoomOut.txt"))
+        Using outputFileCamZoomOut As New StreamWriter(".\settings\OptionsControlsCamZoomOut.txt")
             outputFileCamZoomOut.WriteLine(txtControlsCamZoomOut)
         End Using
         Sleep(30)
-        Using outputFileHotkey As New StreamWriter(Convert.ToString(".\settings\OptionsControlsHotkey.txt"))
+        Using outputFileHotkey As New StreamWriter(".\settings\OptionsControlsHotkey.txt")
             outputFileHotkey.WriteLine(txtControlsHotkey)
         End Using
         Sleep(30)
-        Using outputFileActionMenu As New StreamWriter(Convert.ToString(".\settings\OptionsControlsActionMenu.txt"))
+        Using outputFileActionMenu As New StreamWriter(".\settings\OptionsControlsActionMenu.txt")
             outputFileActionMenu.WriteLine(txtControlsActionMenu)
         End Using
         Sleep(30)
-        Using outputFileInventory As New StreamWriter(Convert.ToString(".\settings\OptionsControlsInventory.txt"))
+        Using outputFileInventory As New StreamWriter(".\settings\OptionsControlsInventory.txt")
             outputFileInventory.WriteLine(txtControlsInventory)
         End Using
         Sleep(30)
-        Using outputFileWorkOrder As New StreamWriter(Convert.ToString(".\settings\OptionsControlsWorkOrder.txt"))
+        Using outputFileWorkOrder As New StreamWriter(".\settings\OptionsControlsWorkOrder.txt")
             outputFileWorkOrder.WriteLine(txtControlsWorkOrder)
         End Using
         Sleep(30)
@@ -117,39 +117,39 @@ Partial Public Class formOptionsControls
         ' Store to OptionsControlsShop.txt, ToggleChat to OptionsControlsChat.txt and Diagnostics
         ' to OptionsControlsDiag.txt. Anything that reads these bindings back must use the same
         ' names.
-        Using outputFileSkill As New StreamWriter(Convert.ToString(".\settings\OptionsControlsSkill.txt"))
+        Using outputFileSkill As New StreamWriter(".\settings\OptionsControlsSkill.txt")
             outputFileSkill.WriteLine(txtControlsSkills)
         End Using
         Sleep(30)
-        Using outputFileStats As New StreamWriter(Convert.ToString(".\settings\OptionsControlsStats.txt"))
+        Using outputFileStats As New StreamWriter(".\settings\OptionsControlsStats.txt")
             outputFileStats.WriteLine(txtControlsStats)
         End Using
         Sleep(30)
-        Using outputFileFinances As New StreamWriter(Convert.ToString(".\settings\OptionsControlsFinances.txt"))
+        Using outputFileFinances As New StreamWriter(".\settings\OptionsControlsFinances.txt")
             outputFileFinances.WriteLine(txtControlsFinances)
         End Using
         Sleep(30)
-        Using outputFileShop As New StreamWriter(Convert.ToString(".\settings\OptionsControlsShop.txt"))
+        Using outputFileShop As New StreamWriter(".\settings\OptionsControlsShop.txt")
             outputFileShop.WriteLine(txtControlsStore)
         End Using
         Sleep(30)
-        Using outputFileChat As New StreamWriter(Convert.ToString(".\settings\OptionsControlsChat.txt"))
+        Using outputFileChat As New StreamWriter(".\settings\OptionsControlsChat.txt")
             outputFileChat.WriteLine(txtControlsToggleChat)
         End Using
         Sleep(30)
-        Using outputFileToggleInspect As New StreamWriter(Convert.ToString(".\settings\OptionsControlsToggleInspect.txt"))
+        Using outputFileToggleInspect As New StreamWriter(".\settings\OptionsControlsToggleInspect.txt")
             outputFileToggleInspect.WriteLine(txtControlsToggleInspect)
         End Using
         Sleep(30)
-        Using outputFileToggleBuildBreak As New StreamWriter(Convert.ToString(".\settings\OptionsControlsToggleBuildBreak.txt"))
+        Using outputFileToggleBuildBreak As New StreamWriter(".\settings\OptionsControlsToggleBuildBreak.txt")
             outputFileToggleBuildBreak.WriteLine(txtControlsToggleBuildBreak)
         End Using
         Sleep(30)
-        Using outputFileDiagnostics As New StreamWriter(Convert.ToString(".\settings\OptionsControlsDiag.txt"))
+        Using outputFileDiagnostics As New StreamWriter(".\settings\OptionsControlsDiag.txt")
             outputFileDiagnostics.WriteLine(txtControlsDiagnostics)
         End Using
         Sleep(30)
-        Using outputFileDebug As New StreamWriter(Convert.ToString(".\settings\OptionsControlsDebug.txt"))
+        Using outputFileDebug As New StreamWriter(".\settings\OptionsControlsDebug.txt")
             outputFileDebug.WriteLine(txtControlsDebug)
         End Using
 

@@ -228,29 +228,29 @@ Public Class formOptionsMovement
         Dim OptionsMovementType6 As String = (txtOptionsMovementType6.Text)
 
         'Add Options to OptionsMovementType1.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\settings\OptionsMovementType1.txt"))
+        Using outputFile As New StreamWriter(".\settings\OptionsMovementType1.txt")
             ' The value is written as shown in the combo, so the matching load code must compare
             ' against the same item strings.
             outputFile.WriteLine(OptionsMovementType1) 'writes answer
         End Using
         'Add Options to OptionsMovementType2.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\settings\OptionsMovementType2.txt"))
+        Using outputFile As New StreamWriter(".\settings\OptionsMovementType2.txt")
             outputFile.WriteLine(OptionsMovementType2) 'writes answer
         End Using
         'Add Options to OptionsMovementType3.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\settings\OptionsMovementType3.txt"))
+        Using outputFile As New StreamWriter(".\settings\OptionsMovementType3.txt")
             outputFile.WriteLine(OptionsMovementType3) 'writes answer
         End Using
         'Add Options to OptionsMovementType4.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\settings\OptionsMovementType4.txt"))
+        Using outputFile As New StreamWriter(".\settings\OptionsMovementType4.txt")
             outputFile.WriteLine(OptionsMovementType4) 'writes answer
         End Using
         'Add Options to OptionsMovementType5.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\settings\OptionsMovementType5.txt"))
+        Using outputFile As New StreamWriter(".\settings\OptionsMovementType5.txt")
             outputFile.WriteLine(OptionsMovementType5) 'writes answer
         End Using
         'Add Options to OptionsMovementType6.txt
-        Using outputFile As New StreamWriter(Convert.ToString(".\settings\OptionsMovementType6.txt"))
+        Using outputFile As New StreamWriter(".\settings\OptionsMovementType6.txt")
             outputFile.WriteLine(OptionsMovementType6) 'writes answer
         End Using
 

@@ -125,7 +125,7 @@ Public Class formOptionsNetwork
     Public Sub SaveOptions()
         Dim strAddress As String = txtNetworkIPAddress.Text
 
-        Using outputFile As StreamWriter = New StreamWriter(Convert.ToString(".\settings\NetworkIPAddress.txt"))
+        Using outputFile As StreamWriter = New StreamWriter(".\settings\NetworkIPAddress.txt")
             outputFile.WriteLine(strAddress)
         End Using
 

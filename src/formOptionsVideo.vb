@@ -234,7 +234,7 @@ Public Class formOptionsVideo
         Dim iMaxParticles As Integer = txtOptionsMaxParticles.Value
         Dim strCamAspect As String = txtOptionsCamAspect.Text
         '''''''''' This is an example of how text files are created''''''''
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsResolution.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsResolution.txt")
             Writer.WriteLine(strResolution)   '''''''Resolution
         End Using
 
@@ -265,61 +265,61 @@ Public Class formOptionsVideo
         ' corrected numbers.
         iX = txtOptionsVideoResX.Text
         iY = txtOptionsVideoResY.Text
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsResolutionX.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsResolutionX.txt")
             Writer.WriteLine(iX)   '''''''Resolution X
         End Using
         ' Sleep blocks the UI thread. Thirteen 30 ms pauses make a full save take at least 390 ms,
         ' during which the form neither repaints nor responds.
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsResolutionY.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsResolutionY.txt")
             Writer.WriteLine(iY)   '''''''Resolution Y
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsScreen.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsScreen.txt")
             Writer.WriteLine(strScreen)   '''''''SCREEN
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsGamma.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsGamma.txt")
             Writer.WriteLine(iGamma)   '''''''Gamma
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsAlpha.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsAlpha.txt")
             Writer.WriteLine(iAlpha)   '''''''Alpha
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsColorDepth.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsColorDepth.txt")
             Writer.WriteLine(strColorDepth)   '''''''Color Dpeth
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsCameraFOV.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsCameraFOV.txt")
             Writer.WriteLine(strCameraFOV)   '''''''Camera FOV
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsFPS.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsFPS.txt")
             Writer.WriteLine(strFPS)   '''''''FPS max
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsShadows.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsShadows.txt")
             Writer.WriteLine(strShadows)   '''''''Shadows
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsShadowLOD.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsShadowLOD.txt")
             Writer.WriteLine(strShadowLOD)   '''''''Shadow LOD
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsShadowDistance.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsShadowDistance.txt")
             Writer.WriteLine(iShadowDistance)   '''''''Shadoe distance
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsShadowStencil.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsShadowStencil.txt")
             Writer.WriteLine(strShadowStencil)    '''''''Shadow Stencil
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsMaxParticles.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsMaxParticles.txt")
             Writer.WriteLine(iMaxParticles)   '''''''Particles Max
         End Using
         Sleep(30)   '''''''pause
-        Using Writer As IO.StreamWriter = New IO.StreamWriter(Convert.ToString(".\settings\OptionsCameraAspect.txt"))
+        Using Writer As IO.StreamWriter = New IO.StreamWriter(".\settings\OptionsCameraAspect.txt")
             Writer.WriteLine(strCamAspect)     '''''''Camera Aspect Ratio Fix
         End Using
         ' This line is reached only when every write succeeds; an exception above leaves Back

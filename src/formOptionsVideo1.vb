@@ -448,7 +448,7 @@ Public Class formOptionsVideo1
 
         'Auto_Material
         Dim AutoMaterial_outputtext As String = AutoMaterial_SettingString
-        Using writerAutoMaterial As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAutoMaterial.txt"))
+        Using writerAutoMaterial As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAutoMaterial.txt")
             writerAutoMaterial.WriteLine(AutoMaterial_outputtext)
         End Using
         ' This blocks the UI thread for 30 ms after each file, so the twelve files add about 360
@@ -457,7 +457,7 @@ Public Class formOptionsVideo1
 
         'Alpha_SortType(SortType)
         Dim AlphaSort_outputtext As String = AlphaSort_SettingString
-        Using writerAlphaSort As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAlphaSort.txt"))
+        Using writerAlphaSort As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAlphaSort.txt")
             writerAlphaSort.WriteLine(AlphaSort_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
@@ -465,69 +465,69 @@ Public Class formOptionsVideo1
 
         'Alpha_RefValue(RefValue)
         Dim AlphaRefValue_outputtext As Integer = AlphaRefValue_SettingString
-        Using writerAlphaRefValue As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAlphaRef.txt"))
+        Using writerAlphaRefValue As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAlphaRef.txt")
             writerAlphaRefValue.WriteLine(AlphaRefValue_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'Alpha_TransparencyMode(TransMode)
         Dim AlphaTransparencyMode_outputtext As String = AlphaTransparencyMode_SettingString
-        Using writerAlphaTransparencyMode As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAlphaType.txt"))
+        Using writerAlphaTransparencyMode As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAlphaType.txt")
             writerAlphaTransparencyMode.WriteLine(AlphaTransparencyMode_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'MipMapType(MipMap)
         Dim MipMapping_outputtext As String = MipMapping_SettingString
-        Using writerMipMapping As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsMipMapping.txt"))
+        Using writerMipMapping As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsMipMapping.txt")
             writerMipMapping.WriteLine(MipMapping_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'Anisotropy( 0 / 1 / 2/ 3/ 4/ 5)
         Dim Anisotropy_outputtext As String = Anisotropy_SettingString
-        Using writerAnisotropy As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAnisotropy.txt"))
+        Using writerAnisotropy As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAnisotropy.txt")
             writerAnisotropy.WriteLine(Anisotropy_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'AlphaDepth(Depth)
         Dim AlphaDepth_outputtext As String = AlphaDepth_SettingString
-        Using writerAlphaDepth As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAlphaDepth.txt"))
+        Using writerAlphaDepth As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAlphaDepth.txt")
             writerAlphaDepth.WriteLine(AlphaDepth_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'AntiAlias (Off / Low / Medium / High)
         Dim AntiAlias_outputtext As String = AntiAlias_SettingString
-        Using writerAntiAlias As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsAntiAlias.txt"))
+        Using writerAntiAlias As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsAntiAlias.txt")
             writerAntiAlias.WriteLine(AntiAlias_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'BoundingBox
         Dim BoundingBox_outputtext As String = BoundingBox_SettingString
-        Using writerBoundingBox As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsBoundingBox.txt"))
+        Using writerBoundingBox As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsBoundingBox.txt")
             writerBoundingBox.WriteLine(BoundingBox_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'TextureSize( 8/16/32/64/128/256/512/1024/2048/4096)
         Dim TextureSize_outputtext As String = TextureSize_SettingString
-        Using writerTextureSize As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsTextureSize.txt"))
+        Using writerTextureSize As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsTextureSize.txt")
             writerTextureSize.WriteLine(TextureSize_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         'Vsync (Off / On)
         Dim Vsync_outputtext As String = Vsync_SettingString
-        Using writerVsync As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsVsync.txt"))
+        Using writerVsync As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsVsync.txt")
             writerVsync.WriteLine(Vsync_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)
 
         Dim Shaders_outputtext As String = Shaders_SettingString
-        Using writerShaders As System.IO.StreamWriter = New System.IO.StreamWriter(Convert.ToString(".\settings\OptionsShaders.txt"))
+        Using writerShaders As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsShaders.txt")
             writerShaders.WriteLine(Shaders_outputtext)
         End Using
         Call Start_Computer_Repair_Simulator.formOptionsVideo1.Sleep(30)

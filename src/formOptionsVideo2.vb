@@ -214,11 +214,11 @@ Public Class formOptionsVideo2
         strResolutionAspect = txtOptionsAspectRatio.Text
         strOptionsOnScreenGui = txtOptionsOnScreenGui.Text
 
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(System.Convert.ToString(".\settings\OptionsRenderDistance.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsRenderDistance.txt")
             writer.WriteLine(strRenderDistance)
         End Using
         Sleep(30)
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(System.Convert.ToString(".\settings\OptionsResolutionAspect.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\OptionsResolutionAspect.txt")
 
             If strResolutionAspect = "Default" Then
                 writer.WriteLine("0")
@@ -234,7 +234,7 @@ Public Class formOptionsVideo2
             End If
         End Using
 
-        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(System.Convert.ToString(".\settings\MovementPanelOverlay.txt"))
+        Using writer As System.IO.StreamWriter = New System.IO.StreamWriter(".\settings\MovementPanelOverlay.txt")
             If strOptionsOnScreenGui = "Off" Then
                 writer.WriteLine("0")
             End If

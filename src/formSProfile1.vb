@@ -40,7 +40,7 @@ Public Class formSProfile1
         comboLevel.SelectedIndex = 0
 
         ' Rewritten with "1" on every visit to this screen; the file sits outside the slot folder.
-        Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile_default.txt"))
+        Using outputFile As New StreamWriter(".\accounts\profile_default.txt")
             outputFile.WriteLine(1)
         End Using
 
@@ -510,7 +510,7 @@ Public Class formSProfile1
             Exit Sub
         Else
             ' Overwrites profile_1.txt with the name as its only line.
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_1.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_1.txt")
                 outputFile.WriteLine(strUserName)
             End Using
         End If
@@ -616,799 +616,799 @@ Public Class formSProfile1
             ' Each StreamWriter here creates its file or truncates it, then writes one line. Files
             ' of the slot that are not named in this list keep their contents. The writes run one
             ' after another, so an I/O error part way leaves some files reset and others not.
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a1.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a1.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a2.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a2.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a3.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a3.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a4.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a4.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a5.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a5.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a6.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a6.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a7.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a7.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a8.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a8.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a9.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a9.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a10.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a10.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a11.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a11.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a12.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a12.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a13.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a13.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a14.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a14.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a15.txt"))
-                outputFile.WriteLine(defaultProfileZery)
-            End Using
-
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a16.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a15.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a17.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a16.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a18.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a17.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a19.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a18.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a20.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a19.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a21.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a20.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a22.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a21.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a23.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a22.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a24.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a23.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a25.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a24.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a26.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a25.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a27.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a26.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a28.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a27.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a29.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a28.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\a30.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\a29.txt")
+                outputFile.WriteLine(defaultProfileZery)
+            End Using
+
+            Using outputFile As New StreamWriter(".\accounts\profile1\a30.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
             ' "n/a" is the empty-slot marker. On the next visit Timer1_Tick shows only the name
             ' entry, and Back deletes profile_pic.bmp.
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_1.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_1.txt")
                 outputFile.WriteLine(defaultProfile)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_assets.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_assets.txt")
                 outputFile.WriteLine(defaultSaveSlot)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_timeplayed.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_timeplayed.txt")
                 outputFile.WriteLine(defaultPlayedTime)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_money.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_money.txt")
                 outputFile.WriteLine(defaultMoney1)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_money1.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_money1.txt")
                 outputFile.WriteLine(defaultMoney2)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_money2.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_money2.txt")
                 outputFile.WriteLine(defaultPlayerLevel)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_money3.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_money3.txt")
                 outputFile.WriteLine(defaultPlayerXP)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_money4.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_money4.txt")
                 outputFile.WriteLine(defaultCurrentStage)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_level.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_level.txt")
                 outputFile.WriteLine(defaultStartStageID)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_auth4Rzl.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth4Rzl.txt")
                 outputFile.WriteLine(defaultLastStageID)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_gamemode.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_gamemode.txt")
                 outputFile.WriteLine(defaultGameResolution)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_xp.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_xp.txt")
                 outputFile.WriteLine(defaultFullScreen)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_auth4crzy.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth4crzy.txt")
                 outputFile.WriteLine(defaultMouseSensitivity)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_lpoints.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_lpoints.txt")
                 outputFile.WriteLine(defaultSoundEnabled)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_auth4brzy.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth4brzy.txt")
                 outputFile.WriteLine(defaultMusicEnabled)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill1.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill1.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill2.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill2.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill3.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill3.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill4.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill4.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill5.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill5.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill6.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill6.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill7.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill7.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill8.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill8.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill9.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill9.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill10.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill10.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill11.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill11.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill12.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill12.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill13.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill13.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill14.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill14.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill15.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill15.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill16.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill16.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill17.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill17.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill18.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill18.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill19.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill19.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill20.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill20.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill21.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill21.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill22.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill22.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill23.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill23.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill24.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill24.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill25.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill25.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill26.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill26.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill27.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill27.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill28.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill28.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill29.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill29.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill30.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill30.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill31.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill31.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill32.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill32.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill33.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill33.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill34.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill34.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill35.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill35.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill36.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill36.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill37.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill37.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill38.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill38.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill39.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill39.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill40.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill40.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill41.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill41.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill42.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill42.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill43.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill43.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill44.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill44.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill45.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill45.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill46.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill46.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill47.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill47.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill48.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill48.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill49.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill49.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill50.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill50.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill51.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill51.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill52.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill52.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill53.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill53.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill54.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill54.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill55.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill55.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill56.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill56.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill57.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill57.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill58.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill58.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill59.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill59.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill60.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill60.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill61.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill61.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill62.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill62.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill63.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill63.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill64.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill64.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill65.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill65.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill66.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill66.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill67.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill67.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill68.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill68.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill69.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill69.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill70.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill70.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill71.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill71.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill72.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill72.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill73.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill73.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill75.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill75.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill76.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill76.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill77.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill77.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill78.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill78.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill79.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill79.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill80.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill80.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill81.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill81.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill82.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill82.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill83.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill83.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill84.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill84.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill85.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill85.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill86.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill86.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill87.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill87.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill88.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill88.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill89.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill89.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill90.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill90.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill91.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill91.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill92.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill92.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill93.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill93.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill94.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill94.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill95.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill95.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill96.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill96.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill97.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill97.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill98.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill98.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill99.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill99.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_skill100.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill100.txt")
                 outputFile.WriteLine(defaultMusicVolume)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_auth5drzy.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth5drzy.txt")
                 outputFile.WriteLine(defaultDialogSpeed)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_xpbonus.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_xpbonus.txt")
                 outputFile.WriteLine(defaultSound)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_px14.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_px14.txt")
                 outputFile.WriteLine(defaultSound2)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_moneybonus.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_moneybonus.txt")
                 outputFile.WriteLine(defaultSound)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_px15.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_px15.txt")
                 outputFile.WriteLine(defaultSound2)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_robotc.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_robotc.txt")
                 outputFile.WriteLine(defaultSound)
             End Using
 
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\profile_px16.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\profile_px16.txt")
                 outputFile.WriteLine(defaultSound2)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem1Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem1Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem2Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem2Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem3Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem3Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem4Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem4Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem5Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem5Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem6Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem6Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem7Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem7Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem8Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem8Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem9Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem9Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem10Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem10Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem11Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem11Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem12Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem12Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem13Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem13Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem14Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem14Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem15Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem15Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem16Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem16Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem17Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem17Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem18Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem18Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem19Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem19Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem20Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem20Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem21Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem21Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem22Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem22Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem23Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem23Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem24Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem24Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem25Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem25Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem26Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem26Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem27Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem27Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem28Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem28Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem29Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem29Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem30Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem30Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem31Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem31Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem32Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem32Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem33Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem33Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem34Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem34Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem35Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem35Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem36Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem36Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem37Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem37Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem38Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem38Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem39Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem39Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem40Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem40Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem41Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem41Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem42Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem42Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem43Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem43Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem44Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem44Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem45Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem45Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem46Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem46Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem47Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem47Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem48Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem48Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem49Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem49Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem50Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem50Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem51Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem51Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem52Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem52Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem53Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem53Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem54Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem54Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem55Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem55Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem56Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem56Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem57Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem57Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem58Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem58Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem59Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem59Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem60Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem60Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem61Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem61Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem62Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem62Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem63Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem63Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem64Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem64Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem65Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem65Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem66Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem66Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem67Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem67Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem68Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem68Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem69Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem69Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem70Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem70Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem71Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem71Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem72Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem72Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem73Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem73Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem74Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem74Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem75Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem75Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem76Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem76Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem77Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem77Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem78Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem78Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem79Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem79Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem80Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem80Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem81Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem81Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem82Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem82Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem83Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem83Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem84Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem84Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem85Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem85Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem86Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem86Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem87Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem87Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem88Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem88Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem89Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem89Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem90Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem90Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem91Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem91Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem92Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem92Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem93Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem93Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem94Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem94Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem95Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem95Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem96Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem96Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem97Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem97Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem98Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem98Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem99Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem99Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem100Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem100Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
-            Using outputFile As New StreamWriter(Convert.ToString(".\accounts\profile1\droppeditem101Data.txt"))
+            Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem101Data.txt")
                 outputFile.WriteLine(defaultProfileZery)
             End Using
 
@@ -1572,7 +1572,7 @@ Public Class formSProfile1
 
         ' level.txt sits in .\accounts, shared by all slots. It is overwritten with the chosen
         ' number as its only line before the game starts.
-        Using outputFile As New StreamWriter(Convert.ToString(".\accounts\level.txt"))
+        Using outputFile As New StreamWriter(".\accounts\level.txt")
             outputFile.WriteLine(lvname)
         End Using
 
@@ -1694,7 +1694,7 @@ Public Class formSProfile1
             lvname = 25
         End If
 
-        Using outputFile As New StreamWriter(Convert.ToString(".\accounts\level.txt"))
+        Using outputFile As New StreamWriter(".\accounts\level.txt")
             outputFile.WriteLine(lvname)
         End Using
 

@@ -52,7 +52,7 @@ Public Class formSProfile2
         ' Rewrites profile_default.txt with this slot's number, 2, every time the screen opens,
         ' even when the slot turns out to be unnamed. The accounts folder must exist or the
         ' StreamWriter throws.
-        Using OutputFile3 As New StreamWriter(Convert.ToString(".\accounts\profile_default.txt"))
+        Using OutputFile3 As New StreamWriter(".\accounts\profile_default.txt")
             OutputFile3.WriteLine(ILManager)
         End Using
 
@@ -501,7 +501,7 @@ Public Class formSProfile2
         End If
 
         'RECORD NEW NAME IF NEEDED
-        Using OutputFile3 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_2.txt"))
+        Using OutputFile3 As New StreamWriter(".\accounts\profile2\profile_2.txt")
             OutputFile3.WriteLine(strName)
         End Using
         lblProfileName.Text = strName + " (Slot 2)"
@@ -630,857 +630,857 @@ Public Class formSProfile2
             varCurrentLevel = "-1"
 
             'DERUSTIFIER VALUES (A1-A30)
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a1.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a1.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a2.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a2.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a3.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a3.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a4.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a4.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a5.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a5.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a6.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a6.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a7.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a7.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a8.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a8.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a9.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a9.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a10.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a11.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a12.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a13.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a14.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a15.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a16.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a17.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a18.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a19.txt"))
-                OutputFile.WriteLine(lineB)
-            End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a20.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a10.txt")
                 OutputFile.WriteLine(lineB)
             End Using
 
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a21.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a11.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a22.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a12.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a23.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a13.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a24.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a14.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a25.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a15.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a26.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a16.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a27.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a17.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a28.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a18.txt")
                 OutputFile.WriteLine(lineB)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a29.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a19.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a20.txt")
                 OutputFile.WriteLine(lineB)
             End Using
 
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\a30.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a21.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a22.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a23.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a24.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a25.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a26.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a27.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a28.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a29.txt")
+                OutputFile.WriteLine(lineB)
+            End Using
+
+            Using OutputFile As New StreamWriter(".\accounts\profile2\a30.txt")
                 OutputFile.WriteLine(lineB)
             End Using
 
             'ACCOUNT INFORMATION
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_2.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\profile_2.txt")
                 ' This is the only file the load checks to decide whether the slot is named.
                 OutputFile.WriteLine(lineA)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_assets.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\profile_assets.txt")
                 OutputFile.WriteLine(varCurrentLevel)
             End Using
-            Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_timeplayed.txt"))
+            Using OutputFile As New StreamWriter(".\accounts\profile2\profile_timeplayed.txt")
                 OutputFile.WriteLine(lineB)
             End Using
 
             'MONEY VARIABLES
-            Using OutputFile6 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_money.txt"))
+            Using OutputFile6 As New StreamWriter(".\accounts\profile2\profile_money.txt")
                 OutputFile6.WriteLine(line2)
             End Using
-            Using OutputFile7 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_money1.txt"))
+            Using OutputFile7 As New StreamWriter(".\accounts\profile2\profile_money1.txt")
                 OutputFile7.WriteLine(line3)
             End Using
-            Using OutputFile8 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_money2.txt"))
+            Using OutputFile8 As New StreamWriter(".\accounts\profile2\profile_money2.txt")
                 OutputFile8.WriteLine(line4)
             End Using
-            Using OutputFile9 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_money3.txt"))
+            Using OutputFile9 As New StreamWriter(".\accounts\profile2\profile_money3.txt")
                 OutputFile9.WriteLine(line5)
             End Using
-            Using OutputFile10 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_money4.txt"))
+            Using OutputFile10 As New StreamWriter(".\accounts\profile2\profile_money4.txt")
                 OutputFile10.WriteLine(line6)
             End Using
 
             'OTHER STATS
-            Using OutputFile11 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_level.txt"))
+            Using OutputFile11 As New StreamWriter(".\accounts\profile2\profile_level.txt")
                 OutputFile11.WriteLine(line7)
             End Using
-            Using OutputFile11aa As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_auth4Rzl.txt"))
+            Using OutputFile11aa As New StreamWriter(".\accounts\profile2\profile_auth4Rzl.txt")
                 OutputFile11aa.WriteLine(line8)
             End Using
-            Using OutputFile11b As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_gamemode.txt"))
+            Using OutputFile11b As New StreamWriter(".\accounts\profile2\profile_gamemode.txt")
                 OutputFile11b.WriteLine(line9)
             End Using
-            Using OutputFile12 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_xp.txt"))
+            Using OutputFile12 As New StreamWriter(".\accounts\profile2\profile_xp.txt")
                 OutputFile12.WriteLine(line10)
             End Using
-            Using OutputFile13 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_auth4crzy.txt"))
+            Using OutputFile13 As New StreamWriter(".\accounts\profile2\profile_auth4crzy.txt")
                 OutputFile13.WriteLine(line11)
             End Using
-            Using OutputFile13aa As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_lpoints.txt"))
+            Using OutputFile13aa As New StreamWriter(".\accounts\profile2\profile_lpoints.txt")
                 OutputFile13aa.WriteLine(iKillerSticks)
             End Using
-            Using OutputFile13a As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_auth4brzy.txt"))
+            Using OutputFile13a As New StreamWriter(".\accounts\profile2\profile_auth4brzy.txt")
                 OutputFile13a.WriteLine(line13)
             End Using
 
             'SKILLS VARIABLES
-            Using OutputFile17 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill1.txt"))
+            Using OutputFile17 As New StreamWriter(".\accounts\profile2\profile_skill1.txt")
                 OutputFile17.WriteLine(line14)
             End Using
-            Using OutputFile18 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill2.txt"))
+            Using OutputFile18 As New StreamWriter(".\accounts\profile2\profile_skill2.txt")
                 OutputFile18.WriteLine(line14)
             End Using
-            Using OutputFile19 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill3.txt"))
+            Using OutputFile19 As New StreamWriter(".\accounts\profile2\profile_skill3.txt")
                 OutputFile19.WriteLine(line14)
             End Using
-            Using OutputFile20 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill4.txt"))
+            Using OutputFile20 As New StreamWriter(".\accounts\profile2\profile_skill4.txt")
                 OutputFile20.WriteLine(line14)
             End Using
 
-            Using OutputFile21 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill5.txt"))
+            Using OutputFile21 As New StreamWriter(".\accounts\profile2\profile_skill5.txt")
                 OutputFile21.WriteLine(line14)
             End Using
-            Using OutputFile22 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill6.txt"))
+            Using OutputFile22 As New StreamWriter(".\accounts\profile2\profile_skill6.txt")
                 OutputFile22.WriteLine(line14)
             End Using
-            Using OutputFile23 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill7.txt"))
+            Using OutputFile23 As New StreamWriter(".\accounts\profile2\profile_skill7.txt")
                 OutputFile23.WriteLine(line14)
             End Using
-            Using OutputFile24 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill8.txt"))
+            Using OutputFile24 As New StreamWriter(".\accounts\profile2\profile_skill8.txt")
                 OutputFile24.WriteLine(line14)
             End Using
 
-            Using OutputFile25 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill9.txt"))
+            Using OutputFile25 As New StreamWriter(".\accounts\profile2\profile_skill9.txt")
                 OutputFile25.WriteLine(line14)
             End Using
-            Using OutputFile26 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill10.txt"))
+            Using OutputFile26 As New StreamWriter(".\accounts\profile2\profile_skill10.txt")
                 OutputFile26.WriteLine(line14)
             End Using
-            Using OutputFile27 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill11.txt"))
+            Using OutputFile27 As New StreamWriter(".\accounts\profile2\profile_skill11.txt")
                 OutputFile27.WriteLine(line14)
             End Using
-            Using OutputFile28 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill12.txt"))
+            Using OutputFile28 As New StreamWriter(".\accounts\profile2\profile_skill12.txt")
                 OutputFile28.WriteLine(line14)
             End Using
 
-            Using OutputFile29 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill13.txt"))
+            Using OutputFile29 As New StreamWriter(".\accounts\profile2\profile_skill13.txt")
                 OutputFile29.WriteLine(line14)
             End Using
-            Using OutputFile30 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill14.txt"))
+            Using OutputFile30 As New StreamWriter(".\accounts\profile2\profile_skill14.txt")
                 OutputFile30.WriteLine(line14)
             End Using
-            Using OutputFile31 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill15.txt"))
+            Using OutputFile31 As New StreamWriter(".\accounts\profile2\profile_skill15.txt")
                 OutputFile31.WriteLine(line14)
             End Using
-            Using OutputFile32 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill16.txt"))
+            Using OutputFile32 As New StreamWriter(".\accounts\profile2\profile_skill16.txt")
                 OutputFile32.WriteLine(line14)
             End Using
-            Using OutputFile33 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill17.txt"))
+            Using OutputFile33 As New StreamWriter(".\accounts\profile2\profile_skill17.txt")
                 OutputFile33.WriteLine(line14)
             End Using
-            Using OutputFile34 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill18.txt"))
+            Using OutputFile34 As New StreamWriter(".\accounts\profile2\profile_skill18.txt")
                 OutputFile34.WriteLine(line14)
             End Using
-            Using OutputFile35 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill19.txt"))
+            Using OutputFile35 As New StreamWriter(".\accounts\profile2\profile_skill19.txt")
                 OutputFile35.WriteLine(line14)
             End Using
-            Using OutputFile36 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill20.txt"))
+            Using OutputFile36 As New StreamWriter(".\accounts\profile2\profile_skill20.txt")
                 OutputFile36.WriteLine(line14)
             End Using
-            Using OutputFile37 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill21.txt"))
+            Using OutputFile37 As New StreamWriter(".\accounts\profile2\profile_skill21.txt")
                 OutputFile37.WriteLine(line14)
             End Using
-            Using OutputFile38 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill22.txt"))
+            Using OutputFile38 As New StreamWriter(".\accounts\profile2\profile_skill22.txt")
                 OutputFile38.WriteLine(line14)
             End Using
-            Using OutputFile39 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill23.txt"))
+            Using OutputFile39 As New StreamWriter(".\accounts\profile2\profile_skill23.txt")
                 OutputFile39.WriteLine(line14)
             End Using
-            Using OutputFile40 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill24.txt"))
+            Using OutputFile40 As New StreamWriter(".\accounts\profile2\profile_skill24.txt")
                 OutputFile40.WriteLine(line14)
             End Using
 
-            Using OutputFile41 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill25.txt"))
+            Using OutputFile41 As New StreamWriter(".\accounts\profile2\profile_skill25.txt")
                 OutputFile41.WriteLine(line14)
             End Using
-            Using OutputFile42 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill26.txt"))
+            Using OutputFile42 As New StreamWriter(".\accounts\profile2\profile_skill26.txt")
                 OutputFile42.WriteLine(line14)
             End Using
-            Using OutputFile43 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill27.txt"))
+            Using OutputFile43 As New StreamWriter(".\accounts\profile2\profile_skill27.txt")
                 OutputFile43.WriteLine(line14)
             End Using
-            Using OutputFile44 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill28.txt"))
+            Using OutputFile44 As New StreamWriter(".\accounts\profile2\profile_skill28.txt")
                 OutputFile44.WriteLine(line14)
             End Using
-            Using OutputFile45 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill29.txt"))
+            Using OutputFile45 As New StreamWriter(".\accounts\profile2\profile_skill29.txt")
                 OutputFile45.WriteLine(line14)
             End Using
-            Using OutputFile46 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill30.txt"))
+            Using OutputFile46 As New StreamWriter(".\accounts\profile2\profile_skill30.txt")
                 OutputFile46.WriteLine(line14)
             End Using
-            Using OutputFile47 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill31.txt"))
+            Using OutputFile47 As New StreamWriter(".\accounts\profile2\profile_skill31.txt")
                 OutputFile47.WriteLine(line14)
             End Using
-            Using OutputFile48 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill32.txt"))
+            Using OutputFile48 As New StreamWriter(".\accounts\profile2\profile_skill32.txt")
                 OutputFile48.WriteLine(line14)
             End Using
-            Using OutputFile49 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill33.txt"))
+            Using OutputFile49 As New StreamWriter(".\accounts\profile2\profile_skill33.txt")
                 OutputFile49.WriteLine(line14)
             End Using
-            Using OutputFile50 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill34.txt"))
+            Using OutputFile50 As New StreamWriter(".\accounts\profile2\profile_skill34.txt")
                 OutputFile50.WriteLine(line14)
             End Using
-            Using OutputFile51 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill35.txt"))
+            Using OutputFile51 As New StreamWriter(".\accounts\profile2\profile_skill35.txt")
                 OutputFile51.WriteLine(line14)
             End Using
-            Using OutputFile52 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill36.txt"))
+            Using OutputFile52 As New StreamWriter(".\accounts\profile2\profile_skill36.txt")
                 OutputFile52.WriteLine(line14)
             End Using
-            Using OutputFile53 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill37.txt"))
+            Using OutputFile53 As New StreamWriter(".\accounts\profile2\profile_skill37.txt")
                 OutputFile53.WriteLine(line14)
             End Using
-            Using OutputFile54 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill38.txt"))
+            Using OutputFile54 As New StreamWriter(".\accounts\profile2\profile_skill38.txt")
                 OutputFile54.WriteLine(line14)
             End Using
-            Using OutputFile55 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill39.txt"))
+            Using OutputFile55 As New StreamWriter(".\accounts\profile2\profile_skill39.txt")
                 OutputFile55.WriteLine(line14)
             End Using
-            Using OutputFile56 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill40.txt"))
+            Using OutputFile56 As New StreamWriter(".\accounts\profile2\profile_skill40.txt")
                 OutputFile56.WriteLine(line14)
             End Using
-            Using OutputFile57 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill41.txt"))
+            Using OutputFile57 As New StreamWriter(".\accounts\profile2\profile_skill41.txt")
                 OutputFile57.WriteLine(line14)
             End Using
-            Using OutputFile58 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill42.txt"))
+            Using OutputFile58 As New StreamWriter(".\accounts\profile2\profile_skill42.txt")
                 OutputFile58.WriteLine(line14)
             End Using
-            Using OutputFile59 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill43.txt"))
+            Using OutputFile59 As New StreamWriter(".\accounts\profile2\profile_skill43.txt")
                 OutputFile59.WriteLine(line14)
             End Using
-            Using OutputFile60 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill44.txt"))
+            Using OutputFile60 As New StreamWriter(".\accounts\profile2\profile_skill44.txt")
                 OutputFile60.WriteLine(line14)
             End Using
-            Using OutputFile61 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill45.txt"))
+            Using OutputFile61 As New StreamWriter(".\accounts\profile2\profile_skill45.txt")
                 OutputFile61.WriteLine(line14)
             End Using
-            Using OutputFile62 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill46.txt"))
+            Using OutputFile62 As New StreamWriter(".\accounts\profile2\profile_skill46.txt")
                 OutputFile62.WriteLine(line14)
             End Using
-            Using OutputFile63 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill47.txt"))
+            Using OutputFile63 As New StreamWriter(".\accounts\profile2\profile_skill47.txt")
                 OutputFile63.WriteLine(line14)
             End Using
-            Using OutputFile64 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill48.txt"))
+            Using OutputFile64 As New StreamWriter(".\accounts\profile2\profile_skill48.txt")
                 OutputFile64.WriteLine(line14)
             End Using
-            Using OutputFile65 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill49.txt"))
+            Using OutputFile65 As New StreamWriter(".\accounts\profile2\profile_skill49.txt")
                 OutputFile65.WriteLine(line14)
             End Using
-            Using OutputFile66 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill50.txt"))
+            Using OutputFile66 As New StreamWriter(".\accounts\profile2\profile_skill50.txt")
                 OutputFile66.WriteLine(line14)
             End Using
-            Using OutputFile67 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill51.txt"))
+            Using OutputFile67 As New StreamWriter(".\accounts\profile2\profile_skill51.txt")
                 OutputFile67.WriteLine(line14)
             End Using
-            Using OutputFile68 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill52.txt"))
+            Using OutputFile68 As New StreamWriter(".\accounts\profile2\profile_skill52.txt")
                 OutputFile68.WriteLine(line14)
             End Using
-            Using OutputFile69 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill53.txt"))
+            Using OutputFile69 As New StreamWriter(".\accounts\profile2\profile_skill53.txt")
                 OutputFile69.WriteLine(line14)
             End Using
-            Using OutputFile70 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill54.txt"))
+            Using OutputFile70 As New StreamWriter(".\accounts\profile2\profile_skill54.txt")
                 OutputFile70.WriteLine(line14)
             End Using
-            Using OutputFile71 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill55.txt"))
+            Using OutputFile71 As New StreamWriter(".\accounts\profile2\profile_skill55.txt")
                 OutputFile71.WriteLine(line14)
             End Using
-            Using OutputFile72 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill56.txt"))
+            Using OutputFile72 As New StreamWriter(".\accounts\profile2\profile_skill56.txt")
                 OutputFile72.WriteLine(line14)
             End Using
-            Using OutputFile73 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill57.txt"))
+            Using OutputFile73 As New StreamWriter(".\accounts\profile2\profile_skill57.txt")
                 OutputFile73.WriteLine(line14)
             End Using
-            Using OutputFile74 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill58.txt"))
+            Using OutputFile74 As New StreamWriter(".\accounts\profile2\profile_skill58.txt")
                 OutputFile74.WriteLine(line14)
             End Using
-            Using OutputFile75 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill59.txt"))
+            Using OutputFile75 As New StreamWriter(".\accounts\profile2\profile_skill59.txt")
                 OutputFile75.WriteLine(line14)
             End Using
-            Using OutputFile76 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill60.txt"))
+            Using OutputFile76 As New StreamWriter(".\accounts\profile2\profile_skill60.txt")
                 OutputFile76.WriteLine(line14)
             End Using
-            Using OutputFile77 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill61.txt"))
+            Using OutputFile77 As New StreamWriter(".\accounts\profile2\profile_skill61.txt")
                 OutputFile77.WriteLine(line14)
             End Using
-            Using OutputFile78 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill62.txt"))
+            Using OutputFile78 As New StreamWriter(".\accounts\profile2\profile_skill62.txt")
                 OutputFile78.WriteLine(line14)
             End Using
-            Using OutputFile79 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill63.txt"))
+            Using OutputFile79 As New StreamWriter(".\accounts\profile2\profile_skill63.txt")
                 OutputFile79.WriteLine(line14)
             End Using
-            Using OutputFile80 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill64.txt"))
+            Using OutputFile80 As New StreamWriter(".\accounts\profile2\profile_skill64.txt")
                 OutputFile80.WriteLine(line14)
             End Using
-            Using OutputFile81 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill65.txt"))
+            Using OutputFile81 As New StreamWriter(".\accounts\profile2\profile_skill65.txt")
                 OutputFile81.WriteLine(line14)
             End Using
-            Using OutputFile82 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill66.txt"))
+            Using OutputFile82 As New StreamWriter(".\accounts\profile2\profile_skill66.txt")
                 OutputFile82.WriteLine(line14)
             End Using
-            Using OutputFile83 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill67.txt"))
+            Using OutputFile83 As New StreamWriter(".\accounts\profile2\profile_skill67.txt")
                 OutputFile83.WriteLine(line14)
             End Using
-            Using OutputFile84 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill68.txt"))
+            Using OutputFile84 As New StreamWriter(".\accounts\profile2\profile_skill68.txt")
                 OutputFile84.WriteLine(line14)
             End Using
-            Using OutputFile85 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill69.txt"))
+            Using OutputFile85 As New StreamWriter(".\accounts\profile2\profile_skill69.txt")
                 OutputFile85.WriteLine(line14)
             End Using
-            Using OutputFile86 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill70.txt"))
+            Using OutputFile86 As New StreamWriter(".\accounts\profile2\profile_skill70.txt")
                 OutputFile86.WriteLine(line14)
             End Using
-            Using OutputFile87 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill71.txt"))
+            Using OutputFile87 As New StreamWriter(".\accounts\profile2\profile_skill71.txt")
                 OutputFile87.WriteLine(line14)
             End Using
-            Using OutputFile88 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill72.txt"))
+            Using OutputFile88 As New StreamWriter(".\accounts\profile2\profile_skill72.txt")
                 OutputFile88.WriteLine(line14)
             End Using
-            Using OutputFile90 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill73.txt"))
+            Using OutputFile90 As New StreamWriter(".\accounts\profile2\profile_skill73.txt")
                 OutputFile90.WriteLine(line14)
             End Using
-            Using OutputFile91 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill75.txt"))
+            Using OutputFile91 As New StreamWriter(".\accounts\profile2\profile_skill75.txt")
                 OutputFile91.WriteLine(line14)
             End Using
-            Using OutputFile92 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill76.txt"))
+            Using OutputFile92 As New StreamWriter(".\accounts\profile2\profile_skill76.txt")
                 OutputFile92.WriteLine(line14)
             End Using
-            Using OutputFile93 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill77.txt"))
+            Using OutputFile93 As New StreamWriter(".\accounts\profile2\profile_skill77.txt")
                 OutputFile93.WriteLine(line14)
             End Using
-            Using OutputFile94 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill78.txt"))
+            Using OutputFile94 As New StreamWriter(".\accounts\profile2\profile_skill78.txt")
                 OutputFile94.WriteLine(line14)
             End Using
-            Using OutputFile95 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill79.txt"))
+            Using OutputFile95 As New StreamWriter(".\accounts\profile2\profile_skill79.txt")
                 OutputFile95.WriteLine(line14)
             End Using
-            Using OutputFile96 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill80.txt"))
+            Using OutputFile96 As New StreamWriter(".\accounts\profile2\profile_skill80.txt")
                 OutputFile96.WriteLine(line14)
             End Using
-            Using OutputFile97 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill81.txt"))
+            Using OutputFile97 As New StreamWriter(".\accounts\profile2\profile_skill81.txt")
                 OutputFile97.WriteLine(line14)
             End Using
-            Using OutputFile98 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill82.txt"))
+            Using OutputFile98 As New StreamWriter(".\accounts\profile2\profile_skill82.txt")
                 OutputFile98.WriteLine(line14)
             End Using
-            Using OutputFile99 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill83.txt"))
+            Using OutputFile99 As New StreamWriter(".\accounts\profile2\profile_skill83.txt")
                 OutputFile99.WriteLine(line14)
             End Using
-            Using OutputFile100 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill84.txt"))
+            Using OutputFile100 As New StreamWriter(".\accounts\profile2\profile_skill84.txt")
                 OutputFile100.WriteLine(line14)
             End Using
-            Using OutputFile101 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill85.txt"))
+            Using OutputFile101 As New StreamWriter(".\accounts\profile2\profile_skill85.txt")
                 OutputFile101.WriteLine(line14)
             End Using
-            Using OutputFile102 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill86.txt"))
+            Using OutputFile102 As New StreamWriter(".\accounts\profile2\profile_skill86.txt")
                 OutputFile102.WriteLine(line14)
             End Using
-            Using OutputFile103 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill87.txt"))
+            Using OutputFile103 As New StreamWriter(".\accounts\profile2\profile_skill87.txt")
                 OutputFile103.WriteLine(line14)
             End Using
-            Using OutputFile104 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill88.txt"))
+            Using OutputFile104 As New StreamWriter(".\accounts\profile2\profile_skill88.txt")
                 OutputFile104.WriteLine(line14)
             End Using
-            Using OutputFile105 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill89.txt"))
+            Using OutputFile105 As New StreamWriter(".\accounts\profile2\profile_skill89.txt")
                 OutputFile105.WriteLine(line14)
             End Using
-            Using OutputFile106 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill90.txt"))
+            Using OutputFile106 As New StreamWriter(".\accounts\profile2\profile_skill90.txt")
                 OutputFile106.WriteLine(line14)
             End Using
-            Using OutputFile107 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill91.txt"))
+            Using OutputFile107 As New StreamWriter(".\accounts\profile2\profile_skill91.txt")
                 OutputFile107.WriteLine(line14)
             End Using
-            Using OutputFile108 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill92.txt"))
+            Using OutputFile108 As New StreamWriter(".\accounts\profile2\profile_skill92.txt")
                 OutputFile108.WriteLine(line14)
             End Using
-            Using OutputFile109 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill93.txt"))
+            Using OutputFile109 As New StreamWriter(".\accounts\profile2\profile_skill93.txt")
                 OutputFile109.WriteLine(line14)
             End Using
-            Using OutputFile110 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill94.txt"))
+            Using OutputFile110 As New StreamWriter(".\accounts\profile2\profile_skill94.txt")
                 OutputFile110.WriteLine(line14)
             End Using
-            Using OutputFile111 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill95.txt"))
+            Using OutputFile111 As New StreamWriter(".\accounts\profile2\profile_skill95.txt")
                 OutputFile111.WriteLine(line14)
             End Using
-            Using OutputFile112 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill96.txt"))
+            Using OutputFile112 As New StreamWriter(".\accounts\profile2\profile_skill96.txt")
                 OutputFile112.WriteLine(line14)
             End Using
-            Using OutputFile113 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill97.txt"))
+            Using OutputFile113 As New StreamWriter(".\accounts\profile2\profile_skill97.txt")
                 OutputFile113.WriteLine(line14)
             End Using
-            Using OutputFile114 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill98.txt"))
+            Using OutputFile114 As New StreamWriter(".\accounts\profile2\profile_skill98.txt")
                 OutputFile114.WriteLine(line14)
             End Using
-            Using OutputFile115 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill99.txt"))
+            Using OutputFile115 As New StreamWriter(".\accounts\profile2\profile_skill99.txt")
                 OutputFile115.WriteLine(line14)
             End Using
-            Using OutputFile116 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_skill100.txt"))
+            Using OutputFile116 As New StreamWriter(".\accounts\profile2\profile_skill100.txt")
                 OutputFile116.WriteLine(line14)
             End Using
-            Using OutputFile122 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_auth5drzy.txt"))
+            Using OutputFile122 As New StreamWriter(".\accounts\profile2\profile_auth5drzy.txt")
                 OutputFile122.WriteLine(line15)
             End Using
-            Using OutputFile123 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_xpbonus.txt"))
+            Using OutputFile123 As New StreamWriter(".\accounts\profile2\profile_xpbonus.txt")
                 OutputFile123.WriteLine(varBonus)
             End Using
-            Using OutputFile124 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_px14.txt"))
+            Using OutputFile124 As New StreamWriter(".\accounts\profile2\profile_px14.txt")
                 OutputFile124.WriteLine(linexy)
             End Using
-            Using OutputFile125 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_moneybonus.txt"))
+            Using OutputFile125 As New StreamWriter(".\accounts\profile2\profile_moneybonus.txt")
                 OutputFile125.WriteLine(varBonus)
             End Using
-            Using OutputFile126 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_px15.txt"))
+            Using OutputFile126 As New StreamWriter(".\accounts\profile2\profile_px15.txt")
                 OutputFile126.WriteLine(linexy)
             End Using
-            Using OutputFile127 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_robotc.txt"))
+            Using OutputFile127 As New StreamWriter(".\accounts\profile2\profile_robotc.txt")
                 OutputFile127.WriteLine(varBonus)
             End Using
-            Using OutputFile128 As New StreamWriter(Convert.ToString(".\accounts\profile2\profile_px16.txt"))
+            Using OutputFile128 As New StreamWriter(".\accounts\profile2\profile_px16.txt")
                 OutputFile128.WriteLine(linexy)
             End Using
 
             'DROPPED ITEMS LISTS CLEAR
             'drop1
-            Using OutputFile129 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem1Data.txt"))
+            Using OutputFile129 As New StreamWriter(".\accounts\profile2\droppeditem1Data.txt")
                 OutputFile129.WriteLine(lineB)
             End Using
-            Using OutputFile129a As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem2Data.txt"))
+            Using OutputFile129a As New StreamWriter(".\accounts\profile2\droppeditem2Data.txt")
                 OutputFile129a.WriteLine(lineB)
             End Using
 
             'drop2
-            Using OutputFile130 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem3Data.txt"))
+            Using OutputFile130 As New StreamWriter(".\accounts\profile2\droppeditem3Data.txt")
                 OutputFile130.WriteLine(lineB)
             End Using
-            Using OutputFile131 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem4Data.txt"))
+            Using OutputFile131 As New StreamWriter(".\accounts\profile2\droppeditem4Data.txt")
                 OutputFile131.WriteLine(lineB)
             End Using
 
             'drop3
-            Using OutputFile132 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem5Data.txt"))
+            Using OutputFile132 As New StreamWriter(".\accounts\profile2\droppeditem5Data.txt")
                 OutputFile132.WriteLine(lineB)
             End Using
-            Using OutputFile133 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem6Data.txt"))
+            Using OutputFile133 As New StreamWriter(".\accounts\profile2\droppeditem6Data.txt")
                 OutputFile133.WriteLine(lineB)
             End Using
-            Using OutputFile134 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem7Data.txt"))
+            Using OutputFile134 As New StreamWriter(".\accounts\profile2\droppeditem7Data.txt")
                 OutputFile134.WriteLine(lineB)
             End Using
 
             'drop4
-            Using OutputFile135 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem8Data.txt"))
+            Using OutputFile135 As New StreamWriter(".\accounts\profile2\droppeditem8Data.txt")
                 OutputFile135.WriteLine(lineB)
             End Using
-            Using OutputFile136 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem9Data.txt"))
+            Using OutputFile136 As New StreamWriter(".\accounts\profile2\droppeditem9Data.txt")
                 OutputFile136.WriteLine(lineB)
             End Using
 
             'drop5
-            Using OutputFile137 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem10Data.txt"))
+            Using OutputFile137 As New StreamWriter(".\accounts\profile2\droppeditem10Data.txt")
                 OutputFile137.WriteLine(lineB)
             End Using
-            Using OutputFile138 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem11Data.txt"))
+            Using OutputFile138 As New StreamWriter(".\accounts\profile2\droppeditem11Data.txt")
                 OutputFile138.WriteLine(lineB)
             End Using
-            Using OutputFile139 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem12Data.txt"))
+            Using OutputFile139 As New StreamWriter(".\accounts\profile2\droppeditem12Data.txt")
                 OutputFile139.WriteLine(lineB)
             End Using
 
             'drop6
-            Using OutputFile140 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem13Data.txt"))
+            Using OutputFile140 As New StreamWriter(".\accounts\profile2\droppeditem13Data.txt")
                 OutputFile140.WriteLine(lineB)
             End Using
-            Using OutputFile141 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem14Data.txt"))
+            Using OutputFile141 As New StreamWriter(".\accounts\profile2\droppeditem14Data.txt")
                 OutputFile141.WriteLine(lineB)
             End Using
-            Using OutputFile142 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem15Data.txt"))
+            Using OutputFile142 As New StreamWriter(".\accounts\profile2\droppeditem15Data.txt")
                 OutputFile142.WriteLine(lineB)
             End Using
 
             'drop7
-            Using OutputFile143 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem16Data.txt"))
+            Using OutputFile143 As New StreamWriter(".\accounts\profile2\droppeditem16Data.txt")
                 OutputFile143.WriteLine(lineB)
             End Using
-            Using OutputFile144 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem17Data.txt"))
+            Using OutputFile144 As New StreamWriter(".\accounts\profile2\droppeditem17Data.txt")
                 OutputFile144.WriteLine(lineB)
             End Using
 
             'drop8
-            Using OutputFile145 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem18Data.txt"))
+            Using OutputFile145 As New StreamWriter(".\accounts\profile2\droppeditem18Data.txt")
                 OutputFile145.WriteLine(lineB)
             End Using
-            Using OutputFile146 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem19Data.txt"))
+            Using OutputFile146 As New StreamWriter(".\accounts\profile2\droppeditem19Data.txt")
                 OutputFile146.WriteLine(lineB)
             End Using
 
             'drop9
-            Using OutputFile147 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem20Data.txt"))
+            Using OutputFile147 As New StreamWriter(".\accounts\profile2\droppeditem20Data.txt")
                 OutputFile147.WriteLine(lineB)
             End Using
-            Using OutputFile148 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem21Data.txt"))
+            Using OutputFile148 As New StreamWriter(".\accounts\profile2\droppeditem21Data.txt")
                 OutputFile148.WriteLine(lineB)
             End Using
-            Using OutputFile149 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem22Data.txt"))
+            Using OutputFile149 As New StreamWriter(".\accounts\profile2\droppeditem22Data.txt")
                 OutputFile149.WriteLine(lineB)
             End Using
 
             'drop10
-            Using OutputFile150 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem23Data.txt"))
+            Using OutputFile150 As New StreamWriter(".\accounts\profile2\droppeditem23Data.txt")
                 OutputFile150.WriteLine(lineB)
             End Using
-            Using OutputFile151 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem24Data.txt"))
+            Using OutputFile151 As New StreamWriter(".\accounts\profile2\droppeditem24Data.txt")
                 OutputFile151.WriteLine(lineB)
             End Using
-            Using OutputFile152 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem25Data.txt"))
+            Using OutputFile152 As New StreamWriter(".\accounts\profile2\droppeditem25Data.txt")
                 OutputFile152.WriteLine(lineB)
             End Using
 
             'drop11
-            Using OutputFile153 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem26Data.txt"))
+            Using OutputFile153 As New StreamWriter(".\accounts\profile2\droppeditem26Data.txt")
                 OutputFile153.WriteLine(lineB)
             End Using
-            Using OutputFile154 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem27Data.txt"))
+            Using OutputFile154 As New StreamWriter(".\accounts\profile2\droppeditem27Data.txt")
                 OutputFile154.WriteLine(lineB)
             End Using
 
             'drop12
-            Using OutputFile155 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem28Data.txt"))
+            Using OutputFile155 As New StreamWriter(".\accounts\profile2\droppeditem28Data.txt")
                 OutputFile155.WriteLine(lineB)
             End Using
-            Using OutputFile156 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem29Data.txt"))
+            Using OutputFile156 As New StreamWriter(".\accounts\profile2\droppeditem29Data.txt")
                 OutputFile156.WriteLine(lineB)
             End Using
-            Using OutputFile157 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem30Data.txt"))
+            Using OutputFile157 As New StreamWriter(".\accounts\profile2\droppeditem30Data.txt")
                 OutputFile157.WriteLine(lineB)
             End Using
 
             'drop13
-            Using OutputFile158 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem31Data.txt"))
+            Using OutputFile158 As New StreamWriter(".\accounts\profile2\droppeditem31Data.txt")
                 OutputFile158.WriteLine(lineB)
             End Using
-            Using OutputFile159 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem32Data.txt"))
+            Using OutputFile159 As New StreamWriter(".\accounts\profile2\droppeditem32Data.txt")
                 OutputFile159.WriteLine(lineB)
             End Using
 
             'drop14
-            Using OutputFile160 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem33Data.txt"))
+            Using OutputFile160 As New StreamWriter(".\accounts\profile2\droppeditem33Data.txt")
                 OutputFile160.WriteLine(lineB)
             End Using
-            Using OutputFile161 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem34Data.txt"))
+            Using OutputFile161 As New StreamWriter(".\accounts\profile2\droppeditem34Data.txt")
                 OutputFile161.WriteLine(lineB)
             End Using
-            Using OutputFile162 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem35Data.txt"))
+            Using OutputFile162 As New StreamWriter(".\accounts\profile2\droppeditem35Data.txt")
                 OutputFile162.WriteLine(lineB)
             End Using
 
             'drop15
-            Using OutputFile163 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem36Data.txt"))
+            Using OutputFile163 As New StreamWriter(".\accounts\profile2\droppeditem36Data.txt")
                 OutputFile163.WriteLine(lineB)
             End Using
-            Using OutputFile164 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem37Data.txt"))
+            Using OutputFile164 As New StreamWriter(".\accounts\profile2\droppeditem37Data.txt")
                 OutputFile164.WriteLine(lineB)
             End Using
 
             'drop16
-            Using OutputFile165 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem38Data.txt"))
+            Using OutputFile165 As New StreamWriter(".\accounts\profile2\droppeditem38Data.txt")
                 OutputFile165.WriteLine(lineB)
             End Using
-            Using OutputFile166 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem39Data.txt"))
+            Using OutputFile166 As New StreamWriter(".\accounts\profile2\droppeditem39Data.txt")
                 OutputFile166.WriteLine(lineB)
             End Using
 
             'drop17
-            Using OutputFile167 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem40Data.txt"))
+            Using OutputFile167 As New StreamWriter(".\accounts\profile2\droppeditem40Data.txt")
                 OutputFile167.WriteLine(lineB)
             End Using
-            Using OutputFile168 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem41Data.txt"))
+            Using OutputFile168 As New StreamWriter(".\accounts\profile2\droppeditem41Data.txt")
                 OutputFile168.WriteLine(lineB)
             End Using
-            Using OutputFile169 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem42Data.txt"))
+            Using OutputFile169 As New StreamWriter(".\accounts\profile2\droppeditem42Data.txt")
                 OutputFile169.WriteLine(lineB)
             End Using
 
             'drop18
-            Using OutputFile170 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem43Data.txt"))
+            Using OutputFile170 As New StreamWriter(".\accounts\profile2\droppeditem43Data.txt")
                 OutputFile170.WriteLine(lineB)
             End Using
-            Using OutputFile171 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem44Data.txt"))
+            Using OutputFile171 As New StreamWriter(".\accounts\profile2\droppeditem44Data.txt")
                 OutputFile171.WriteLine(lineB)
             End Using
-            Using OutputFile172 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem45Data.txt"))
+            Using OutputFile172 As New StreamWriter(".\accounts\profile2\droppeditem45Data.txt")
                 OutputFile172.WriteLine(lineB)
             End Using
 
             'drop19
-            Using OutputFile173 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem46Data.txt"))
+            Using OutputFile173 As New StreamWriter(".\accounts\profile2\droppeditem46Data.txt")
                 OutputFile173.WriteLine(lineB)
             End Using
-            Using OutputFile174 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem47Data.txt"))
+            Using OutputFile174 As New StreamWriter(".\accounts\profile2\droppeditem47Data.txt")
                 OutputFile174.WriteLine(lineB)
             End Using
 
             'drop20
-            Using OutputFile175 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem48Data.txt"))
+            Using OutputFile175 As New StreamWriter(".\accounts\profile2\droppeditem48Data.txt")
                 OutputFile175.WriteLine(lineB)
             End Using
-            Using OutputFile176 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem49Data.txt"))
+            Using OutputFile176 As New StreamWriter(".\accounts\profile2\droppeditem49Data.txt")
                 OutputFile176.WriteLine(lineB)
             End Using
-            Using OutputFile177 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem50Data.txt"))
+            Using OutputFile177 As New StreamWriter(".\accounts\profile2\droppeditem50Data.txt")
                 OutputFile177.WriteLine(lineB)
             End Using
 
             'drop21
-            Using OutputFile178 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem51Data.txt"))
+            Using OutputFile178 As New StreamWriter(".\accounts\profile2\droppeditem51Data.txt")
                 OutputFile178.WriteLine(lineB)
             End Using
-            Using OutputFile179 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem52Data.txt"))
+            Using OutputFile179 As New StreamWriter(".\accounts\profile2\droppeditem52Data.txt")
                 OutputFile179.WriteLine(lineB)
             End Using
 
             'drop22
-            Using OutputFile180 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem53Data.txt"))
+            Using OutputFile180 As New StreamWriter(".\accounts\profile2\droppeditem53Data.txt")
                 OutputFile180.WriteLine(lineB)
             End Using
-            Using OutputFile181 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem54Data.txt"))
+            Using OutputFile181 As New StreamWriter(".\accounts\profile2\droppeditem54Data.txt")
                 OutputFile181.WriteLine(lineB)
             End Using
-            Using OutputFile182 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem55Data.txt"))
+            Using OutputFile182 As New StreamWriter(".\accounts\profile2\droppeditem55Data.txt")
                 OutputFile182.WriteLine(lineB)
             End Using
 
             'drop23
-            Using OutputFile183 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem56Data.txt"))
+            Using OutputFile183 As New StreamWriter(".\accounts\profile2\droppeditem56Data.txt")
                 OutputFile183.WriteLine(lineB)
             End Using
-            Using OutputFile184 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem57Data.txt"))
+            Using OutputFile184 As New StreamWriter(".\accounts\profile2\droppeditem57Data.txt")
                 OutputFile184.WriteLine(lineB)
             End Using
 
             'drop24
-            Using OutputFile185 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem58Data.txt"))
+            Using OutputFile185 As New StreamWriter(".\accounts\profile2\droppeditem58Data.txt")
                 OutputFile185.WriteLine(lineB)
             End Using
-            Using OutputFile186 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem59Data.txt"))
+            Using OutputFile186 As New StreamWriter(".\accounts\profile2\droppeditem59Data.txt")
                 OutputFile186.WriteLine(lineB)
             End Using
 
             'drop25
-            Using OutputFile187 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem60Data.txt"))
+            Using OutputFile187 As New StreamWriter(".\accounts\profile2\droppeditem60Data.txt")
                 OutputFile187.WriteLine(lineB)
             End Using
-            Using OutputFile188 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem61Data.txt"))
+            Using OutputFile188 As New StreamWriter(".\accounts\profile2\droppeditem61Data.txt")
                 OutputFile188.WriteLine(lineB)
             End Using
-            Using OutputFile189 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem62Data.txt"))
+            Using OutputFile189 As New StreamWriter(".\accounts\profile2\droppeditem62Data.txt")
                 OutputFile189.WriteLine(lineB)
             End Using
 
             'drop26
-            Using OutputFile190 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem63Data.txt"))
+            Using OutputFile190 As New StreamWriter(".\accounts\profile2\droppeditem63Data.txt")
                 OutputFile190.WriteLine(lineB)
             End Using
-            Using OutputFile191 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem64Data.txt"))
+            Using OutputFile191 As New StreamWriter(".\accounts\profile2\droppeditem64Data.txt")
                 OutputFile191.WriteLine(lineB)
             End Using
 
             'drop27
-            Using OutputFile192 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem65Data.txt"))
+            Using OutputFile192 As New StreamWriter(".\accounts\profile2\droppeditem65Data.txt")
                 OutputFile192.WriteLine(lineB)
             End Using
-            Using OutputFile193 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem66Data.txt"))
+            Using OutputFile193 As New StreamWriter(".\accounts\profile2\droppeditem66Data.txt")
                 OutputFile193.WriteLine(lineB)
             End Using
-            Using OutputFile194 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem67Data.txt"))
+            Using OutputFile194 As New StreamWriter(".\accounts\profile2\droppeditem67Data.txt")
                 OutputFile194.WriteLine(lineB)
             End Using
 
             'drop28
-            Using OutputFile195 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem68Data.txt"))
+            Using OutputFile195 As New StreamWriter(".\accounts\profile2\droppeditem68Data.txt")
                 OutputFile195.WriteLine(lineB)
             End Using
-            Using OutputFile196 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem69Data.txt"))
+            Using OutputFile196 As New StreamWriter(".\accounts\profile2\droppeditem69Data.txt")
                 OutputFile196.WriteLine(lineB)
             End Using
 
             'drop29
-            Using OutputFile197 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem70Data.txt"))
+            Using OutputFile197 As New StreamWriter(".\accounts\profile2\droppeditem70Data.txt")
                 OutputFile197.WriteLine(lineB)
             End Using
-            Using OutputFile198 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem71Data.txt"))
+            Using OutputFile198 As New StreamWriter(".\accounts\profile2\droppeditem71Data.txt")
                 OutputFile198.WriteLine(lineB)
             End Using
-            Using OutputFile199 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem72Data.txt"))
+            Using OutputFile199 As New StreamWriter(".\accounts\profile2\droppeditem72Data.txt")
                 OutputFile199.WriteLine(lineB)
             End Using
 
             'drop30
-            Using OutputFile200 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem73Data.txt"))
+            Using OutputFile200 As New StreamWriter(".\accounts\profile2\droppeditem73Data.txt")
                 OutputFile200.WriteLine(lineB)
             End Using
-            Using OutputFile201 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem74Data.txt"))
+            Using OutputFile201 As New StreamWriter(".\accounts\profile2\droppeditem74Data.txt")
                 OutputFile201.WriteLine(lineB)
             End Using
-            Using OutputFile202 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem75Data.txt"))
+            Using OutputFile202 As New StreamWriter(".\accounts\profile2\droppeditem75Data.txt")
                 OutputFile202.WriteLine(lineB)
             End Using
 
             'drop31
-            Using OutputFile203 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem76Data.txt"))
+            Using OutputFile203 As New StreamWriter(".\accounts\profile2\droppeditem76Data.txt")
                 OutputFile203.WriteLine(lineB)
             End Using
-            Using OutputFile204 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem77Data.txt"))
+            Using OutputFile204 As New StreamWriter(".\accounts\profile2\droppeditem77Data.txt")
                 OutputFile204.WriteLine(lineB)
             End Using
 
             'drop32
-            Using OutputFile205 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem78Data.txt"))
+            Using OutputFile205 As New StreamWriter(".\accounts\profile2\droppeditem78Data.txt")
                 OutputFile205.WriteLine(lineB)
             End Using
-            Using OutputFile206 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem79Data.txt"))
+            Using OutputFile206 As New StreamWriter(".\accounts\profile2\droppeditem79Data.txt")
                 OutputFile206.WriteLine(lineB)
             End Using
-            Using OutputFile207 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem80Data.txt"))
+            Using OutputFile207 As New StreamWriter(".\accounts\profile2\droppeditem80Data.txt")
                 OutputFile207.WriteLine(lineB)
             End Using
 
             'drop33
-            Using OutputFile208 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem81Data.txt"))
+            Using OutputFile208 As New StreamWriter(".\accounts\profile2\droppeditem81Data.txt")
                 OutputFile208.WriteLine(lineB)
             End Using
-            Using OutputFile209 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem82Data.txt"))
+            Using OutputFile209 As New StreamWriter(".\accounts\profile2\droppeditem82Data.txt")
                 OutputFile209.WriteLine(lineB)
             End Using
 
             'drop34
-            Using OutputFile210 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem83Data.txt"))
+            Using OutputFile210 As New StreamWriter(".\accounts\profile2\droppeditem83Data.txt")
                 OutputFile210.WriteLine(lineB)
             End Using
-            Using OutputFile211 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem84Data.txt"))
+            Using OutputFile211 As New StreamWriter(".\accounts\profile2\droppeditem84Data.txt")
                 OutputFile211.WriteLine(lineB)
             End Using
-            Using OutputFile212 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem85Data.txt"))
+            Using OutputFile212 As New StreamWriter(".\accounts\profile2\droppeditem85Data.txt")
                 OutputFile212.WriteLine(lineB)
             End Using
 
             'drop34
-            Using OutputFile213 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem86Data.txt"))
+            Using OutputFile213 As New StreamWriter(".\accounts\profile2\droppeditem86Data.txt")
                 OutputFile213.WriteLine(lineB)
             End Using
-            Using OutputFile214 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem87Data.txt"))
+            Using OutputFile214 As New StreamWriter(".\accounts\profile2\droppeditem87Data.txt")
                 OutputFile214.WriteLine(lineB)
             End Using
-            Using OutputFile215 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem88Data.txt"))
+            Using OutputFile215 As New StreamWriter(".\accounts\profile2\droppeditem88Data.txt")
                 OutputFile215.WriteLine(lineB)
             End Using
 
             'drop35
-            Using OutputFile216 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem89Data.txt"))
+            Using OutputFile216 As New StreamWriter(".\accounts\profile2\droppeditem89Data.txt")
                 OutputFile216.WriteLine(lineB)
             End Using
-            Using OutputFile217 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem90Data.txt"))
+            Using OutputFile217 As New StreamWriter(".\accounts\profile2\droppeditem90Data.txt")
                 OutputFile217.WriteLine(lineB)
             End Using
-            Using OutputFile218 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem91Data.txt"))
+            Using OutputFile218 As New StreamWriter(".\accounts\profile2\droppeditem91Data.txt")
                 OutputFile218.WriteLine(lineB)
             End Using
 
             'drop36
-            Using OutputFile219 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem92Data.txt"))
+            Using OutputFile219 As New StreamWriter(".\accounts\profile2\droppeditem92Data.txt")
                 OutputFile219.WriteLine(lineB)
             End Using
-            Using OutputFile220 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem93Data.txt"))
+            Using OutputFile220 As New StreamWriter(".\accounts\profile2\droppeditem93Data.txt")
                 OutputFile220.WriteLine(lineB)
             End Using
 
             'drop37
-            Using OutputFile221 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem94Data.txt"))
+            Using OutputFile221 As New StreamWriter(".\accounts\profile2\droppeditem94Data.txt")
                 OutputFile221.WriteLine(lineB)
             End Using
-            Using OutputFile222 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem95Data.txt"))
+            Using OutputFile222 As New StreamWriter(".\accounts\profile2\droppeditem95Data.txt")
                 OutputFile222.WriteLine(lineB)
             End Using
-            Using OutputFile223 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem96Data.txt"))
+            Using OutputFile223 As New StreamWriter(".\accounts\profile2\droppeditem96Data.txt")
                 OutputFile223.WriteLine(lineB)
             End Using
 
             'drop38
-            Using OutputFile224 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem97Data.txt"))
+            Using OutputFile224 As New StreamWriter(".\accounts\profile2\droppeditem97Data.txt")
                 OutputFile224.WriteLine(lineB)
             End Using
-            Using OutputFile225 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem98Data.txt"))
+            Using OutputFile225 As New StreamWriter(".\accounts\profile2\droppeditem98Data.txt")
                 OutputFile225.WriteLine(lineB)
             End Using
 
             'drop39
-            Using OutputFile226 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem99Data.txt"))
+            Using OutputFile226 As New StreamWriter(".\accounts\profile2\droppeditem99Data.txt")
                 OutputFile226.WriteLine(lineB)
             End Using
-            Using OutputFile227 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem100Data.txt"))
+            Using OutputFile227 As New StreamWriter(".\accounts\profile2\droppeditem100Data.txt")
                 OutputFile227.WriteLine(lineB)
             End Using
-            Using OutputFile228 As New StreamWriter(Convert.ToString(".\accounts\profile2\droppeditem101Data.txt"))
+            Using OutputFile228 As New StreamWriter(".\accounts\profile2\droppeditem101Data.txt")
                 OutputFile228.WriteLine(lineB)
             End Using
 
@@ -1652,7 +1652,7 @@ Public Class formSProfile2
 
         ' The level goes to the shared .\accounts\level.txt, outside the profile2 folder. It is
         ' written before the DLL swap and the launch.
-        Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\level.txt"))
+        Using OutputFile As New StreamWriter(".\accounts\level.txt")
             OutputFile.WriteLine(intLevel)
         End Using
 
@@ -1775,7 +1775,7 @@ Public Class formSProfile2
             intLevel = 25
         End If
 
-        Using OutputFile As New StreamWriter(Convert.ToString(".\accounts\level.txt"))
+        Using OutputFile As New StreamWriter(".\accounts\level.txt")
             OutputFile.WriteLine(intLevel)
         End Using
 

@@ -65,7 +65,7 @@ Public Class formSProfile3
         ' A StreamWriter opened with only a path overwrites the file, so profile_default.txt holds
         ' just "3" after this form opens. The .\accounts folder must exist, or this throws before
         ' anything is shown.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(Dfile3Name))
+        Using sw As StreamWriter = New StreamWriter(Dfile3Name)
             sw.WriteLine("3")
         End Using
 
@@ -746,7 +746,7 @@ Public Class formSProfile3
 
         Dim file3Name As String = ".\accounts\profile3\profile_3.txt"
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Name))
+        Using sw As StreamWriter = New StreamWriter(file3Name)
             sw.WriteLine(nameLocal)
         End Using
 
@@ -1172,924 +1172,924 @@ Public Class formSProfile3
             ' All the a1 to a30 files end up as "0". a1 gets defaultMoney0, a2 gets defaultMoney1,
             ' and the rest get defaultMoney2, so changing any of those three defaults also changes
             ' these files.
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file1timePlayed))
+            Using sw As StreamWriter = New StreamWriter(file1timePlayed)
                 sw.WriteLine(defaultMoney0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3moneyA))
+            Using sw As StreamWriter = New StreamWriter(file3moneyA)
                 sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3money1A))
+            Using sw As StreamWriter = New StreamWriter(file3money1A)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3money2A))
+            Using sw As StreamWriter = New StreamWriter(file3money2A)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3money3A))
+            Using sw As StreamWriter = New StreamWriter(file3money3A)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3money4A))
+            Using sw As StreamWriter = New StreamWriter(file3money4A)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3money5))
+            Using sw As StreamWriter = New StreamWriter(file3money5)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3xpA))
+            Using sw As StreamWriter = New StreamWriter(file3xpA)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3levelA))
+            Using sw As StreamWriter = New StreamWriter(file3levelA)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(fileAuth4Rzl))
+            Using sw As StreamWriter = New StreamWriter(fileAuth4Rzl)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(gamemodefile))
+            Using sw As StreamWriter = New StreamWriter(gamemodefile)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3xp0))
+            Using sw As StreamWriter = New StreamWriter(file3xp0)
                 sw.WriteLine(defaultMoney2)
             End Using
 
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file4crzy))
+            Using sw As StreamWriter = New StreamWriter(file4crzy)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filelpoints))
+            Using sw As StreamWriter = New StreamWriter(filelpoints)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file4brzy))
+            Using sw As StreamWriter = New StreamWriter(file4brzy)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA0))
+            Using sw As StreamWriter = New StreamWriter(file3skillA0)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA1))
+            Using sw As StreamWriter = New StreamWriter(file3skillA1)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA2))
+            Using sw As StreamWriter = New StreamWriter(file3skillA2)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA3))
+            Using sw As StreamWriter = New StreamWriter(file3skillA3)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA4))
+            Using sw As StreamWriter = New StreamWriter(file3skillA4)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA5))
+            Using sw As StreamWriter = New StreamWriter(file3skillA5)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA6))
+            Using sw As StreamWriter = New StreamWriter(file3skillA6)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA7))
+            Using sw As StreamWriter = New StreamWriter(file3skillA7)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA8))
+            Using sw As StreamWriter = New StreamWriter(file3skillA8)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA9))
+            Using sw As StreamWriter = New StreamWriter(file3skillA9)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA10))
+            Using sw As StreamWriter = New StreamWriter(file3skillA10)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA11))
+            Using sw As StreamWriter = New StreamWriter(file3skillA11)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA12))
+            Using sw As StreamWriter = New StreamWriter(file3skillA12)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA13))
+            Using sw As StreamWriter = New StreamWriter(file3skillA13)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3skillA14))
+            Using sw As StreamWriter = New StreamWriter(file3skillA14)
                 sw.WriteLine(defaultMoney2)
             End Using
 
 
             ' From this write on, the slot reads as empty. If any earlier write threw, this line
             ' is never reached and the old name stays.
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Name))
+            Using sw As StreamWriter = New StreamWriter(file3Name)
                 sw.WriteLine(defaultAccountName)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Assets))
+            Using sw As StreamWriter = New StreamWriter(file3Assets)
                 sw.WriteLine(itemAssets)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Timeplayed))
+            Using sw As StreamWriter = New StreamWriter(File3Timeplayed)
                 sw.WriteLine(timeplayed)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Money))
+            Using sw As StreamWriter = New StreamWriter(File3Money)
                 sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Money1))
+            Using sw As StreamWriter = New StreamWriter(File3Money1)
                 sw.WriteLine(defaultMoney2)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Money2))
+            Using sw As StreamWriter = New StreamWriter(File3Money2)
                 sw.WriteLine(defaultMoney3)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Money3))
+            Using sw As StreamWriter = New StreamWriter(File3Money3)
                 sw.WriteLine(defaultMoney4)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Money4))
+            Using sw As StreamWriter = New StreamWriter(File3Money4)
                 sw.WriteLine(auth4Rzl)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3Level))
+            Using sw As StreamWriter = New StreamWriter(File3Level)
                 sw.WriteLine(level)
             End Using
 
             ' The pairing here is crossed: profile_auth4Rzl.txt gets gamemode, and
             ' profile_gamemode.txt gets GameMode1 ("Level Editor").
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3auth4Rzl))
+            Using sw As StreamWriter = New StreamWriter(File3auth4Rzl)
                 sw.WriteLine(gamemode)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(Gamemodefile2))
+            Using sw As StreamWriter = New StreamWriter(Gamemodefile2)
                 sw.WriteLine(GameMode1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3XP))
+            Using sw As StreamWriter = New StreamWriter(File3XP)
                 sw.WriteLine(defaultXP0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3auth4crzy))
+            Using sw As StreamWriter = New StreamWriter(File3auth4crzy)
                 sw.WriteLine(auth4crzy)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(Filelpoints2))
+            Using sw As StreamWriter = New StreamWriter(Filelpoints2)
                 sw.WriteLine(lpoints)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(File3auth4brzy))
+            Using sw As StreamWriter = New StreamWriter(File3auth4brzy)
                 sw.WriteLine(auth4brzy)
             End Using
 
 
             ' Every skill file, the first one included, gets defaultSkill0.
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill0))
+            Using sw As StreamWriter = New StreamWriter(file3Skill0)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill1))
+            Using sw As StreamWriter = New StreamWriter(file3Skill1)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill2))
+            Using sw As StreamWriter = New StreamWriter(file3Skill2)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill3))
+            Using sw As StreamWriter = New StreamWriter(file3Skill3)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill4))
+            Using sw As StreamWriter = New StreamWriter(file3Skill4)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill5))
+            Using sw As StreamWriter = New StreamWriter(file3Skill5)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill6))
+            Using sw As StreamWriter = New StreamWriter(file3Skill6)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill7))
+            Using sw As StreamWriter = New StreamWriter(file3Skill7)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill8))
+            Using sw As StreamWriter = New StreamWriter(file3Skill8)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill9))
+            Using sw As StreamWriter = New StreamWriter(file3Skill9)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill10))
+            Using sw As StreamWriter = New StreamWriter(file3Skill10)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill11))
+            Using sw As StreamWriter = New StreamWriter(file3Skill11)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill12))
+            Using sw As StreamWriter = New StreamWriter(file3Skill12)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill13))
+            Using sw As StreamWriter = New StreamWriter(file3Skill13)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill14))
+            Using sw As StreamWriter = New StreamWriter(file3Skill14)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill15))
+            Using sw As StreamWriter = New StreamWriter(file3Skill15)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill16))
+            Using sw As StreamWriter = New StreamWriter(file3Skill16)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill17))
+            Using sw As StreamWriter = New StreamWriter(file3Skill17)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill18))
+            Using sw As StreamWriter = New StreamWriter(file3Skill18)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill19))
+            Using sw As StreamWriter = New StreamWriter(file3Skill19)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill20))
+            Using sw As StreamWriter = New StreamWriter(file3Skill20)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill21))
+            Using sw As StreamWriter = New StreamWriter(file3Skill21)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill22))
+            Using sw As StreamWriter = New StreamWriter(file3Skill22)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill23))
+            Using sw As StreamWriter = New StreamWriter(file3Skill23)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill24))
+            Using sw As StreamWriter = New StreamWriter(file3Skill24)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill25))
+            Using sw As StreamWriter = New StreamWriter(file3Skill25)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill26))
+            Using sw As StreamWriter = New StreamWriter(file3Skill26)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill27))
+            Using sw As StreamWriter = New StreamWriter(file3Skill27)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill28))
+            Using sw As StreamWriter = New StreamWriter(file3Skill28)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill29))
+            Using sw As StreamWriter = New StreamWriter(file3Skill29)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill30))
+            Using sw As StreamWriter = New StreamWriter(file3Skill30)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill31))
+            Using sw As StreamWriter = New StreamWriter(file3Skill31)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill32))
+            Using sw As StreamWriter = New StreamWriter(file3Skill32)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill33))
+            Using sw As StreamWriter = New StreamWriter(file3Skill33)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill34))
+            Using sw As StreamWriter = New StreamWriter(file3Skill34)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill35))
+            Using sw As StreamWriter = New StreamWriter(file3Skill35)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill36))
+            Using sw As StreamWriter = New StreamWriter(file3Skill36)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill37))
+            Using sw As StreamWriter = New StreamWriter(file3Skill37)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill38))
+            Using sw As StreamWriter = New StreamWriter(file3Skill38)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill39))
+            Using sw As StreamWriter = New StreamWriter(file3Skill39)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill40))
+            Using sw As StreamWriter = New StreamWriter(file3Skill40)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill41))
+            Using sw As StreamWriter = New StreamWriter(file3Skill41)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill42))
+            Using sw As StreamWriter = New StreamWriter(file3Skill42)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill43))
+            Using sw As StreamWriter = New StreamWriter(file3Skill43)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill44))
+            Using sw As StreamWriter = New StreamWriter(file3Skill44)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill45))
+            Using sw As StreamWriter = New StreamWriter(file3Skill45)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill46))
+            Using sw As StreamWriter = New StreamWriter(file3Skill46)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill47))
+            Using sw As StreamWriter = New StreamWriter(file3Skill47)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill48))
+            Using sw As StreamWriter = New StreamWriter(file3Skill48)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill49))
+            Using sw As StreamWriter = New StreamWriter(file3Skill49)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill50))
+            Using sw As StreamWriter = New StreamWriter(file3Skill50)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill51))
+            Using sw As StreamWriter = New StreamWriter(file3Skill51)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill52))
+            Using sw As StreamWriter = New StreamWriter(file3Skill52)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill53))
+            Using sw As StreamWriter = New StreamWriter(file3Skill53)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill54))
+            Using sw As StreamWriter = New StreamWriter(file3Skill54)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill55))
+            Using sw As StreamWriter = New StreamWriter(file3Skill55)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill56))
+            Using sw As StreamWriter = New StreamWriter(file3Skill56)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill57))
+            Using sw As StreamWriter = New StreamWriter(file3Skill57)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill58))
+            Using sw As StreamWriter = New StreamWriter(file3Skill58)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill59))
+            Using sw As StreamWriter = New StreamWriter(file3Skill59)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill60))
+            Using sw As StreamWriter = New StreamWriter(file3Skill60)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill61))
+            Using sw As StreamWriter = New StreamWriter(file3Skill61)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill62))
+            Using sw As StreamWriter = New StreamWriter(file3Skill62)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill63))
+            Using sw As StreamWriter = New StreamWriter(file3Skill63)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill64))
+            Using sw As StreamWriter = New StreamWriter(file3Skill64)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill65))
+            Using sw As StreamWriter = New StreamWriter(file3Skill65)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill66))
+            Using sw As StreamWriter = New StreamWriter(file3Skill66)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill67))
+            Using sw As StreamWriter = New StreamWriter(file3Skill67)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill68))
+            Using sw As StreamWriter = New StreamWriter(file3Skill68)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill69))
+            Using sw As StreamWriter = New StreamWriter(file3Skill69)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill70))
+            Using sw As StreamWriter = New StreamWriter(file3Skill70)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill71))
+            Using sw As StreamWriter = New StreamWriter(file3Skill71)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill72))
+            Using sw As StreamWriter = New StreamWriter(file3Skill72)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill73))
+            Using sw As StreamWriter = New StreamWriter(file3Skill73)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill74))
+            Using sw As StreamWriter = New StreamWriter(file3Skill74)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill75))
+            Using sw As StreamWriter = New StreamWriter(file3Skill75)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill76))
+            Using sw As StreamWriter = New StreamWriter(file3Skill76)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill77))
+            Using sw As StreamWriter = New StreamWriter(file3Skill77)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill78))
+            Using sw As StreamWriter = New StreamWriter(file3Skill78)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill79))
+            Using sw As StreamWriter = New StreamWriter(file3Skill79)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill80))
+            Using sw As StreamWriter = New StreamWriter(file3Skill80)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill81))
+            Using sw As StreamWriter = New StreamWriter(file3Skill81)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill82))
+            Using sw As StreamWriter = New StreamWriter(file3Skill82)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill83))
+            Using sw As StreamWriter = New StreamWriter(file3Skill83)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill84))
+            Using sw As StreamWriter = New StreamWriter(file3Skill84)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill85))
+            Using sw As StreamWriter = New StreamWriter(file3Skill85)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill86))
+            Using sw As StreamWriter = New StreamWriter(file3Skill86)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill87))
+            Using sw As StreamWriter = New StreamWriter(file3Skill87)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill88))
+            Using sw As StreamWriter = New StreamWriter(file3Skill88)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill89))
+            Using sw As StreamWriter = New StreamWriter(file3Skill89)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill90))
+            Using sw As StreamWriter = New StreamWriter(file3Skill90)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill91))
+            Using sw As StreamWriter = New StreamWriter(file3Skill91)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill92))
+            Using sw As StreamWriter = New StreamWriter(file3Skill92)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill93))
+            Using sw As StreamWriter = New StreamWriter(file3Skill93)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill94))
+            Using sw As StreamWriter = New StreamWriter(file3Skill94)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill95))
+            Using sw As StreamWriter = New StreamWriter(file3Skill95)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill96))
+            Using sw As StreamWriter = New StreamWriter(file3Skill96)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill97))
+            Using sw As StreamWriter = New StreamWriter(file3Skill97)
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(file3Skill98))
+            Using sw As StreamWriter = New StreamWriter(file3Skill98)
                 sw.WriteLine(defaultSkill0)
             End Using
 
             ' profile_auth5drzy.txt is the only file that gets defaultSkill1.
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(fileLevel))
+            Using sw As StreamWriter = New StreamWriter(fileLevel)
                 sw.WriteLine(defaultSkill1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filexpbonus))
+            Using sw As StreamWriter = New StreamWriter(filexpbonus)
                 sw.WriteLine(xpbonus)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filepx14))
+            Using sw As StreamWriter = New StreamWriter(filepx14)
                 sw.WriteLine(px)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filemoneybonus))
+            Using sw As StreamWriter = New StreamWriter(filemoneybonus)
                 sw.WriteLine(xpbonus)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filepx15))
+            Using sw As StreamWriter = New StreamWriter(filepx15)
                 sw.WriteLine(px)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filerobot_coins))
+            Using sw As StreamWriter = New StreamWriter(filerobot_coins)
                 sw.WriteLine(xpbonus)
             End Using
 
 
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filepx16))
+            Using sw As StreamWriter = New StreamWriter(filepx16)
                 sw.WriteLine(px)
             End Using
 
 
             ' The dropped-item files for the PC builder are set to "0" through timeplayed, so
             ' changing the time-played default changes them too.
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem1))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem1)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem2))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem2)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem3))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem3)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem4))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem4)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem5))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem5)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem6))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem6)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem7))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem7)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem8))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem8)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem9))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem9)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem10))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem10)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem11))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem11)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem12))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem12)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem13))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem13)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem14))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem14)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem15))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem15)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem16))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem16)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem17))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem17)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem18))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem18)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem19))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem19)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem20))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem20)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem21))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem21)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem22))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem22)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem23))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem23)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem24))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem24)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem25))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem25)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem26))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem26)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem27))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem27)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem28))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem28)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem29))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem29)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem30))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem30)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem31))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem31)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem32))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem32)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem33))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem33)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem34))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem34)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem35))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem35)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem36))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem36)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem37))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem37)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem38))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem38)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem39))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem39)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem40))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem40)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem41))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem41)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem42))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem42)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem43))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem43)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem44))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem44)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem45))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem45)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem46))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem46)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem47))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem47)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem48))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem48)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem49))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem49)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem50))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem50)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem51))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem51)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem52))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem52)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem53))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem53)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem54))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem54)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem55))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem55)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem56))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem56)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem57))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem57)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem58))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem58)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem59))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem59)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem60))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem60)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem61))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem61)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem62))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem62)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem63))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem63)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem64))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem64)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem65))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem65)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem66))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem66)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem67))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem67)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem68))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem68)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem69))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem69)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem70))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem70)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem71))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem71)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem72))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem72)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem73))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem73)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem74))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem74)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem75))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem75)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem76))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem76)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem77))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem77)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem78))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem78)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem79))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem79)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem80))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem80)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem81))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem81)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem82))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem82)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem83))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem83)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem84))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem84)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem85))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem85)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem86))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem86)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem87))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem87)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem88))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem88)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem89))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem89)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem90))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem90)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem91))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem91)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem92))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem92)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem93))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem93)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem94))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem94)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem95))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem95)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem96))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem96)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem97))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem97)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem98))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem98)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem99))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem99)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem100))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem100)
                 sw.WriteLine(timeplayed)
             End Using
-            Using sw As StreamWriter = New StreamWriter(Convert.ToString(filedroppeditem101))
+            Using sw As StreamWriter = New StreamWriter(filedroppeditem101)
                 sw.WriteLine(timeplayed)
             End Using
 
@@ -2272,7 +2272,7 @@ Public Class formSProfile3
 
         ' .\accounts\level.txt is shared by all slots and by both launchers, so the last launch
         ' decides its content.
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\level.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\accounts\level.txt")
             sw.WriteLine(levelnum)
         End Using
 
@@ -2398,7 +2398,7 @@ Public Class formSProfile3
             levelnum = 25
         End If
 
-        Using sw As StreamWriter = New StreamWriter(Convert.ToString(".\accounts\level.txt"))
+        Using sw As StreamWriter = New StreamWriter(".\accounts\level.txt")
             sw.WriteLine(levelnum)
         End Using
 
