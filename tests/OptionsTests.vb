@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports Start_Computer_Repair_Simulator
 
-''' <summary>The options pages (issue 4), opened from formLogin's Options button.</summary>
+''' <summary>The options pages, opened from formLogin's Options button.</summary>
 Public Class OptionsTests
     Inherits GameFolderTest
 
@@ -40,7 +40,7 @@ Public Class OptionsTests
         Return IO.File.ReadAllLines(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "game", "settings", file))(0)
     End Function
 
-    ' Job 1: every page opens with the values saved in its files, in English and in German.
+    ' Every page opens with the values saved in its files, in English and in German.
     <Theory>
     <InlineData("English", "General", "Camera Forward")>
     <InlineData("German", "Allgemeines", "Kamera vorwärts")>
@@ -77,7 +77,7 @@ Public Class OptionsTests
         Assert.False(controls.btnSaveChanges.Visible)
     End Sub
 
-    ' Job 2: a change saved on each page is in its file and comes back when the page reopens; an
+    ' A change saved on each page is in its file and comes back when the page reopens; an
     ' emptied resolution box is saved as the minimum.
     <Fact>
     Public Sub SaveChangesOnEachPageWritesTheFileAndReopensWithIt()
@@ -126,7 +126,7 @@ Public Class OptionsTests
         Assert.Equal("Q", controls.txtControlsForward.Text)
     End Sub
 
-    ' Job 2: Restore / Save Defaults on every page writes the defaults, which are the shipped files.
+    ' Restore / Save Defaults on every page writes the defaults, which are the shipped files.
     <Fact>
     Public Sub RestoreDefaultsOnEachPageWritesTheShippedDefaults()
         Dim changed = {"OptionsDifficulty.txt=Hard", "OptionsFPS.txt=2", "OptionsVsync.txt=On", "OptionsRenderDistance.txt=70",
@@ -154,9 +154,9 @@ Public Class OptionsTests
         Next
     End Sub
 
-    ' Job 3: two actions on one key turn red and block Save; once the partner's change is refused
+    ' Two actions on one key turn red and block Save; once the partner's change is refused
     ' (its mark reset) and the other box is changed, the clash clears and Save writes all 25 files.
-    ' The second row is the Diagnostics case, which its own handler could never clear before.
+    ' The second row is the Diagnostics case, whose own handler clears its mark first.
     <Theory>
     <InlineData("Backward", "W", "Forward", "Backward;Forward")>
     <InlineData("Forward", "Home", "Diagnostics", "Diagnostics;Forward")>
@@ -211,7 +211,7 @@ Public Class OptionsTests
         Assert.Equal(saveShown, page.btnSaveChanges.Visible)
     End Sub
 
-    ' Job 4: General's More Options opens the second General page, whose navigation leads back.
+    ' General's More Options opens the second General page, whose navigation leads back.
     <Fact>
     Public Sub MoreOptionsOpensTheSecondGeneralPageAndLeadsBack()
         WriteLine1("settings\OptionsLanguage.txt", "German")
@@ -224,7 +224,7 @@ Public Class OptionsTests
         Assert.True(more.IsDisposed)
     End Sub
 
-    ' Job 4: Network, opened directly, shows the saved address and saves a new one.
+    ' Network, opened directly, shows the saved address and saves a new one.
     <Fact>
     Public Sub NetworkOpenedDirectlySavesAnAddress()
         WriteLine1("settings\NetworkIPAddress.txt", "127.0.0.7")
