@@ -249,7 +249,7 @@ Public Class formModAircooled
         Dim strName As String = "error.mdl"
         Dim strIcon As String
         Dim currentIndex As Integer
-        Dim strArea As String = "9"
+        Dim strGroupNumber As String = "9"
 
         If lblFileName.Text = strNoModelLoaded Then
             MsgBox("Must load a model file (.mdl)")
@@ -349,7 +349,7 @@ Public Class formModAircooled
         End Using
 
         Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            sw.WriteLine(strArea)
+            sw.WriteLine(strGroupNumber)
         End Using
 
         'increase the index

@@ -112,8 +112,8 @@ Public Class formModCD
         Dim strNewIconName As String
         Dim intNewModelIndex As Integer
 
-        Dim strIsBroken As String
-        strIsBroken = "8"
+        Dim strGroupNumber As String
+        strGroupNumber = "8"
 
         ' This check depends on the label still showing the exact text set in the designer.
         If lblFileName.Text = "No Model Loaded!" Then
@@ -189,7 +189,7 @@ Public Class formModCD
         End Using
 
         Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            writer.WriteLine(strIsBroken)
+            writer.WriteLine(strGroupNumber)
         End Using
 
         'scan for index

@@ -79,7 +79,7 @@ Public Class formModCPU
         Dim strNewMDLFileName As String = "error.mdl"
         Dim strNewPNGFileName As String
         Dim MYindexNumber As Integer
-        Dim strLoadRemover As String = "4"
+        Dim strGroupNumber As String = "4"
         ' The model check depends on lblFileName still holding its designer text.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -161,7 +161,7 @@ Public Class formModCPU
             writer.WriteLine(txtData10.Text)
         End Using
         Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            writer.WriteLine(strLoadRemover)
+            writer.WriteLine(strGroupNumber)
         End Using
 
         ' this is just to increment the count by 1 & show it to the user

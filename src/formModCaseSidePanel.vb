@@ -102,7 +102,7 @@ Public Class formModCaseSidePanel
         Dim strModelFileName As String
         strModelFileName = "error.mdl"
 
-        Dim MeshesStorage As String = "11" 'default of 1 value is whichever group the PART is in the engine in game file. 
+        Dim strGroupNumber As String = "11" 'default of 1 value is whichever group the PART is in the engine in game file. 
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -168,7 +168,7 @@ Public Class formModCaseSidePanel
             End Using
 
             Using writer As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-                writer.WriteLine(MeshesStorage)
+                writer.WriteLine(strGroupNumber)
             End Using
 
             ' This rereads the counter just written, so the ID shown is the slot for the next

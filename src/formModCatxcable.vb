@@ -95,7 +95,7 @@ Public Class formModCatxcable
         Dim strMDL As String = "error.mdl"
         Dim strPNG As String
         Dim strSavePath As String
-        Dim strUID As String = "25"
+        Dim strGroupNumber As String = "25"
 
         'Ensure that a model was loaded
         If lblFileName.Text = "No Model Loaded!" Then
@@ -179,7 +179,7 @@ Public Class formModCatxcable
             writetext14.WriteLine(txtData8.Text)
         End Using
         Using writetext3 As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            writetext3.WriteLine(strUID)
+            writetext3.WriteLine(strGroupNumber)
         End Using
 
 

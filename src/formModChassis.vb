@@ -93,7 +93,7 @@ Public Class formModChassis
         Dim newFileName As String = "error.mdl"
         Dim newFileNamePNG As String
         Dim IDnew2 As Integer
-        Dim IDlast As String = "32"
+        Dim strGroupNumber As String = "32"
 
         'CHECK - must load a model file first
         If lblFileName.Text = "No Model Loaded!" Then
@@ -186,7 +186,7 @@ Public Class formModChassis
             sw.WriteLine(txtData10.Text)
         End Using
         Using sw As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            sw.WriteLine(IDlast)
+            sw.WriteLine(strGroupNumber)
         End Using
 
         'GET ID

@@ -108,7 +108,7 @@ Public Class formModFibercable
         Dim mymodelFileName As String = "error.mdl"
         Dim myiconFileName As String
 
-        Dim globals3 As String = "26"
+        Dim strGroupNumber As String = "26"
 
         'Make sure a mod model has been selected
         If lblFileName.Text = "No Model Loaded!" Then
@@ -224,9 +224,9 @@ Public Class formModFibercable
 
         End Using
 
-        ' This writes the fixed code held in globals3.
+        ' This writes the fixed code held in strGroupNumber.
         Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            writer.WriteLine(globals3)
+            writer.WriteLine(strGroupNumber)
 
         End Using
 

@@ -82,7 +82,7 @@ Public Class formModMediaconverters
         btnSaveMDL.Visible = False
         Dim DefaultValue As String = "error.mdl"
         Dim DefaultValue2 As String
-        Dim DefaultValue4 As String = "28"
+        Dim strGroupNumber As String = "28"
 
         ' btnLoadMDL_Click_1 replaces this label text with the chosen path, so matching the
         ' default text means no model was picked.
@@ -157,7 +157,7 @@ Public Class formModMediaconverters
         End Using
 
         Using writer As New System.IO.StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            writer.WriteLine(DefaultValue4)
+            writer.WriteLine(strGroupNumber)
         End Using
 
         'refresh label

@@ -96,7 +96,7 @@ Public Class formModMobile
         Dim modelFilename As String = "error.mdl"
         Dim pictureFilename As String
         Dim profileIDint As Integer
-        Dim simpleNum As String = "30"
+        Dim strGroupNumber As String = "30"
 
         ' This relies on lblFileName keeping its designer text until a model is chosen.
         If lblFileName.Text = "No Model Loaded!" Then
@@ -160,7 +160,7 @@ Public Class formModMobile
         End Using
 
         Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            sw.WriteLine(simpleNum)
+            sw.WriteLine(strGroupNumber)
         End Using
 
         Dim fileLines5 As String() = System.IO.File.ReadAllLines(".\meshes\interactive\index_mobile.txt")

@@ -96,7 +96,7 @@ Public Class formModRack
         Dim strModelName As String = "error.mdl"
         Dim strTextureName As String
         Dim intBaseID As Integer
-        Dim strProfileGroup As String = "19"
+        Dim strGroupNumber As String = "19"
 
         ' This check depends on the exact default text set in the designer.
         If lblFileName.Text = "No Model Loaded!" Then
@@ -197,7 +197,7 @@ Public Class formModRack
 
         'save Engine active group only to ENGINEactiveGroup.txt
         Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            Call sw.WriteLine(strProfileGroup)
+            Call sw.WriteLine(strGroupNumber)
         End Using
 
         'update labels

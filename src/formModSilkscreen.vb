@@ -84,7 +84,7 @@ Public Class formModSilkscreen
         Dim strFilename12 As String
         Dim IDvalue1 As Integer
 
-        Dim TextFromFileActiveGroupValue As String = "37"
+        Dim strGroupNumber As String = "37"
 
 
         'Check if necessary step to Load model is completed
@@ -158,7 +158,7 @@ Public Class formModSilkscreen
 
         'Mark Active Group to 37 for mission items
         Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            writer.WriteLine(TextFromFileActiveGroupValue)
+            writer.WriteLine(strGroupNumber)
         End Using
 
         'Show the next index_silkscreen number.  Just in case you need to preview another model without reopening sim.

@@ -89,7 +89,7 @@ Public Class formModSoftware
         Dim nameedited As String = "error.mdl"
         Dim nameimage As String
 
-        Dim profileType As String = "31"
+        Dim strGroupNumber As String = "31"
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -157,7 +157,7 @@ Public Class formModSoftware
                 writer.WriteLine(txtData3.Text)
             End Using
             Using writer As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-                writer.WriteLine(profileType)
+                writer.WriteLine(strGroupNumber)
             End Using
 
             'Read from file (.\meshes\interactive\index_software.txt)

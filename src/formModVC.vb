@@ -110,10 +110,10 @@ Public Class formModVC
 
         Dim FILE_NAME As String
         Dim FILE_NAME5 As String
-        Dim setTextLine As String
+        Dim strGroupNumber As String
         Dim FILE_ID As Integer
         FILE_NAME = "error.mdl"
-        setTextLine = "6"
+        strGroupNumber = "6"
 
         ' This must match the designer text of lblFileName exactly.
         If lblFileName.Text = "No Model Loaded!" Then
@@ -223,7 +223,7 @@ Public Class formModVC
 
         ' Update group file
         Using sw As StreamWriter = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            sw.WriteLine(setTextLine)
+            sw.WriteLine(strGroupNumber)
         End Using
 
         ' Update ID and partnumber of new item

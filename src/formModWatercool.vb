@@ -83,8 +83,8 @@ Public Class formModWatercool
         strModelFilename = "error.mdl"
         Dim intIndex As Integer
         Dim strDir As String = ".\meshes\interactive\"
-        Dim intCost As String
-        intCost = "10" 'temp
+        Dim strGroupNumber As String
+        strGroupNumber = "10" 'temp
         ' Save is refused only while the label still shows its initial text.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -169,9 +169,9 @@ Public Class formModWatercool
         Using fWrite As New StreamWriter(".\meshes\interactive\dataStorage10.txt")
             fWrite.WriteLine(txtData5.Text)
         End Using
-        ' This file always receives the fixed value held in intCost.
+        ' This file always receives the fixed value held in strGroupNumber.
         Using fWrite As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            fWrite.WriteLine(intCost)
+            fWrite.WriteLine(strGroupNumber)
         End Using
         ' show the next index number so user can make another
         Dim strIndex2 As String

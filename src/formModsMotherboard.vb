@@ -108,7 +108,7 @@ Public Class formModsMotherboard
         Dim strFileName As String = "error.mdl"
         Dim strImgName As String
 
-        Dim CPUFabric As String = "3"
+        Dim strGroupNumber As String = "3"
 
         ' This compares against the label's initial designer text exactly, so the two strings must
         ' be changed together.
@@ -212,7 +212,7 @@ Public Class formModsMotherboard
 
         ' This file is rewritten with the same value on every save.
         Using fileOutput17 = New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            fileOutput17.WriteLine(CPUFabric)
+            fileOutput17.WriteLine(strGroupNumber)
         End Using
 
         ' The ID is read again after the write, so the form is ready for another part without
