@@ -57,9 +57,9 @@ Public Class formModServer
 
         ' The first line of index_server.txt is converted implicitly to Integer. An empty file or
         ' a non-numeric line throws here, before the ID and part number are shown.
-        Dim something As Integer = readText4
-        something = something + 1
-        Dim newNumber As String = something.ToString
+        Dim intNextIndexValue As Integer = readText4
+        intNextIndexValue = intNextIndexValue + 1
+        Dim newNumber As String = intNextIndexValue.ToString
         lblID.Text = "ID = " + newNumber
         ' The shown ID is one above the last stored index. For example, a stored 41 gives "ID =
         ' 42" and "SRV-0042".
@@ -199,9 +199,9 @@ Public Class formModServer
 
         ' index_server.txt now holds the index just used. Adding one again previews the ID the
         ' next save will take. For example, a save as server42 leaves the form showing 43.
-        Dim something As Integer = readText5
-        something = something + 1
-        Dim newNumber As String = something.ToString
+        Dim intNextIndexValue As Integer = readText5
+        intNextIndexValue = intNextIndexValue + 1
+        Dim newNumber As String = intNextIndexValue.ToString
         lblID.Text = "ID = " + newNumber
         txtPartNumber.Text = "SRV-00" + newNumber
 

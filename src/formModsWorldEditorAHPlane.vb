@@ -31,7 +31,7 @@ Public Class formModsWorldEditorAHPlane
         btnSaveMDL.Visible = False
         Dim mdlFileNameFULL As String = "error.mdl"
         Dim mdlFileName As String
-        Dim nubby As Integer
+        Dim iMDL As Integer
         Dim itemID As String = "1"
         ' The label's default text marks that no model was picked.
         If lblFileName.Text = "No Model Loaded!" Then
@@ -40,9 +40,9 @@ Public Class formModsWorldEditorAHPlane
         End If
         ' The index file's first line holds the last number used, so the new model is saved as
         ' that number plus one: 4 becomes addplane5.mdl.
-        nubby = Integer.Parse(System.IO.File.ReadAllLines(".\meshes\interactive_we\index_addplane.txt")(0))
-        nubby = nubby + 1
-        mdlFileNameFULL = "addplane" & nubby.ToString() & ".mdl"
+        iMDL = Integer.Parse(System.IO.File.ReadAllLines(".\meshes\interactive_we\index_addplane.txt")(0))
+        iMDL = iMDL + 1
+        mdlFileNameFULL = "addplane" & iMDL.ToString() & ".mdl"
         Try
             ' The copy never overwrites. If the target exists, the older file is kept and the
             ' save stops before the index advances.
@@ -55,7 +55,7 @@ Public Class formModsWorldEditorAHPlane
 
         ' This rewrites the whole index file with only the new number.
         Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\index_addplane.txt")
-            writer.WriteLine(nubby)
+            writer.WriteLine(iMDL)
         End Using
         Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\dataStoragewe1.txt")
             writer.WriteLine(txtItemName.Text)

@@ -313,9 +313,9 @@ Public Class formSProfile1
 
         ' Time is stored as whole minutes. 135 gives Int(135 / 60) = 2 hours and 135 − 120 = 15
         ' minutes. Int floors, so −30 shows as −1 hour(s), 30 minute(s).
-        Dim imp As Integer = Integer.Parse(File.ReadAllLines(".\accounts\profile1\profile_timeplayed.txt")(0))
-        Dim hrs As Integer = CType(Int(imp / 60), Integer)
-        Dim mins As Integer = imp - (hrs * 60)
+        Dim minutesPlayed As Integer = Integer.Parse(File.ReadAllLines(".\accounts\profile1\profile_timeplayed.txt")(0))
+        Dim hrs As Integer = CType(Int(minutesPlayed / 60), Integer)
+        Dim mins As Integer = minutesPlayed - (hrs * 60)
         lblTimePlayed.Text = CType(hrs, String) & " hour(s), " & CType(mins, String) & " minute(s)"
 
 
@@ -342,8 +342,8 @@ Public Class formSProfile1
             ProgressBar1.Value = 99
         End Try
 
-        Dim ripMoney As Integer = Integer.Parse(File.ReadAllLines(".\accounts\profile1\profile_robotc.txt")(0))
-        Label6.Text = CType(ripMoney, String)
+        Dim robotCoins As Integer = Integer.Parse(File.ReadAllLines(".\accounts\profile1\profile_robotc.txt")(0))
+        Label6.Text = CType(robotCoins, String)
 
         ' Bonuses are shown as stored text after "+", without parsing, so any text is accepted.
         Dim str7 = File.ReadAllLines(".\accounts\profile1\profile_moneybonus.txt")(0)
@@ -352,8 +352,8 @@ Public Class formSProfile1
         Dim str8 = File.ReadAllLines(".\accounts\profile1\profile_xpbonus.txt")(0)
         Label12.Text = "+" & str8
 
-        Dim lpools As Integer = Integer.Parse(File.ReadAllLines(".\accounts\profile1\profile_lpoints.txt")(0))
-        Label8.Text = CType(lpools, String)
+        Dim levelPoints As Integer = Integer.Parse(File.ReadAllLines(".\accounts\profile1\profile_lpoints.txt")(0))
+        Label8.Text = CType(levelPoints, String)
 
         ' The balance is split across four files, highest group first: profile_money,
         ' profile_money1, profile_money2, profile_money3. Each holds one group of up to three
@@ -593,7 +593,7 @@ Public Class formSProfile1
             ' in profile_xp, "0" level points, "0" bonuses and robot coins, and money groups 0, 0,
             ' 1, 500. The load then shows money as 1,500 and the bar at CInt(100 × 1 / 100) = 1.
             Dim defaultProfile As String = "n/a"
-            Dim defaultProfileZery As String = "0"
+            Dim defaultProfileZero As String = "0"
             Dim defaultPlayedTime As String = "0"
             Dim defaultMoney1 As String = "0"
             Dim defaultMoney2 As String = "0"
@@ -617,122 +617,122 @@ Public Class formSProfile1
             ' of the slot that are not named in this list keep their contents. The writes run one
             ' after another, so an I/O error part way leaves some files reset and others not.
             Using outputFile As New StreamWriter(".\accounts\profile1\a1.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a2.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a3.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a4.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a5.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a6.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a7.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a8.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a9.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a10.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a11.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a12.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a13.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a14.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\a15.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a16.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a17.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a18.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a19.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a20.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a21.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a22.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a23.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a24.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a25.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a26.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a27.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a28.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a29.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\a30.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             ' "n/a" is the empty-slot marker. On the next visit Timer1_Tick shows only the name
@@ -1109,307 +1109,307 @@ Public Class formSProfile1
                 outputFile.WriteLine(defaultSound2)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem1Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem2Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem3Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem4Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem5Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem6Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem7Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem8Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem9Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem10Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem11Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem12Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem13Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem14Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem15Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem16Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem17Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem18Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem19Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem20Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem21Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem22Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem23Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem24Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem25Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem26Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem27Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem28Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem29Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem30Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem31Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem32Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem33Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem34Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem35Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem36Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem37Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem38Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem39Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem40Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem41Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem42Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem43Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem44Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem45Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem46Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem47Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem48Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem49Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem50Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem51Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem52Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem53Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem54Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem55Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem56Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem57Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem58Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem59Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem60Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem61Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem62Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem63Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem64Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem65Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem66Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem67Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem68Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem69Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem70Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem71Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem72Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem73Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem74Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem75Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem76Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem77Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem78Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem79Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem80Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem81Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem82Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem83Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem84Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem85Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem86Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem87Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem88Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem89Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem90Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem91Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem92Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem93Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem94Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem95Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem96Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem97Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem98Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem99Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem100Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem101Data.txt")
-                outputFile.WriteLine(defaultProfileZery)
+                outputFile.WriteLine(defaultProfileZero)
             End Using
 
             'Profile Edit

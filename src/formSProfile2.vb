@@ -46,14 +46,14 @@ Public Class formSProfile2
         Dim strProfileMoney As String
 
         'default profile
-        Dim ILManager As Integer
-        ILManager = 2
+        Dim iDefaultProfile As Integer
+        iDefaultProfile = 2
 
         ' Rewrites profile_default.txt with this slot's number, 2, every time the screen opens,
         ' even when the slot turns out to be unnamed. The accounts folder must exist or the
         ' StreamWriter throws.
         Using OutputFile3 As New StreamWriter(".\accounts\profile_default.txt")
-            OutputFile3.WriteLine(ILManager)
+            OutputFile3.WriteLine(iDefaultProfile)
         End Using
 
         'LANGUAGE OPTION
@@ -596,7 +596,7 @@ Public Class formSProfile2
             Dim line9 As String
             Dim line10 As String
             Dim line11 As String
-            Dim iKillerSticks As String
+            Dim line12 As String
             Dim line13 As String
             Dim line14 As String
             Dim line15 As String
@@ -620,7 +620,7 @@ Public Class formSProfile2
             line9 = "Level Editor"
             line10 = "1"
             line11 = "225"
-            iKillerSticks = "0"
+            line12 = "0"
             line13 = "588"
             line14 = "0"
             line15 = "1"
@@ -770,7 +770,7 @@ Public Class formSProfile2
                 OutputFile13.WriteLine(line11)
             End Using
             Using OutputFile13aa As New StreamWriter(".\accounts\profile2\profile_lpoints.txt")
-                OutputFile13aa.WriteLine(iKillerSticks)
+                OutputFile13aa.WriteLine(line12)
             End Using
             Using OutputFile13a As New StreamWriter(".\accounts\profile2\profile_auth4brzy.txt")
                 OutputFile13a.WriteLine(line13)
