@@ -41,9 +41,9 @@ Public Class formModsWE_AHWbuilding
         btnSaveMDL.Visible = False
 
         Dim Model As String = "error.mdl"
-        Dim TexNum As String
+        Dim strGroupNumber As String
         Dim iMDL As Integer
-        TexNum = "4"
+        strGroupNumber = "4"
 
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -91,7 +91,7 @@ Public Class formModsWE_AHWbuilding
 
             'Save New Group Num 
             Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-                writer.WriteLine(TexNum)
+                writer.WriteLine(strGroupNumber)
             End Using
 
             'Get ID#  

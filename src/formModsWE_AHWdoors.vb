@@ -36,7 +36,7 @@ Public Class formModsWE_AHWdoors
         btnSaveMDL.Visible = False
         Dim idData As String = "error.mdl"
         Dim myInt As Integer
-        Dim workingData As String = "7"
+        Dim strGroupNumber As String = "7"
 
 
         If lblFileName.Text = "No Model Loaded!" Then
@@ -77,7 +77,7 @@ Public Class formModsWE_AHWdoors
                 writer.WriteLine(txtSize.Value)
             End Using
             Using writer As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-                writer.WriteLine(workingData)
+                writer.WriteLine(strGroupNumber)
             End Using
 
             ' Reading back the value just written gives the next free ID to show.

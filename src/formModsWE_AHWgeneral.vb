@@ -39,7 +39,7 @@ Public Class formModsWE_AHWgeneral
         btnSaveMDL.Visible = False
         Dim fileName As String = "error.mdl"
         Dim i As Integer
-        Dim line As String = "2"
+        Dim strGroupNumber As String = "2"
         If lblFileName.Text = "No Model Loaded!" Then 'checks if a model was loaded
             MsgBox("Must load a model file (.mdl)")
             Exit Sub
@@ -79,7 +79,7 @@ Public Class formModsWE_AHWgeneral
 
 
         Using sw As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-            sw.WriteLine(line)
+            sw.WriteLine(strGroupNumber)
         End Using
 
         Dim str2 As String

@@ -16,10 +16,10 @@ Public Class formModsWE_AHWmusic
 
         Dim strIDs As String = File.ReadAllLines(".\meshes\interactive_we\index_addmusic.txt")(0)
 
-        Dim serial As Integer = CInt(strIDs)
+        Dim intID As Integer = CInt(strIDs)
 
-        serial = serial + 1
-        strIDs = serial.ToString()
+        intID = intID + 1
+        strIDs = intID.ToString()
 
         lblID.Text = "ID = " + strIDs
 
@@ -31,7 +31,7 @@ Public Class formModsWE_AHWmusic
         btnSaveMDL.Visible = False
         Dim savedAs As String = "error.mdl"
         Dim ident As Integer
-        Dim customURL As String = "6"
+        Dim strGroupNumber As String = "6"
 
         If lblFileName.Text = "No music Loaded!" OrElse lblFileName.Text = "" Then
             MsgBox("Must load a music file (.ogg)")
@@ -68,16 +68,16 @@ Public Class formModsWE_AHWmusic
 
         Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt") '1 = teleporter  2 = sign  3 = key =4 mdl 5=soundedit 6 =music
             'Write actual info here:
-            writer.WriteLine(customURL)
+            writer.WriteLine(strGroupNumber)
         End Using
         'view  INDEX ID
         Dim strIDs As String = File.ReadAllLines(".\meshes\interactive_we\index_addmusic.txt")(0)
 
         ' Reads the ID just written, so the label shows the next free ID.
-        Dim serial As Integer = CInt(strIDs)
+        Dim intID As Integer = CInt(strIDs)
 
-        serial = serial + 1
-        strIDs = serial.ToString()
+        intID = intID + 1
+        strIDs = intID.ToString()
 
         lblID.Text = "ID = " + strIDs
 

@@ -18,11 +18,11 @@ Public Class formModsWE_AHWoutlets
         txtSize.Value = 1
         ' The index file holds the last ID used, so the label shows the next one; a stored 7
         ' displays "ID = 8". A missing, empty or non-numeric file throws here.
-        Dim DarkID As String = File.ReadAllLines(".\meshes\interactive_we\index_addoutlet.txt")(0)
-        Dim DAID As Integer = CInt(DarkID)
-        DAID = DAID + 1
-        DarkID = DAID.ToString
-        lblID.Text = "ID = " & DarkID
+        Dim strID As String = File.ReadAllLines(".\meshes\interactive_we\index_addoutlet.txt")(0)
+        Dim intID As Integer = CInt(strID)
+        intID = intID + 1
+        strID = intID.ToString
+        lblID.Text = "ID = " & strID
     End Sub
 
 
@@ -30,7 +30,7 @@ Public Class formModsWE_AHWoutlets
         btnSaveMDL.Visible = False
         Dim fileName As String = "error.mdl"
         Dim AllID As Integer
-        Dim tpageID As String = "8"
+        Dim strGroupNumber As String = "8"
         If lblFileName.Text = "No Model Loaded!" Then MsgBox("Must load a model file (.mdl)") : Return
         ' Same next-ID rule as the label, so a stored 7 copies the model as addoutlet8.mdl.
         AllID = Integer.Parse(File.ReadAllLines(".\meshes\interactive_we\index_addoutlet.txt")(0))
@@ -59,14 +59,14 @@ Public Class formModsWE_AHWoutlets
             sw.WriteLine(txtSize.Value)
         End Using
         Using sw As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-            sw.WriteLine(tpageID)
+            sw.WriteLine(strGroupNumber)
         End Using
         'reset the ID detecter to reveal new ID
-        Dim DarkID As String = File.ReadAllLines(".\meshes\interactive_we\index_addoutlet.txt")(0)
-        Dim DAID As Integer = CInt(DarkID)
-        DAID = DAID + 1
-        DarkID = DAID.ToString
-        lblID.Text = "ID = " & DarkID
+        Dim strID As String = File.ReadAllLines(".\meshes\interactive_we\index_addoutlet.txt")(0)
+        Dim intID As Integer = CInt(strID)
+        intID = intID + 1
+        strID = intID.ToString
+        lblID.Text = "ID = " & strID
         ' The preview starts on a later tick, after this handler returns.
         Timer2.Enabled = True
     End Sub

@@ -32,7 +32,7 @@ Public Class formModsWE_AHWplants
         btnSaveMDL.Visible = False
         Dim txtCount As String = Nothing
         Dim txtFileName As String = "error.mdl"
-        Dim txtValue As String = "3"
+        Dim strGroupNumber As String = "3"
         ' This must match the label's text set in the designer.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -88,7 +88,7 @@ Public Class formModsWE_AHWplants
 
         ' Save Type Value
         Using sw As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-            sw.WriteLine(txtValue)
+            sw.WriteLine(strGroupNumber)
         End Using
 
         'Refresh number

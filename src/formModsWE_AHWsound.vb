@@ -33,8 +33,8 @@ Public Class formModsWE_AHWsound
 
         Dim newfilename As String = "error.mdl"
 
-        Dim path As String
-        Dim g1 As String = "5"
+        Dim strID As String
+        Dim strGroupNumber As String = "5"
         Dim nexID As Integer
 
         ' This check depends on the exact designer text of lblFileName.
@@ -67,17 +67,17 @@ Public Class formModsWE_AHWsound
             writetext.WriteLine(txtItemName.Text)
         End Using
 
-        'Write g1 file:'
+        'Write strGroupNumber file:'
         Using writetext As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-            writetext.WriteLine(g1)
+            writetext.WriteLine(strGroupNumber)
         End Using
 
         'Refresh and show final ID:
-        path = File.ReadAllLines(".\meshes\interactive_we\index_addsound.txt")(0)
-        nexID = CInt(path)
+        strID = File.ReadAllLines(".\meshes\interactive_we\index_addsound.txt")(0)
+        nexID = CInt(strID)
         nexID = nexID + 1
-        path = nexID.ToString
-        lblID.Text = "ID = " + path
+        strID = nexID.ToString
+        lblID.Text = "ID = " + strID
 
         ' The library swap and launch run on a later timer tick, after this handler returns.
         Timer2.Enabled = True

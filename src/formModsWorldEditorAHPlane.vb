@@ -32,7 +32,7 @@ Public Class formModsWorldEditorAHPlane
         Dim mdlFileNameFULL As String = "error.mdl"
         Dim mdlFileName As String
         Dim iMDL As Integer
-        Dim itemID As String = "1"
+        Dim strGroupNumber As String = "1"
         ' The label's default text marks that no model was picked.
         If lblFileName.Text = "No Model Loaded!" Then
             MsgBox("Must load a model file (.mdl)")
@@ -67,7 +67,7 @@ Public Class formModsWorldEditorAHPlane
             writer.WriteLine(txtSize.Value)
         End Using
         Using writer As StreamWriter = New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
-            writer.WriteLine(itemID)
+            writer.WriteLine(strGroupNumber)
         End Using
 
         Dim data As String
