@@ -56,23 +56,23 @@ Public Class formModAV
     End Sub
 
     Private Sub txtPrice_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPrice.Scroll
-        Dim iStartPointT2 As Integer = txtPrice.Value
-        Dim strT2 As String = iStartPointT2.ToString
+        Dim intSliderValue As Integer = txtPrice.Value
+        Dim strSliderValue As String = intSliderValue.ToString
         ' These currency names and symbols must match the ones in Timer1_Tick.
         If strSelectedCurrency = "US Dollar" Then
-            lblPrice.Text = "$" & strT2
+            lblPrice.Text = "$" & strSliderValue
         End If
         If strSelectedCurrency = "Euro" Then
-            lblPrice.Text = "€" & strT2
+            lblPrice.Text = "€" & strSliderValue
         End If
         If strSelectedCurrency = "Canadian Dollar" Then
-            lblPrice.Text = "CAD " & strT2
+            lblPrice.Text = "CAD " & strSliderValue
         End If
         If strSelectedCurrency = "British Pound" Then
-            lblPrice.Text = "£" & strT2
+            lblPrice.Text = "£" & strSliderValue
         End If
         If strSelectedCurrency = "Japanese Yen" Then
-            lblPrice.Text = "¥" & strT2
+            lblPrice.Text = "¥" & strSliderValue
         End If
     End Sub
 
@@ -80,8 +80,8 @@ Public Class formModAV
         ' The button stays hidden until Timer2_Tick shows it again after starting the preview
         ' tool.
         btnSaveMDL.Visible = False
-        Dim DefaultValue As String = "error.mdl"
-        Dim DefaultValue2 As String
+        Dim strModelFileName As String = "error.mdl"
+        Dim strIconFileName As String
         Dim strGroupNumber As String = "29"
 
         ' btnLoadMDL_Click_1 replaces this label text with the chosen path, so matching the
@@ -99,13 +99,13 @@ Public Class formModAV
         ' av42.mdl and av42.png.
         INTstrValueToUseForItem = Integer.Parse(strValueFromText)
         INTstrValueToUseForItem = INTstrValueToUseForItem + 1
-        DefaultValue = "av" & INTstrValueToUseForItem.ToString & ".mdl"
-        DefaultValue2 = "av" & INTstrValueToUseForItem.ToString & ".png"
+        strModelFileName = "av" & INTstrValueToUseForItem.ToString & ".mdl"
+        strIconFileName = "av" & INTstrValueToUseForItem.ToString & ".png"
 
         Try
             ' File.Copy does not overwrite here. Any failed copy, including one onto an existing
             ' file, stops the save.
-            System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & DefaultValue)
+            System.IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" & strModelFileName)
         Catch ex As Exception
             MsgBox("Can't copy the model file: " & ex.Message, MsgBoxStyle.OkOnly, Nothing)
             btnSaveMDL.Visible = True
@@ -113,7 +113,7 @@ Public Class formModAV
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & DefaultValue2, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
 
         Catch ex As Exception
         End Try
@@ -223,10 +223,10 @@ Public Class formModAV
     Private Sub txtLevel_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtLevel.Scroll
 
 
-        Dim iStartPointT2 As Integer = txtLevel.Value
-        Dim strT2 As String = iStartPointT2.ToString
+        Dim intSliderValue As Integer = txtLevel.Value
+        Dim strSliderValue As String = intSliderValue.ToString
         ' The trackbar limits the level to 1 through 9.
-        lblLevelValue.Text = "Level " & strT2
+        lblLevelValue.Text = "Level " & strSliderValue
 
 
     End Sub

@@ -80,8 +80,8 @@ Public Class formModComputerFull
         ' The button stays hidden until Timer2 finishes, so a second click cannot start a save
         ' before the preview step has run.
         btnSaveMDL.Visible = False
-        Dim strNewDisk As String = "error.mdl"
-        Dim strFinName As String
+        Dim strModelFileName As String = "error.mdl"
+        Dim strIconFileName As String
         Dim iP1 As Integer
         Dim infoGroup As String = "15"
         ' This relies on the label still holding its exact designer text.
@@ -92,21 +92,21 @@ Public Class formModComputerFull
         End If
         iP1 = Integer.Parse(IO.File.ReadAllLines(".\meshes\interactive\index_desktop.txt")(0))
         iP1 += 1
-        strNewDisk = "desktop" + iP1.ToString + ".mdl"
-        strFinName = "desktop" + iP1.ToString + ".png"
+        strModelFileName = "desktop" + iP1.ToString + ".mdl"
+        strIconFileName = "desktop" + iP1.ToString + ".png"
         Dim strP1 As String
         Dim I1 As Integer
         Try
             ' File.Copy without overwrite throws if the target exists, and the Catch then stops
             ' the save.
-            IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strNewDisk)
+            IO.File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strModelFileName)
         Catch ex As Exception
             MsgBox("Can't copy model file: " + ex.Message)
             btnSaveMDL.Visible = True
             Return
         End Try
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + strFinName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
         Catch ex As Exception
         End Try
         ' The index is written only after the model and icon copies, so the next save gets new

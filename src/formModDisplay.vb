@@ -139,11 +139,11 @@ Public Class formModDisplay
         btnSaveMDL.Visible = False
 
         'This is error placeholder without convert would use error.mdl and error.png if data is not saved correctly
-        Dim loc As String = "error.mdl"
+        Dim strModelFileName As String = "error.mdl"
 
-        Dim loc1 As String
+        Dim strIconFileName As String
 
-        Dim newFileName As Integer
+        Dim intNewFileNumber As Integer
 
         Dim groupNumber As String = "24"
 
@@ -164,17 +164,17 @@ Public Class formModDisplay
 
         Dim nextDataSet As String = objReader(0)
 
-        newFileName = Integer.Parse(nextDataSet)
+        intNewFileNumber = Integer.Parse(nextDataSet)
 
-        newFileName = newFileName + 1
+        intNewFileNumber = intNewFileNumber + 1
 
-        loc = ("display" + newFileName.ToString() + ".mdl")
+        strModelFileName = ("display" + intNewFileNumber.ToString() + ".mdl")
 
-        loc1 = ("display" + newFileName.ToString() + ".png")
+        strIconFileName = ("display" + intNewFileNumber.ToString() + ".png")
 
         Try
 
-            File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + loc)
+            File.Copy(OpenFileDialog2.FileName, ".\meshes\interactive\" + strModelFileName)
 
         Catch ex As Exception
 
@@ -188,7 +188,7 @@ Public Class formModDisplay
 
         Try
 
-            picIcon.Image.Save(".\meshes\interactive\" + loc1, Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconFileName, Imaging.ImageFormat.Bmp)
 
         Catch ex As Exception
 
@@ -198,7 +198,7 @@ Public Class formModDisplay
 
         Using writer As New StreamWriter(".\meshes\interactive\index_display.txt")
 
-            writer.WriteLine(newFileName)
+            writer.WriteLine(intNewFileNumber)
 
         End Using
 

@@ -60,17 +60,17 @@ Public Class formModLaptop
 
         ' The index file's first line holds the last used laptop number, and the form offers the
         ' next one. An empty file or non-numeric text throws here.
-        Dim exSB As String = File.ReadAllLines(".\meshes\interactive\index_laptop.txt")(0)
+        Dim strIndex As String = File.ReadAllLines(".\meshes\interactive\index_laptop.txt")(0)
 
-        Dim theValue As Int32 = CInt(exSB)
+        Dim theValue As Int32 = CInt(strIndex)
 
         theValue += 1
-        exSB = theValue.ToString
+        strIndex = theValue.ToString
 
-        lblID.Text = "ID = " & exSB
+        lblID.Text = "ID = " & strIndex
 
         ' The prefix always has two zeros, so ID 12 gives "LPTOP-0012".
-        txtPartNumber.Text = "LPTOP-00" & exSB
+        txtPartNumber.Text = "LPTOP-00" & strIndex
 
 
     End Sub
@@ -218,13 +218,13 @@ Public Class formModLaptop
 
         ' Reads back the number just saved, so the form shows the next free ID. For example, index
         ' 4 saves laptop5.mdl, writes 5, and shows "ID = 6" and "LPTOP-006".
-        Dim exSB As String = File.ReadAllLines(".\meshes\interactive\index_laptop.txt")(0)
-        Dim theValue As Int32 = CInt(exSB)
+        Dim strIndex As String = File.ReadAllLines(".\meshes\interactive\index_laptop.txt")(0)
+        Dim theValue As Int32 = CInt(strIndex)
         theValue += 1
-        exSB = theValue.ToString
-        lblID.Text = "ID = " & exSB
+        strIndex = theValue.ToString
+        lblID.Text = "ID = " & strIndex
 
-        txtPartNumber.Text = "LPTOP-00" & exSB
+        txtPartNumber.Text = "LPTOP-00" & strIndex
 
         'do gui refresh
         Timer2.Enabled = True

@@ -42,18 +42,18 @@ Public Class formModTool
             lblPrice.Text = "¥" & "1"
         End If
 
-        Dim filepathvalue35count As String = ".\meshes\interactive\index_tool.txt"
+        Dim filepathIndex As String = ".\meshes\interactive\index_tool.txt"
         ' The first line must be an integer. An empty file makes index 0 throw, and other text
         ' fails the conversion.
-        Dim linesvalue35count As String() = File.ReadAllLines(filepathvalue35count)
+        Dim linesIndex As String() = File.ReadAllLines(filepathIndex)
         'Read the first line of text
-        Dim strvalue35 As String = linesvalue35count(0)
-        Dim intvalue35 As Integer = CInt(strvalue35)
-        intvalue35 += 1
-        strvalue35 = intvalue35.ToString
-        lblID.Text = "ID = " & strvalue35
+        Dim strIndex As String = linesIndex(0)
+        Dim intIndex As Integer = CInt(strIndex)
+        intIndex += 1
+        strIndex = intIndex.ToString
+        lblID.Text = "ID = " & strIndex
         ' The prefix is fixed, so 12 gives TOOL-0012.
-        txtPartNumber.Text = "TOOL-00" & strvalue35
+        txtPartNumber.Text = "TOOL-00" & strIndex
 
 
     End Sub
@@ -100,15 +100,15 @@ Public Class formModTool
         ' The number is read again from index_tool.txt rather than taken from lblID. That way the
         ' file names match the value written back below. Example: the file holds 7, so tool8.mdl
         ' and tool8.png are made and 8 is stored.
-        Dim filepathvalue35count As String = ".\meshes\interactive\index_tool.txt"
-        Dim linesvalue35count As String() = File.ReadAllLines(filepathvalue35count)
+        Dim filepathIndex As String = ".\meshes\interactive\index_tool.txt"
+        Dim linesIndex As String() = File.ReadAllLines(filepathIndex)
         'Read the first line of text
-        Dim intvalue35 As Integer
-        Dim strvalue35 As String = linesvalue35count(0)
-        intvalue35 = Integer.Parse(strvalue35)
-        intvalue35 += 1
-        newMDLName = "tool" + intvalue35.ToString + ".mdl"
-        newPNGName = "tool" + intvalue35.ToString + ".png"
+        Dim intIndex As Integer
+        Dim strIndex As String = linesIndex(0)
+        intIndex = Integer.Parse(strIndex)
+        intIndex += 1
+        newMDLName = "tool" + intIndex.ToString + ".mdl"
+        newPNGName = "tool" + intIndex.ToString + ".png"
 
         Try
             ' File.Copy does not overwrite, so an existing file of the same name stays and the
@@ -131,7 +131,7 @@ Public Class formModTool
         Using writer = New StreamWriter(".\meshes\interactive\index_tool.txt")
             ' This write is what advances the counter, so it must come after the model and icon
             ' are saved under the same number. The next tool then gets the next number.
-            writer.WriteLine(intvalue35)
+            writer.WriteLine(intIndex)
         End Using
 
         ' Each dataStorageN.txt is replaced with one value, so only the latest tool's fields
@@ -187,15 +187,15 @@ Public Class formModTool
 
         ' Read the counter again after saving to show the next ID. Example: after saving 8, the
         ' form shows ID = 9 and TOOL-009.
-        Dim filepathvalue35count2 As String = ".\meshes\interactive\index_tool.txt"
-        Dim linesvalue35count2 As String() = File.ReadAllLines(filepathvalue35count2)
+        Dim filepathIndex2 As String = ".\meshes\interactive\index_tool.txt"
+        Dim linesIndex2 As String() = File.ReadAllLines(filepathIndex2)
         'Read the first line of text
-        Dim strvalue35_2 As String = linesvalue35count2(0)
-        Dim intvalue35_2 As Integer = CInt(strvalue35_2)
-        intvalue35_2 += 1
-        strvalue35_2 = intvalue35_2.ToString
-        lblID.Text = "ID = " & strvalue35_2
-        txtPartNumber.Text = "TOOL-00" & strvalue35_2
+        Dim strIndex2 As String = linesIndex2(0)
+        Dim intIndex2 As Integer = CInt(strIndex2)
+        intIndex2 += 1
+        strIndex2 = intIndex2.ToString
+        lblID.Text = "ID = " & strIndex2
+        txtPartNumber.Text = "TOOL-00" & strIndex2
 
         ' Starting the preview from Timer2 lets this click handler finish first.
         Timer2.Enabled = True

@@ -57,21 +57,21 @@ Public Class formModWatercool
     Private Sub txtPrice_Scroll(sender As Object, e As EventArgs) Handles txtPrice.Scroll
         Dim price As Integer
         price = txtPrice.Value
-        Dim strRate As String = price.ToString
+        Dim strPrice As String = price.ToString
         If strSelectedCurrency = "US Dollar" Then
-            lblPrice.Text = "$" & strRate
+            lblPrice.Text = "$" & strPrice
         End If
         If strSelectedCurrency = "Euro" Then
-            lblPrice.Text = "€" & strRate
+            lblPrice.Text = "€" & strPrice
         End If
         If strSelectedCurrency = "Canadian Dollar" Then
-            lblPrice.Text = "CAD " & strRate
+            lblPrice.Text = "CAD " & strPrice
         End If
         If strSelectedCurrency = "British Pound" Then
-            lblPrice.Text = "£" & strRate
+            lblPrice.Text = "£" & strPrice
         End If
         If strSelectedCurrency = "Japanese Yen" Then
-            lblPrice.Text = "¥" & strRate
+            lblPrice.Text = "¥" & strPrice
         End If
     End Sub
 
