@@ -75,7 +75,7 @@ Public Class formMODCerts
         btnSaveMDL.Visible = False
         Dim myfilename As String = "error.mdl"
         Dim myfileicon As String
-        Dim profile_group As String = "36"
+        Dim strGroupNumber As String = "36"
         ' The index file holds the last ID used, so the next free ID is that value plus one. If it
         ' holds 7, this save writes compliance8.mdl and compliance8.png and stores 8.
         Dim strLine3 As Integer = System.Int32.Parse(File.ReadAllLines(".\meshes\interactive\index_compliance.txt")(0))
@@ -121,7 +121,7 @@ Public Class formMODCerts
             outputFile.WriteLine(txtData1.Text)
         End Using
         Using outputFile As New StreamWriter(".\meshes\interactive\ENGINEactiveGroup.txt")
-            outputFile.WriteLine(profile_group)
+            outputFile.WriteLine(strGroupNumber)
         End Using
 
         ' Reading the index again after the save shows the following ID. After saving 8, the label

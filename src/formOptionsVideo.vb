@@ -514,12 +514,12 @@ Public Class formOptionsVideo
 
         Dim strCameraAspect() As String = File.ReadAllLines(".\settings\OptionsCameraAspect.txt") ''''''Pull the text file line by line to CameraAspect
         ' Only "No" and "Yes" are recognised; anything else keeps the fallback, index 0.
-        Dim strBit212 As String = strCameraAspect(0)   ''''''Put the first line in the text into the camera aspect phase.
-        If strBit212 = "No" Then
+        Dim strCameraAspectBit As String = strCameraAspect(0)   ''''''Put the first line in the text into the camera aspect phase.
+        If strCameraAspectBit = "No" Then
             txtOptionsCamAspect.SelectedIndex = 0   '''''Set the selected index. An index is like a number that starts at 0. 
             ''''This is the same as saying 1st option, 2nd option....
         End If
-        If strBit212 = "Yes" Then
+        If strCameraAspectBit = "Yes" Then
             txtOptionsCamAspect.SelectedIndex = 1  ''''''Set the selected index
         End If
 
