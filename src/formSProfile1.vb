@@ -588,30 +588,29 @@ Public Class formSProfile1
             picProfile.Image = System.Drawing.Image.FromStream(fs)
             fs.Close()
 
-            ' Several of these names do not match the file each value is written to, so go by the
-            ' Using lines. After a reset the slot holds the name "n/a", "1" in profile_level, "1"
-            ' in profile_xp, "0" level points, "0" bonuses and robot coins, and money groups 0, 0,
-            ' 1, 500. The load then shows money as 1,500 and the bar at CInt(100 × 1 / 100) = 1.
+            ' After a reset the slot holds the name "n/a", "1" in profile_level, "1" in profile_xp,
+            ' "0" level points, "0" bonuses and robot coins, and money groups 0, 0, 1, 500.
+            ' The load then shows money as 1,500 and the bar at CInt(100 × 1 / 100) = 1.
             Dim defaultProfile As String = "n/a"
             Dim defaultProfileZero As String = "0"
             Dim defaultPlayedTime As String = "0"
+            Dim defaultMoney As String = "0"
             Dim defaultMoney1 As String = "0"
-            Dim defaultMoney2 As String = "0"
+            Dim defaultMoney2 As String = "1"
+            Dim defaultMoney3 As String = "500"
+            Dim defaultMoney4 As String = "10060"
             Dim defaultPlayerLevel As String = "1"
-            Dim defaultPlayerXP As String = "500"
-            Dim defaultCurrentStage As String = "10060"
-            Dim defaultStartStageID As String = "1"
-            Dim defaultLastStageID As String = "210"
-            Dim defaultGameResolution As String = "Level Editor"
-            Dim defaultFullScreen As String = "1"
-            Dim defaultMouseSensitivity As String = "225"
-            Dim defaultSoundEnabled As String = "0"
-            Dim defaultMusicEnabled As String = "588"
-            Dim defaultMusicVolume As String = "0"
-            Dim defaultDialogSpeed As String = "1"
-            Dim defaultSound As String = CType(0, String)
-            Dim defaultSound2 As String = CType(10, String)
-            Dim defaultSaveSlot As String = "-1"
+            Dim defaultAuth4Rzl As String = "210"
+            Dim defaultGameMode As String = "Level Editor"
+            Dim defaultPlayerXP As String = "1"
+            Dim defaultAuth4crzy As String = "225"
+            Dim defaultLevelPoints As String = "0"
+            Dim defaultAuth4brzy As String = "588"
+            Dim defaultSkill As String = "0"
+            Dim defaultAuth5drzy As String = "1"
+            Dim defaultBonus As String = "0"
+            Dim defaultPx As String = "10"
+            Dim defaultAssets As String = "-1"
 
             ' Each StreamWriter here creates its file or truncates it, then writes one line. Files
             ' of the slot that are not named in this list keep their contents. The writes run one
@@ -742,7 +741,7 @@ Public Class formSProfile1
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_assets.txt")
-                outputFile.WriteLine(defaultSaveSlot)
+                outputFile.WriteLine(defaultAssets)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_timeplayed.txt")
@@ -750,363 +749,363 @@ Public Class formSProfile1
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_money.txt")
-                outputFile.WriteLine(defaultMoney1)
+                outputFile.WriteLine(defaultMoney)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_money1.txt")
-                outputFile.WriteLine(defaultMoney2)
+                outputFile.WriteLine(defaultMoney1)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_money2.txt")
-                outputFile.WriteLine(defaultPlayerLevel)
+                outputFile.WriteLine(defaultMoney2)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_money3.txt")
-                outputFile.WriteLine(defaultPlayerXP)
+                outputFile.WriteLine(defaultMoney3)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_money4.txt")
-                outputFile.WriteLine(defaultCurrentStage)
+                outputFile.WriteLine(defaultMoney4)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_level.txt")
-                outputFile.WriteLine(defaultStartStageID)
+                outputFile.WriteLine(defaultPlayerLevel)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth4Rzl.txt")
-                outputFile.WriteLine(defaultLastStageID)
+                outputFile.WriteLine(defaultAuth4Rzl)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_gamemode.txt")
-                outputFile.WriteLine(defaultGameResolution)
+                outputFile.WriteLine(defaultGameMode)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_xp.txt")
-                outputFile.WriteLine(defaultFullScreen)
+                outputFile.WriteLine(defaultPlayerXP)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth4crzy.txt")
-                outputFile.WriteLine(defaultMouseSensitivity)
+                outputFile.WriteLine(defaultAuth4crzy)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_lpoints.txt")
-                outputFile.WriteLine(defaultSoundEnabled)
+                outputFile.WriteLine(defaultLevelPoints)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth4brzy.txt")
-                outputFile.WriteLine(defaultMusicEnabled)
+                outputFile.WriteLine(defaultAuth4brzy)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill1.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill2.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill3.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill4.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill5.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill6.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill7.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill8.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill9.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill10.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill11.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill12.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill13.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill14.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill15.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill16.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill17.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill18.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill19.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill20.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill21.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill22.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill23.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill24.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill25.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill26.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill27.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill28.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill29.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill30.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill31.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill32.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill33.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill34.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill35.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill36.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill37.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill38.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill39.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill40.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill41.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill42.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill43.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill44.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill45.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill46.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill47.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill48.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill49.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill50.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill51.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill52.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill53.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill54.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill55.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill56.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill57.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill58.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill59.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill60.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill61.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill62.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill63.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill64.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill65.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill66.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill67.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill68.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill69.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill70.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill71.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill72.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill73.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill75.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill76.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill77.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill78.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill79.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill80.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill81.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill82.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill83.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill84.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill85.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill86.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill87.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill88.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill89.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill90.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill91.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill92.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill93.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill94.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill95.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill96.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill97.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill98.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill99.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_skill100.txt")
-                outputFile.WriteLine(defaultMusicVolume)
+                outputFile.WriteLine(defaultSkill)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_auth5drzy.txt")
-                outputFile.WriteLine(defaultDialogSpeed)
+                outputFile.WriteLine(defaultAuth5drzy)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_xpbonus.txt")
-                outputFile.WriteLine(defaultSound)
+                outputFile.WriteLine(defaultBonus)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_px14.txt")
-                outputFile.WriteLine(defaultSound2)
+                outputFile.WriteLine(defaultPx)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_moneybonus.txt")
-                outputFile.WriteLine(defaultSound)
+                outputFile.WriteLine(defaultBonus)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_px15.txt")
-                outputFile.WriteLine(defaultSound2)
+                outputFile.WriteLine(defaultPx)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_robotc.txt")
-                outputFile.WriteLine(defaultSound)
+                outputFile.WriteLine(defaultBonus)
             End Using
 
             Using outputFile As New StreamWriter(".\accounts\profile1\profile_px16.txt")
-                outputFile.WriteLine(defaultSound2)
+                outputFile.WriteLine(defaultPx)
             End Using
             Using outputFile As New StreamWriter(".\accounts\profile1\droppeditem1Data.txt")
                 outputFile.WriteLine(defaultProfileZero)

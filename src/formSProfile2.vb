@@ -601,8 +601,8 @@ Public Class formSProfile2
             Dim line14 As String
             Dim line15 As String
             Dim varBonus As String
-            Dim linexy As String
-            Dim varCurrentLevel As String
+            Dim varPx As String
+            Dim varAssets As String
 
             'VARIABLES
             lineA = "n/a"
@@ -625,9 +625,9 @@ Public Class formSProfile2
             line14 = "0"
             line15 = "1"
             ' varBonus, "0", is also the value written for the robot coin count.
-            varBonus = CStr(0)
-            linexy = CStr(10)
-            varCurrentLevel = "-1"
+            varBonus = "0"
+            varPx = "10"
+            varAssets = "-1"
 
             'DERUSTIFIER VALUES (A1-A30)
             Using OutputFile As New StreamWriter(".\accounts\profile2\a1.txt")
@@ -730,7 +730,7 @@ Public Class formSProfile2
                 OutputFile.WriteLine(lineA)
             End Using
             Using OutputFile As New StreamWriter(".\accounts\profile2\profile_assets.txt")
-                OutputFile.WriteLine(varCurrentLevel)
+                OutputFile.WriteLine(varAssets)
             End Using
             Using OutputFile As New StreamWriter(".\accounts\profile2\profile_timeplayed.txt")
                 OutputFile.WriteLine(lineB)
@@ -1085,19 +1085,19 @@ Public Class formSProfile2
                 OutputFile123.WriteLine(varBonus)
             End Using
             Using OutputFile124 As New StreamWriter(".\accounts\profile2\profile_px14.txt")
-                OutputFile124.WriteLine(linexy)
+                OutputFile124.WriteLine(varPx)
             End Using
             Using OutputFile125 As New StreamWriter(".\accounts\profile2\profile_moneybonus.txt")
                 OutputFile125.WriteLine(varBonus)
             End Using
             Using OutputFile126 As New StreamWriter(".\accounts\profile2\profile_px15.txt")
-                OutputFile126.WriteLine(linexy)
+                OutputFile126.WriteLine(varPx)
             End Using
             Using OutputFile127 As New StreamWriter(".\accounts\profile2\profile_robotc.txt")
                 OutputFile127.WriteLine(varBonus)
             End Using
             Using OutputFile128 As New StreamWriter(".\accounts\profile2\profile_px16.txt")
-                OutputFile128.WriteLine(linexy)
+                OutputFile128.WriteLine(varPx)
             End Using
 
             'DROPPED ITEMS LISTS CLEAR
