@@ -846,14 +846,14 @@ Public Class formSProfile3
 
             Dim timeplayed As String
             Dim defaultMoney0 As String
+            Dim defaultMoney As String
             Dim defaultMoney1 As String
             Dim defaultMoney2 As String
             Dim defaultMoney3 As String
-            Dim defaultMoney4 As String
             Dim level As String
+            Dim defaultMoney4 As String
             Dim auth4Rzl As String
             Dim gamemode As String
-            Dim GameMode1 As String
             Dim defaultXP0 As String
 
             Dim auth4crzy As String
@@ -861,31 +861,31 @@ Public Class formSProfile3
 
             Dim auth4brzy As String
             Dim defaultSkill0 As String
-            Dim defaultSkill1 As String
+            Dim auth5drzy As String
             Dim xpbonus As String
             Dim px As String
             Dim itemAssets As String
 
             timeplayed = "0"
-            ' defaultMoney1 to defaultMoney4 go to profile_money.txt through profile_money3.txt,
+            ' defaultMoney to defaultMoney3 go to profile_money.txt through profile_money3.txt,
             ' highest group first, and display as "1,500" on the next open. defaultMoney0 is only
             ' written to a1.txt.
             defaultMoney0 = "0"
+            defaultMoney = "0"
             defaultMoney1 = "0"
-            defaultMoney2 = "0"
-            defaultMoney3 = "1"
-            defaultMoney4 = "500"
+            defaultMoney2 = "1"
+            defaultMoney3 = "500"
 
             ' This is written to profile_money4.txt as the money checksum. It has to equal (0 + 0
             ' + 1 + 500 + 2) * 20 = 10060 from the money defaults above. If any money default
             ' changes, this value has to change with it, or the next open of the slot reports the
             ' files as out of sync.
-            auth4Rzl = "10060"
+            defaultMoney4 = "10060"
             ' The level must stay non-zero, because the progress calculation on load divides by
             ' Level * 100.
             level = "1"
-            gamemode = "210"
-            GameMode1 = "Level Editor"
+            auth4Rzl = "210"
+            gamemode = "Level Editor"
             ' With level 1 and 1 XP, the bar on the next open shows 100 * (1 / 100) = 1.
             defaultXP0 = "1"
             auth4crzy = "225"
@@ -897,50 +897,50 @@ Public Class formSProfile3
 
 
             defaultSkill0 = "0"
-            defaultSkill1 = "1"
+            auth5drzy = "1"
             ' The same "0" is also written to the money bonus and robot coin files, so all three
             ' start at 0 and change together if this default changes.
             xpbonus = "0"
             px = "10"
             itemAssets = "-1"
 
-            Dim file1timePlayed As String = ".\accounts\profile3\a1.txt"
+            Dim fileA1 As String = ".\accounts\profile3\a1.txt"
 
-            Dim file3moneyA As String = ".\accounts\profile3\a2.txt"
+            Dim fileA2 As String = ".\accounts\profile3\a2.txt"
 
-            Dim file3money1A As String = ".\accounts\profile3\a3.txt"
-            Dim file3money2A As String = ".\accounts\profile3\a4.txt"
-            Dim file3money3A As String = ".\accounts\profile3\a5.txt"
-            Dim file3money4A As String = ".\accounts\profile3\a6.txt"
-            Dim file3money5 As String = ".\accounts\profile3\a7.txt"
-            Dim file3xpA As String = ".\accounts\profile3\a8.txt"
-            Dim file3levelA As String = ".\accounts\profile3\a9.txt"
-            Dim fileAuth4Rzl As String = ".\accounts\profile3\a10.txt"
-            Dim gamemodefile As String = ".\accounts\profile3\a11.txt"
-            Dim file3xp0 As String = ".\accounts\profile3\a12.txt"
-            Dim file4crzy As String = ".\accounts\profile3\a13.txt"
+            Dim fileA3 As String = ".\accounts\profile3\a3.txt"
+            Dim fileA4 As String = ".\accounts\profile3\a4.txt"
+            Dim fileA5 As String = ".\accounts\profile3\a5.txt"
+            Dim fileA6 As String = ".\accounts\profile3\a6.txt"
+            Dim fileA7 As String = ".\accounts\profile3\a7.txt"
+            Dim fileA8 As String = ".\accounts\profile3\a8.txt"
+            Dim fileA9 As String = ".\accounts\profile3\a9.txt"
+            Dim fileA10 As String = ".\accounts\profile3\a10.txt"
+            Dim fileA11 As String = ".\accounts\profile3\a11.txt"
+            Dim fileA12 As String = ".\accounts\profile3\a12.txt"
+            Dim fileA13 As String = ".\accounts\profile3\a13.txt"
 
 
-            Dim filelpoints As String = ".\accounts\profile3\a14.txt"
+            Dim fileA14 As String = ".\accounts\profile3\a14.txt"
 
-            Dim file4brzy As String = ".\accounts\profile3\a15.txt"
+            Dim fileA15 As String = ".\accounts\profile3\a15.txt"
 
-            Dim file3skillA0 As String = ".\accounts\profile3\a16.txt"
+            Dim fileA16 As String = ".\accounts\profile3\a16.txt"
 
-            Dim file3skillA1 As String = ".\accounts\profile3\a17.txt"
-            Dim file3skillA2 As String = ".\accounts\profile3\a18.txt"
-            Dim file3skillA3 As String = ".\accounts\profile3\a19.txt"
-            Dim file3skillA4 As String = ".\accounts\profile3\a20.txt"
-            Dim file3skillA5 As String = ".\accounts\profile3\a21.txt"
-            Dim file3skillA6 As String = ".\accounts\profile3\a22.txt"
-            Dim file3skillA7 As String = ".\accounts\profile3\a23.txt"
-            Dim file3skillA8 As String = ".\accounts\profile3\a24.txt"
-            Dim file3skillA9 As String = ".\accounts\profile3\a25.txt"
-            Dim file3skillA10 As String = ".\accounts\profile3\a26.txt"
-            Dim file3skillA11 As String = ".\accounts\profile3\a27.txt"
-            Dim file3skillA12 As String = ".\accounts\profile3\a28.txt"
-            Dim file3skillA13 As String = ".\accounts\profile3\a29.txt"
-            Dim file3skillA14 As String = ".\accounts\profile3\a30.txt"
+            Dim fileA17 As String = ".\accounts\profile3\a17.txt"
+            Dim fileA18 As String = ".\accounts\profile3\a18.txt"
+            Dim fileA19 As String = ".\accounts\profile3\a19.txt"
+            Dim fileA20 As String = ".\accounts\profile3\a20.txt"
+            Dim fileA21 As String = ".\accounts\profile3\a21.txt"
+            Dim fileA22 As String = ".\accounts\profile3\a22.txt"
+            Dim fileA23 As String = ".\accounts\profile3\a23.txt"
+            Dim fileA24 As String = ".\accounts\profile3\a24.txt"
+            Dim fileA25 As String = ".\accounts\profile3\a25.txt"
+            Dim fileA26 As String = ".\accounts\profile3\a26.txt"
+            Dim fileA27 As String = ".\accounts\profile3\a27.txt"
+            Dim fileA28 As String = ".\accounts\profile3\a28.txt"
+            Dim fileA29 As String = ".\accounts\profile3\a29.txt"
+            Dim fileA30 As String = ".\accounts\profile3\a30.txt"
 
             Dim file3Name As String = ".\accounts\profile3\profile_3.txt"
 
@@ -1059,7 +1059,7 @@ Public Class formSProfile3
             Dim file3Skill97 As String = ".\accounts\profile3\profile_skill99.txt"
             Dim file3Skill98 As String = ".\accounts\profile3\profile_skill100.txt"
 
-            Dim fileLevel As String = ".\accounts\profile3\profile_auth5drzy.txt"
+            Dim fileAuth5drzy As String = ".\accounts\profile3\profile_auth5drzy.txt"
             Dim filexpbonus As String = ".\accounts\profile3\profile_xpbonus.txt"
             Dim filepx14 As String = ".\accounts\profile3\profile_px14.txt"
             Dim filemoneybonus As String = ".\accounts\profile3\profile_moneybonus.txt"
@@ -1169,128 +1169,128 @@ Public Class formSProfile3
             Dim filedroppeditem100 As String = ".\accounts\profile3\droppeditem100Data.txt"
             Dim filedroppeditem101 As String = ".\accounts\profile3\droppeditem101Data.txt"
 
-            ' All the a1 to a30 files end up as "0". a1 gets defaultMoney0, a2 gets defaultMoney1,
-            ' and the rest get defaultMoney2, so changing any of those three defaults also changes
+            ' All the a1 to a30 files end up as "0". a1 gets defaultMoney0, a2 gets defaultMoney,
+            ' and the rest get defaultMoney1, so changing any of those three defaults also changes
             ' these files.
-            Using sw As StreamWriter = New StreamWriter(file1timePlayed)
+            Using sw As StreamWriter = New StreamWriter(fileA1)
                 sw.WriteLine(defaultMoney0)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3moneyA)
+            Using sw As StreamWriter = New StreamWriter(fileA2)
+                sw.WriteLine(defaultMoney)
+            End Using
+
+            Using sw As StreamWriter = New StreamWriter(fileA3)
                 sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3money1A)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA4)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3money2A)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA5)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3money3A)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA6)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3money4A)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA7)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3money5)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA8)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3xpA)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA9)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3levelA)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA10)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(fileAuth4Rzl)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA11)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(gamemodefile)
-                sw.WriteLine(defaultMoney2)
-            End Using
-
-            Using sw As StreamWriter = New StreamWriter(file3xp0)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA12)
+                sw.WriteLine(defaultMoney1)
             End Using
 
 
-            Using sw As StreamWriter = New StreamWriter(file4crzy)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA13)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(filelpoints)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA14)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file4brzy)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA15)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA0)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA16)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA1)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA17)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA2)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA18)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA3)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA19)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA4)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA20)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA5)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA21)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA6)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA22)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA7)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA23)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA8)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA24)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA9)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA25)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA10)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA26)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA11)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA27)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA12)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA28)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA13)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA29)
+                sw.WriteLine(defaultMoney1)
             End Using
 
-            Using sw As StreamWriter = New StreamWriter(file3skillA14)
-                sw.WriteLine(defaultMoney2)
+            Using sw As StreamWriter = New StreamWriter(fileA30)
+                sw.WriteLine(defaultMoney1)
             End Using
 
 
@@ -1309,37 +1309,37 @@ Public Class formSProfile3
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3Money)
-                sw.WriteLine(defaultMoney1)
+                sw.WriteLine(defaultMoney)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3Money1)
-                sw.WriteLine(defaultMoney2)
+                sw.WriteLine(defaultMoney1)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3Money2)
-                sw.WriteLine(defaultMoney3)
+                sw.WriteLine(defaultMoney2)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3Money3)
-                sw.WriteLine(defaultMoney4)
+                sw.WriteLine(defaultMoney3)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3Money4)
-                sw.WriteLine(auth4Rzl)
+                sw.WriteLine(defaultMoney4)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3Level)
                 sw.WriteLine(level)
             End Using
 
-            ' The pairing here is crossed: profile_auth4Rzl.txt gets gamemode, and
-            ' profile_gamemode.txt gets GameMode1 ("Level Editor").
+            ' The pairing here is crossed: profile_auth4Rzl.txt gets auth4Rzl, and
+            ' profile_gamemode.txt gets gamemode ("Level Editor").
             Using sw As StreamWriter = New StreamWriter(File3auth4Rzl)
-                sw.WriteLine(gamemode)
+                sw.WriteLine(auth4Rzl)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(Gamemodefile2)
-                sw.WriteLine(GameMode1)
+                sw.WriteLine(gamemode)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(File3XP)
@@ -1756,9 +1756,9 @@ Public Class formSProfile3
                 sw.WriteLine(defaultSkill0)
             End Using
 
-            ' profile_auth5drzy.txt is the only file that gets defaultSkill1.
-            Using sw As StreamWriter = New StreamWriter(fileLevel)
-                sw.WriteLine(defaultSkill1)
+            ' profile_auth5drzy.txt is the only file that gets auth5drzy.
+            Using sw As StreamWriter = New StreamWriter(fileAuth5drzy)
+                sw.WriteLine(auth5drzy)
             End Using
 
             Using sw As StreamWriter = New StreamWriter(filexpbonus)
