@@ -67,7 +67,7 @@ Public Class formModsWE_AHWsound
             writetext.WriteLine(txtItemName.Text)
         End Using
 
-        'Write strGroupNumber file:'
+        'Write group file:'
         Using writetext As New StreamWriter(".\meshes\interactive_we\ENGINEactiveGroupWE.txt")
             writetext.WriteLine(strGroupNumber)
         End Using
