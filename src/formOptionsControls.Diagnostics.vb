@@ -491,12 +491,12 @@ Partial Public Class formOptionsControls
                 End If
                 Exit Sub
             End If
-        ElseIf txtControlsDiagnostics.Text = txtControlsCamZoomIn.Text Then
+        ElseIf txtControlsDiagnostics.Text = txtControlsCamZoomOut.Text Then
             If txtControlsDiagnostics.Text = "---Unassigned---" Then
                 Exit Sub
             Else
                 txtControlsDiagnostics.BackColor = Color.Red
-                txtControlsCamZoomIn.BackColor = Color.Red
+                txtControlsCamZoomOut.BackColor = Color.Red
                 txtControlsPanLeft.BackColor = Color.White
                 txtControlsStrafeRight.BackColor = Color.White
                 txtControlsStrafeLeft.BackColor = Color.White
@@ -507,7 +507,7 @@ Partial Public Class formOptionsControls
                 txtControlsTiltDown.BackColor = Color.White
                 txtControlsCamUp.BackColor = Color.White
                 txtControlsCamDown.BackColor = Color.White
-                txtControlsCamZoomOut.BackColor = Color.White
+                txtControlsCamZoomIn.BackColor = Color.White
                 txtControlsHotkey.BackColor = Color.White
                 txtControlsActionMenu.BackColor = Color.White
                 txtControlsInventory.BackColor = Color.White

@@ -450,6 +450,34 @@ Partial Public Class formOptionsControls
                     Exit Sub
                 End If
             End If
+        ElseIf txtControlsSkills.Text = txtControlsCamZoomOut.Text Then
+            If txtControlsSkills.Text <> "---Unassigned---" Then
+                txtControlsSkills.BackColor = Color.Red
+                txtControlsCamZoomOut.BackColor = Color.Red
+                txtControlsPanLeft.BackColor = Color.White
+                txtControlsStrafeRight.BackColor = Color.White
+                txtControlsStrafeLeft.BackColor = Color.White
+                txtControlsForward.BackColor = Color.White
+                txtControlsBackward.BackColor = Color.White
+                txtControlsPanRight.BackColor = Color.White
+                txtControlsTiltUp.BackColor = Color.White
+                txtControlsTiltDown.BackColor = Color.White
+                txtControlsCamUp.BackColor = Color.White
+                txtControlsCamDown.BackColor = Color.White
+                txtControlsCamZoomIn.BackColor = Color.White
+                txtControlsHotkey.BackColor = Color.White
+                txtControlsActionMenu.BackColor = Color.White
+                txtControlsInventory.BackColor = Color.White
+                txtControlsWorkOrder.BackColor = Color.White
+                txtControlsStats.BackColor = Color.White
+                txtControlsFinances.BackColor = Color.White
+                txtControlsStore.BackColor = Color.White
+                txtControlsToggleChat.BackColor = Color.White
+                txtControlsToggleInspect.BackColor = Color.White
+                txtControlsToggleBuildBreak.BackColor = Color.White
+                txtControlsDiagnostics.BackColor = Color.White
+                txtControlsDebug.BackColor = Color.White
+            End If
         ElseIf txtControlsSkills.Text = txtControlsHotkey.Text Then
             If txtControlsSkills.Text <> "---Unassigned---" Then
                 txtControlsSkills.BackColor = Color.Red

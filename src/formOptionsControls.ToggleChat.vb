@@ -447,6 +447,34 @@ Partial Public Class formOptionsControls
                     txtControlsCamZoomIn.BackColor = Color.Red
                 End If
             End If
+        ElseIf txtControlsToggleChat.Text = txtControlsCamZoomOut.Text Then
+            If txtControlsToggleChat.Text <> "---Unassigned---" Then
+                txtControlsToggleChat.BackColor = Color.Red
+                txtControlsCamZoomOut.BackColor = Color.Red
+                txtControlsPanLeft.BackColor = Color.White
+                txtControlsStrafeRight.BackColor = Color.White
+                txtControlsStrafeLeft.BackColor = Color.White
+                txtControlsForward.BackColor = Color.White
+                txtControlsBackward.BackColor = Color.White
+                txtControlsPanRight.BackColor = Color.White
+                txtControlsTiltUp.BackColor = Color.White
+                txtControlsTiltDown.BackColor = Color.White
+                txtControlsCamUp.BackColor = Color.White
+                txtControlsCamDown.BackColor = Color.White
+                txtControlsCamZoomIn.BackColor = Color.White
+                txtControlsHotkey.BackColor = Color.White
+                txtControlsActionMenu.BackColor = Color.White
+                txtControlsInventory.BackColor = Color.White
+                txtControlsWorkOrder.BackColor = Color.White
+                txtControlsSkills.BackColor = Color.White
+                txtControlsStats.BackColor = Color.White
+                txtControlsFinances.BackColor = Color.White
+                txtControlsStore.BackColor = Color.White
+                txtControlsToggleInspect.BackColor = Color.White
+                txtControlsToggleBuildBreak.BackColor = Color.White
+                txtControlsDiagnostics.BackColor = Color.White
+                txtControlsDebug.BackColor = Color.White
+            End If
         ElseIf txtControlsToggleChat.Text = txtControlsHotkey.Text Then
             ' Hotkey is compared right after CamZoomIn in this order, so a key shared with both
             ' CamZoomIn and Hotkey flags CamZoomIn only.

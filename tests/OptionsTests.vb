@@ -195,12 +195,15 @@ Public Class OptionsTests
     ' The clash rules: "---Unassigned---" never clashes, and a second unassigned action can be saved
     ' ("Save" clicks Save, which hides it); a third action on "Mouse Scroll Wheel" clashes with zoom
     ' in, though zoom in and zoom out share it; a zoom-in clash stays marked when zoom out differs;
-    ' a zoom-out clash on another key leaves zoom in white; Debug's clash with CamDown stays marked.
+    ' a zoom-out clash on another key leaves zoom in white and is marked from Diagnostics and Skills
+    ' too; Debug's clash with CamDown stays marked.
     <Theory>
     <InlineData("Forward=---Unassigned---;Save;Backward=---Unassigned---", "", True)>
     <InlineData("Hotkey=Mouse Scroll Wheel", "CamZoomIn;Hotkey", False)>
     <InlineData("CamZoomIn=K;Save;StrafeLeft=K", "CamZoomIn;StrafeLeft", False)>
     <InlineData("CamZoomOut=K;Save;Forward=K", "CamZoomOut;Forward", False)>
+    <InlineData("CamZoomOut=K;Save;Diagnostics=K", "CamZoomOut;Diagnostics", False)>
+    <InlineData("CamZoomOut=K;Save;Skills=K", "CamZoomOut;Skills", False)>
     <InlineData("Debug=Page Down", "CamDown;Debug", False)>
     Public Sub ClashRules(assignments As String, red As String, saveShown As Boolean)
         Dim page = OpenControls()
