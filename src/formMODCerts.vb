@@ -91,7 +91,7 @@ Public Class formMODCerts
 
         End Try
         Try
-            Me.picIcon.Image.Save(".\meshes\interactive\" & myfileicon, Imaging.ImageFormat.Bmp)
+            Me.picIcon.Image.Save(".\meshes\interactive\" & myfileicon, Imaging.ImageFormat.Png)
 
         Catch ex As Exception
 
@@ -140,7 +140,12 @@ Public Class formMODCerts
         Dim dialog_result As DialogResult = OpenFileDialog1.ShowDialog()
 
         If dialog_result = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' Files over 800,000 bytes leave the icon and the Save button unchanged.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 picProfileFile.Dispose()

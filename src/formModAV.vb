@@ -113,7 +113,7 @@ Public Class formModAV
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
         End Try
@@ -194,7 +194,12 @@ Public Class formModAV
 
         If OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-            picProfileFile = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim myFileSize As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
 
             ' Icons over 800,000 bytes are rejected before they are shown.

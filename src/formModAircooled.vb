@@ -279,7 +279,7 @@ Public Class formModAircooled
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strIcon, Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strIcon, Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -381,7 +381,12 @@ Public Class formModAircooled
 
         ' Save/Preview starts hidden and becomes visible only after an icon has been accepted.
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The limit is 800,000 bytes of file size, checked after the image has already been
             ' read.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then

@@ -140,7 +140,7 @@ Public Class formModCD
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strNewIconName, ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strNewIconName, ImageFormat.Png)
         Catch exception1 As Exception
         End Try
 
@@ -232,7 +232,12 @@ Public Class formModCD
             End If
 
             Dim oldProfileFile As System.Drawing.Image = picProfileFile
-            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             Dim fs As System.IO.FileStream
             fs = New System.IO.FileStream(OpenFileDialog1.FileName, System.IO.FileMode.Open, System.IO.FileAccess.Read)

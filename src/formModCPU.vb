@@ -103,7 +103,7 @@ Public Class formModCPU
             Exit Sub
         End Try
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strNewPNGFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strNewPNGFileName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             ' probably already exists
         End Try
@@ -186,7 +186,12 @@ Public Class formModCPU
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
             Dim oldImage As Image = picProfileFile
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' Files over 800,000 bytes are rejected, and the save button stays as it was.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")

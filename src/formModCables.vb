@@ -110,7 +110,7 @@ Public Class formModCables
         End Try
         'Save .PNG icon file
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strFileNamePNG, ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strFileNamePNG, ImageFormat.Png)
         Catch ex As Exception
         End Try
         'Save new ID value as the new highest index value
@@ -169,7 +169,12 @@ Public Class formModCables
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             If picProfileFile IsNot Nothing AndAlso picProfileFile IsNot picIcon.Image Then picProfileFile.Dispose()
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim sizeBytes As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
             If sizeBytes > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")

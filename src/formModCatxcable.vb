@@ -125,7 +125,7 @@ Public Class formModCatxcable
             Exit Sub
         End Try
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + strPNG, System.Drawing.Imaging.ImageFormat.Bmp) 'Profile icon
+            picIcon.Image.Save(".\meshes\interactive\" + strPNG, System.Drawing.Imaging.ImageFormat.Png) 'Profile icon
         Catch ex As Exception 'If texture already exists, an Error is thrown.
         End Try
 
@@ -216,7 +216,12 @@ Public Class formModCatxcable
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             'sets form's picture to selected file 
             If picProfileFile IsNot Nothing AndAlso picProfileFile IsNot picIcon.Image Then picProfileFile.Dispose()
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             'if the selected file is larger that about 800kb, displays error message and exits sub
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")

@@ -124,7 +124,7 @@ Public Class formModChassis
         Try
             ' If no icon was chosen or the save fails, the error is swallowed and no icon file is
             ' written.
-            picIcon.image.save(".\meshes\interactive\" & newFileNamePNG, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.image.save(".\meshes\interactive\" & newFileNamePNG, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -220,7 +220,12 @@ Public Class formModChassis
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim oldIcon As System.Drawing.Image = picIcon.Image
-            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             ' Icons over 800,000 bytes are rejected, and the Save button stays hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then

@@ -135,7 +135,7 @@ Public Class formModComponents
 
         'Copy PNG icon file
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & PNGfilename, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & PNGfilename, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -232,7 +232,12 @@ Public Class formModComponents
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim oldIcon As Image = picIcon.Image
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The size limit is checked after the image has already been loaded.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")

@@ -106,7 +106,7 @@ Public Class formModComputerFull
             Return
         End Try
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + strIconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconFileName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
         ' The index is written only after the model and icon copies, so the next save gets new
@@ -198,7 +198,12 @@ Public Class formModComputerFull
                 Return
             End If
             Dim oldIcon As Image = picProfileFile
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim fs As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
             picIcon.Image = Image.FromStream(fs)
             fs.Close()

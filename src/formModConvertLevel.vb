@@ -25,82 +25,87 @@ Partial Public Class formModConvertLevel
         Dim txtNames As String
         ' Index 0 reads profile1, index 1 reads profile2 and index 2 reads profile3. Each profile
         ' has slots 1 to 10.
-        If txtPlayer.SelectedIndex = 0 Then
-            ' ReadAllLines resolves this relative path against the working directory, and only the
-            ' first line is kept. An empty file yields an empty array, so (0) throws, and a
-            ' missing file throws as well.
-            Map1Name = File.ReadAllLines(".\custom\worlds\profile1\slot1Name.txt")(0)
-            Map2Name = File.ReadAllLines(".\custom\worlds\profile1\slot2Name.txt")(0)
-            Map3Name = File.ReadAllLines(".\custom\worlds\profile1\slot3Name.txt")(0)
-            Map4Name = File.ReadAllLines(".\custom\worlds\profile1\slot4Name.txt")(0)
-            Map5Name = File.ReadAllLines(".\custom\worlds\profile1\slot5Name.txt")(0)
-            Map6Name = File.ReadAllLines(".\custom\worlds\profile1\slot6Name.txt")(0)
-            Map7Name = File.ReadAllLines(".\custom\worlds\profile1\slot7Name.txt")(0)
-            Map8Name = File.ReadAllLines(".\custom\worlds\profile1\slot8Name.txt")(0)
-            Map9Name = File.ReadAllLines(".\custom\worlds\profile1\slot9Name.txt")(0)
-            Map10Name = File.ReadAllLines(".\custom\worlds\profile1\slot10Name.txt")(0)
+        Try
+            If txtPlayer.SelectedIndex = 0 Then
+                ' ReadAllLines resolves this relative path against the working directory, and
+                ' only the first line is kept. An empty file yields an empty array, so (0)
+                ' throws, and a missing file throws as well; the Catch below reports either.
+                Map1Name = File.ReadAllLines(".\custom\worlds\profile1\slot1Name.txt")(0)
+                Map2Name = File.ReadAllLines(".\custom\worlds\profile1\slot2Name.txt")(0)
+                Map3Name = File.ReadAllLines(".\custom\worlds\profile1\slot3Name.txt")(0)
+                Map4Name = File.ReadAllLines(".\custom\worlds\profile1\slot4Name.txt")(0)
+                Map5Name = File.ReadAllLines(".\custom\worlds\profile1\slot5Name.txt")(0)
+                Map6Name = File.ReadAllLines(".\custom\worlds\profile1\slot6Name.txt")(0)
+                Map7Name = File.ReadAllLines(".\custom\worlds\profile1\slot7Name.txt")(0)
+                Map8Name = File.ReadAllLines(".\custom\worlds\profile1\slot8Name.txt")(0)
+                Map9Name = File.ReadAllLines(".\custom\worlds\profile1\slot9Name.txt")(0)
+                Map10Name = File.ReadAllLines(".\custom\worlds\profile1\slot10Name.txt")(0)
 
-            txtNames = "Map #1:  " & Map1Name & vbNewLine &
-                "Map #2:  " & Map2Name & vbNewLine &
-                "Map #3:  " & Map3Name & vbNewLine &
-                "Map #4:  " & Map4Name & vbNewLine &
-                "Map #5:  " & Map5Name & vbNewLine &
-                "Map #6:  " & Map6Name & vbNewLine &
-                "Map #7:  " & Map7Name & vbNewLine &
-                "Map #8:  " & Map8Name & vbNewLine &
-                "Map #9:  " & Map9Name & vbNewLine &
-                "Map #10:  " & Map10Name
-        End If
-        If txtPlayer.SelectedIndex = 1 Then
-            Map1Name = File.ReadAllLines(".\custom\worlds\profile2\slot1Name.txt")(0)
-            Map2Name = File.ReadAllLines(".\custom\worlds\profile2\slot2Name.txt")(0)
-            Map3Name = File.ReadAllLines(".\custom\worlds\profile2\slot3Name.txt")(0)
-            Map4Name = File.ReadAllLines(".\custom\worlds\profile2\slot4Name.txt")(0)
-            Map5Name = File.ReadAllLines(".\custom\worlds\profile2\slot5Name.txt")(0)
-            Map6Name = File.ReadAllLines(".\custom\worlds\profile2\slot6Name.txt")(0)
-            Map7Name = File.ReadAllLines(".\custom\worlds\profile2\slot7Name.txt")(0)
-            Map8Name = File.ReadAllLines(".\custom\worlds\profile2\slot8Name.txt")(0)
-            Map9Name = File.ReadAllLines(".\custom\worlds\profile2\slot9Name.txt")(0)
-            Map10Name = File.ReadAllLines(".\custom\worlds\profile2\slot10Name.txt")(0)
-
-
-            txtNames = "Map #1:  " & Map1Name & vbNewLine &
-                "Map #2:  " & Map2Name & vbNewLine &
-                "Map #3:  " & Map3Name & vbNewLine &
-                "Map #4:  " & Map4Name & vbNewLine &
-                "Map #5:  " & Map5Name & vbNewLine &
-                "Map #6:  " & Map6Name & vbNewLine &
-                "Map #7:  " & Map7Name & vbNewLine &
-                "Map #8:  " & Map8Name & vbNewLine &
-                "Map #9:  " & Map9Name & vbNewLine &
-                "Map #10:  " & Map10Name
-        End If
-        If txtPlayer.SelectedIndex = 2 Then
-            Map1Name = File.ReadAllLines(".\custom\worlds\profile3\slot1Name.txt")(0)
-            Map2Name = File.ReadAllLines(".\custom\worlds\profile3\slot2Name.txt")(0)
-            Map3Name = File.ReadAllLines(".\custom\worlds\profile3\slot3Name.txt")(0)
-            Map4Name = File.ReadAllLines(".\custom\worlds\profile3\slot4Name.txt")(0)
-            Map5Name = File.ReadAllLines(".\custom\worlds\profile3\slot5Name.txt")(0)
-            Map6Name = File.ReadAllLines(".\custom\worlds\profile3\slot6Name.txt")(0)
-            Map7Name = File.ReadAllLines(".\custom\worlds\profile3\slot7Name.txt")(0)
-            Map8Name = File.ReadAllLines(".\custom\worlds\profile3\slot8Name.txt")(0)
-            Map9Name = File.ReadAllLines(".\custom\worlds\profile3\slot9Name.txt")(0)
-            Map10Name = File.ReadAllLines(".\custom\worlds\profile3\slot10Name.txt")(0)
+                txtNames = "Map #1:  " & Map1Name & vbNewLine &
+                    "Map #2:  " & Map2Name & vbNewLine &
+                    "Map #3:  " & Map3Name & vbNewLine &
+                    "Map #4:  " & Map4Name & vbNewLine &
+                    "Map #5:  " & Map5Name & vbNewLine &
+                    "Map #6:  " & Map6Name & vbNewLine &
+                    "Map #7:  " & Map7Name & vbNewLine &
+                    "Map #8:  " & Map8Name & vbNewLine &
+                    "Map #9:  " & Map9Name & vbNewLine &
+                    "Map #10:  " & Map10Name
+            End If
+            If txtPlayer.SelectedIndex = 1 Then
+                Map1Name = File.ReadAllLines(".\custom\worlds\profile2\slot1Name.txt")(0)
+                Map2Name = File.ReadAllLines(".\custom\worlds\profile2\slot2Name.txt")(0)
+                Map3Name = File.ReadAllLines(".\custom\worlds\profile2\slot3Name.txt")(0)
+                Map4Name = File.ReadAllLines(".\custom\worlds\profile2\slot4Name.txt")(0)
+                Map5Name = File.ReadAllLines(".\custom\worlds\profile2\slot5Name.txt")(0)
+                Map6Name = File.ReadAllLines(".\custom\worlds\profile2\slot6Name.txt")(0)
+                Map7Name = File.ReadAllLines(".\custom\worlds\profile2\slot7Name.txt")(0)
+                Map8Name = File.ReadAllLines(".\custom\worlds\profile2\slot8Name.txt")(0)
+                Map9Name = File.ReadAllLines(".\custom\worlds\profile2\slot9Name.txt")(0)
+                Map10Name = File.ReadAllLines(".\custom\worlds\profile2\slot10Name.txt")(0)
 
 
-            txtNames = "Map #1:  " & Map1Name & vbNewLine &
-                "Map #2:  " & Map2Name & vbNewLine &
-                "Map #3:  " & Map3Name & vbNewLine &
-                "Map #4:  " & Map4Name & vbNewLine &
-                "Map #5:  " & Map5Name & vbNewLine &
-                "Map #6:  " & Map6Name & vbNewLine &
-                "Map #7:  " & Map7Name & vbNewLine &
-                "Map #8:  " & Map8Name & vbNewLine &
-                "Map #9:  " & Map9Name & vbNewLine &
-                "Map #10:  " & Map10Name
-        End If
-        ' These lines run only after all ten reads succeed, so a missing or empty slot file leaves
-        ' the map and output choices disabled and the convert button hidden.
+                txtNames = "Map #1:  " & Map1Name & vbNewLine &
+                    "Map #2:  " & Map2Name & vbNewLine &
+                    "Map #3:  " & Map3Name & vbNewLine &
+                    "Map #4:  " & Map4Name & vbNewLine &
+                    "Map #5:  " & Map5Name & vbNewLine &
+                    "Map #6:  " & Map6Name & vbNewLine &
+                    "Map #7:  " & Map7Name & vbNewLine &
+                    "Map #8:  " & Map8Name & vbNewLine &
+                    "Map #9:  " & Map9Name & vbNewLine &
+                    "Map #10:  " & Map10Name
+            End If
+            If txtPlayer.SelectedIndex = 2 Then
+                Map1Name = File.ReadAllLines(".\custom\worlds\profile3\slot1Name.txt")(0)
+                Map2Name = File.ReadAllLines(".\custom\worlds\profile3\slot2Name.txt")(0)
+                Map3Name = File.ReadAllLines(".\custom\worlds\profile3\slot3Name.txt")(0)
+                Map4Name = File.ReadAllLines(".\custom\worlds\profile3\slot4Name.txt")(0)
+                Map5Name = File.ReadAllLines(".\custom\worlds\profile3\slot5Name.txt")(0)
+                Map6Name = File.ReadAllLines(".\custom\worlds\profile3\slot6Name.txt")(0)
+                Map7Name = File.ReadAllLines(".\custom\worlds\profile3\slot7Name.txt")(0)
+                Map8Name = File.ReadAllLines(".\custom\worlds\profile3\slot8Name.txt")(0)
+                Map9Name = File.ReadAllLines(".\custom\worlds\profile3\slot9Name.txt")(0)
+                Map10Name = File.ReadAllLines(".\custom\worlds\profile3\slot10Name.txt")(0)
+
+
+                txtNames = "Map #1:  " & Map1Name & vbNewLine &
+                    "Map #2:  " & Map2Name & vbNewLine &
+                    "Map #3:  " & Map3Name & vbNewLine &
+                    "Map #4:  " & Map4Name & vbNewLine &
+                    "Map #5:  " & Map5Name & vbNewLine &
+                    "Map #6:  " & Map6Name & vbNewLine &
+                    "Map #7:  " & Map7Name & vbNewLine &
+                    "Map #8:  " & Map8Name & vbNewLine &
+                    "Map #9:  " & Map9Name & vbNewLine &
+                    "Map #10:  " & Map10Name
+            End If
+        Catch ex As Exception
+            MsgBox("The selected world could not be read: " & ex.Message)
+            Exit Sub
+        End Try
+        ' These lines run only after all ten reads succeed, so a missing or empty slot file shows
+        ' a message and leaves the map and output choices disabled and the convert button hidden.
         txtLevelEditorMap.Enabled = True
         txtGameLevelOutput.Enabled = True
         btnConvert.Visible = True

@@ -188,7 +188,7 @@ Public Class formModDisplay
 
         Try
 
-            picIcon.Image.Save(".\meshes\interactive\" + strIconFileName, Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconFileName, Imaging.ImageFormat.Png)
 
         Catch ex As Exception
 
@@ -334,7 +334,12 @@ Public Class formModDisplay
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             ' An oversized file exits before the save button is shown.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then

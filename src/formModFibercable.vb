@@ -143,7 +143,7 @@ Public Class formModFibercable
         'Save Icon
         Try
             ' Any failure saving the icon is ignored too.
-            picIcon.Image.Save(".\meshes\interactive\" & myiconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & myiconFileName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -266,7 +266,13 @@ Public Class formModFibercable
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then ' Test result.
-            Dim loadedImage As Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Dim loadedImage As Image
+            Try
+                loadedImage = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' Icons over 800,000 bytes are refused and the Save button stays hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")

@@ -132,7 +132,7 @@ Public Class formModHD
 
         ' Copy Icon Image
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + strIconName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -235,7 +235,12 @@ Public Class formModHD
                 Exit Sub
             Else
                 Using s As New FileStream(OpenFileDialog1.FileName, FileMode.Open, FileAccess.Read)
-                    Drawing.Image.FromStream(s).Dispose()
+                    Try
+                        Drawing.Image.FromStream(s).Dispose()
+                    Catch ex As Exception
+                        MsgBox("Can't open the image file: " & ex.Message)
+                        Exit Sub
+                    End Try
                 End Using
             End If
             picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))

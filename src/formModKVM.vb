@@ -126,7 +126,7 @@ Public Class formModKVM
     End Try
     'save image file
     Try
-      picIcon.Image.Save(".\meshes\interactive\" & strOldFileNameImage, System.Drawing.Imaging.ImageFormat.Bmp)
+      picIcon.Image.Save(".\meshes\interactive\" & strOldFileNameImage, System.Drawing.Imaging.ImageFormat.Png)
     Catch ex As Exception
     End Try
 
@@ -221,7 +221,12 @@ Public Class formModKVM
       End If
 
       'Set pictureFile to selected file
-      picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+      Try
+        picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+      Catch ex As Exception
+        MsgBox("Can't open the image file: " & ex.Message)
+        Exit Sub
+      End Try
 
       'Open file into a filestream
       Dim fs As System.IO.FileStream

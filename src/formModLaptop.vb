@@ -144,7 +144,7 @@ Public Class formModLaptop
 
         'save icon file
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & defaultIcon, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & defaultIcon, System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
             'image file already exists, so skip copy 
@@ -247,7 +247,12 @@ Public Class formModLaptop
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim oldImage As System.Drawing.Image = picIcon.Image
-            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             ' Files over 800,000 bytes are rejected before the icon is shown or saving is enabled.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000L Then

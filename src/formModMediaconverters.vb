@@ -113,7 +113,7 @@ Public Class formModMediaconverters
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Png)
 
         Catch ex As Exception
         End Try
@@ -195,7 +195,12 @@ Public Class formModMediaconverters
         If OpenFileDialog1.ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
             Dim oldIcon As Image = picIcon.Image
-            picProfileFile = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim myFileSize As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
 
             ' Icons over 800,000 bytes are rejected before they are shown.

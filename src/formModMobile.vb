@@ -124,7 +124,7 @@ Public Class formModMobile
 
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & pictureFilename, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & pictureFilename, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -191,7 +191,12 @@ Public Class formModMobile
 
 
             Dim oldImage As Image = picProfileFile
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             ' The size check runs after the image is already opened.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then

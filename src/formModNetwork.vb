@@ -126,7 +126,7 @@ Public Class formModNetwork
     End Try
     'save image file
     Try
-      picIcon.Image.Save(".\meshes\interactive\" & strOldFileNameImage, System.Drawing.Imaging.ImageFormat.Bmp)
+      picIcon.Image.Save(".\meshes\interactive\" & strOldFileNameImage, System.Drawing.Imaging.ImageFormat.Png)
     Catch ex As Exception
     End Try
 
@@ -213,7 +213,12 @@ Public Class formModNetwork
     If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
       'Set pictureFile to selected file
-      picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+      Try
+        picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+      Catch ex As Exception
+        MsgBox("Can't open the image file: " & ex.Message)
+        Exit Sub
+      End Try
 
       'Do nothing if icon over 800kb
       Dim fileLength As Long = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length

@@ -120,7 +120,7 @@ Public Class formModPCIcards
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + NameModel_png, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + NameModel_png, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -188,7 +188,12 @@ Public Class formModPCIcards
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim oldIcon As Image = picIcon.Image
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The size limit is checked after the image has already been opened.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 picProfileFile.Dispose()

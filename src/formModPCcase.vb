@@ -124,7 +124,7 @@ Public Class formModPCcase
         Try
             ' If no icon was chosen or the save fails, the error is swallowed and no icon file is
             ' written.
-            picIcon.image.save(".\meshes\interactive\" & newFileNamePNG, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.image.save(".\meshes\interactive\" & newFileNamePNG, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -220,7 +220,12 @@ Public Class formModPCcase
 
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Dim oldProfileFile As System.Drawing.Image = picProfileFile
-            picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             If oldProfileFile IsNot Nothing AndAlso oldProfileFile IsNot picIcon.Image Then oldProfileFile.Dispose()
 
             ' Icons over 800,000 bytes are rejected, and the Save button stays hidden.

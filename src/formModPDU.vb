@@ -138,7 +138,7 @@ Public Class formModPDU
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strMDLPicFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strMDLPicFileName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             'do nothing
         End Try
@@ -224,7 +224,12 @@ Public Class formModPDU
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim f As FileInfo
             Dim fileLen As Decimal
             Dim fileSize As Integer

@@ -99,7 +99,7 @@ Public Class formModPowerSupply
         'Save picture file under the .png name
         Try
             ' Any failure to write the icon is swallowed, so the save carries on without it.
-            picIcon.Image.Save(".\meshes\interactive\" & sourceFILENAMEpng, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & sourceFILENAMEpng, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
         '*Create new text file to store current item's index number
@@ -200,7 +200,12 @@ Public Class formModPowerSupply
     Private Sub btnOpenIcon_Click(sender As Object, e As EventArgs) Handles btnOpenIcon.Click
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If (OpenFileDialog1.ShowDialog() = DialogResult.OK) Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' If the file is over 800,000 bytes, the previous icon stays and Save is not enabled.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")

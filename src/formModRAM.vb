@@ -104,7 +104,7 @@ Public Class formModRAM
         End Try
 
         'copy the profile icon to the game folder
-        Try : picIcon.Image.Save(".\meshes\interactive\" & strPicFileName, System.Drawing.Imaging.ImageFormat.Bmp) : Catch ex As Exception : End Try
+        Try : picIcon.Image.Save(".\meshes\interactive\" & strPicFileName, System.Drawing.Imaging.ImageFormat.Png) : Catch ex As Exception : End Try
 
         'save the new index file with the new part id
         Using outputFile As New StreamWriter(".\meshes\interactive\index_ram.txt")
@@ -191,7 +191,12 @@ Public Class formModRAM
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
                 Exit Sub
             End If
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim myStream As New FileStream(OpenFileDialog1.FileName,
                                       FileMode.Open,
                                       FileAccess.Read)

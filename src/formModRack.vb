@@ -128,7 +128,7 @@ Public Class formModRack
         Try
             ' The icon is saved only after btnOpenIcon has put an image in picIcon, since
             ' btnSaveMDL is first shown there; a failed save is ignored and saving continues.
-            picIcon.Image.Save(".\meshes\interactive\" & strTextureName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strTextureName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -232,7 +232,12 @@ Public Class formModRack
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
             Dim oldProfileFile As Image = picProfileFile
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The size limit is checked on the file length in bytes.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)", MsgBoxStyle.OkOnly)

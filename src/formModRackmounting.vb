@@ -118,7 +118,7 @@ Public Class formModRackmounting
 
         'Save icon file to meshes\interactive =======================================================
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strItemIconFile, ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strItemIconFile, ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -204,7 +204,12 @@ Public Class formModRackmounting
                 Exit Sub
             End If
             Dim oldProfileFile As Drawing.Image = picProfileFile
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             '==================Show file in picIcon.
             Dim img As System.IO.FileStream

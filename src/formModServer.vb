@@ -139,7 +139,7 @@ Public Class formModServer
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + strIconname, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconname, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -237,7 +237,14 @@ Public Class formModServer
             'prevent locking file or filestream
             ' Load the image and scale it
             Dim filestream As New System.IO.FileStream(OpenFileDialog1.FileName, IO.FileMode.Open, IO.FileAccess.Read)
-            Dim streamImage As Image = Image.FromStream(filestream)
+            Dim streamImage As Image
+            Try
+                streamImage = Image.FromStream(filestream)
+            Catch ex As Exception
+                filestream.Close()
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim oldProfile As Image = Me.picProfileFile
             Me.picProfileFile = Image.FromStream(New System.IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
             streamImage.Dispose()

@@ -116,7 +116,7 @@ Public Class formModSilkscreen
             ' The icon is written under the .png name, using the ImageFormat given here, into the
             ' same folder as the model. Any failure is swallowed, and the index below still
             ' advances.
-            picIcon.Image.Save(".\meshes\interactive\" & strFilename12, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strFilename12, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
             'do nothing
         End Try
@@ -187,7 +187,12 @@ Public Class formModSilkscreen
         Dim fFile As System.IO.FileStream
         Me.OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' 800,000 bytes is the largest icon accepted.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 picProfileFile.Dispose()

@@ -118,7 +118,7 @@ Public Class formModSoftware
             End Try
 
             Try
-                picIcon.Image.Save(".\meshes\interactive\" & nameimage, ImageFormat.Bmp)
+                picIcon.Image.Save(".\meshes\interactive\" & nameimage, ImageFormat.Png)
             Catch ex As Exception
             End Try
 
@@ -196,7 +196,12 @@ Public Class formModSoftware
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             ' The size limit is 800,000 bytes, and a larger file leaves the save button hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then

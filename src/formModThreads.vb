@@ -156,7 +156,7 @@ Public Class formModThreads
         'Copy image file into interactive folder
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + strIconName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + strIconName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -244,7 +244,12 @@ Public Class formModThreads
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
             Dim oldImage As Image = picIcon.Image
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             'Check file size
 

@@ -121,7 +121,7 @@ Public Class formModTool
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & newPNGName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & newPNGName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
 
         End Try
@@ -224,7 +224,12 @@ Public Class formModTool
             End If
 
             Dim oldIcon As Image = picIcon.Image
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             picIcon.Image = picProfileFile
             If oldIcon IsNot Nothing Then oldIcon.Dispose()
             ' Save only appears once an icon has been chosen.

@@ -118,9 +118,9 @@ Public Class formModUPS
             Exit Sub
         End Try
 
-        'Copy Icon .BMP file
+        'Copy Icon .PNG file
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strNewTexture, Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strNewTexture, Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -218,7 +218,12 @@ Public Class formModUPS
                 MsgBox("File cannot be larger than 800,000 bytes (about 800kb)")
             Else
                 Dim oldImage As Image = picProfileFile
-                picProfileFile = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+                Try
+                    picProfileFile = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+                Catch ex As Exception
+                    MsgBox("Can't open the image file: " & ex.Message)
+                    Exit Sub
+                End Try
                 picIcon.Image = picProfileFile
                 If oldImage IsNot Nothing Then oldImage.Dispose()
                 ' Save only becomes available after an icon has been accepted.

@@ -580,7 +580,12 @@ Public Class formModUpdateLoadingGraphics
             ' The file is decoded before its size is checked. A file over the limit is therefore
             ' still read and decoded, and picGraphicFile already holds it when the file is
             ' rejected. Image.FromFile keeps the source file open for as long as the image lives.
-            picGraphicFile = Image.FromFile(OpenFileDialog1.FileName)
+            Try
+                picGraphicFile = Image.FromFile(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             lngFileLength = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length
             ' The limit applies to the source file's size on disk. Exactly 1,000,000 bytes passes
             ' and 1,000,001 is rejected. Save re-encodes the image as PNG, so the written file can

@@ -142,7 +142,7 @@ Public Class formModVC
 
         ' Save image
         Try
-            picIcon.Image.Save(".\meshes\interactive\" + FILE_NAME5, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" + FILE_NAME5, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As System.Exception
         End Try
 
@@ -253,7 +253,12 @@ Public Class formModVC
 
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The size limit is checked after the image is loaded. A file over 800,000 bytes
             ' leaves picIcon unchanged and Save hidden.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then

@@ -116,7 +116,7 @@ Public Class formModWatercool
         ' A failure to save the icon is ignored as well.
         Try
             ' Save picture to game_folder/meshes/interactive
-            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strIconFileName, System.Drawing.Imaging.ImageFormat.Png)
         Catch ex As Exception
         End Try
 
@@ -206,7 +206,12 @@ Public Class formModWatercool
             End If
 
             ' im using these 3 lines in case user moves the file on them while running, we detach to prevent lock
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             picIcon.Image = picProfileFile
 

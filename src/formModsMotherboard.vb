@@ -136,7 +136,7 @@ Public Class formModsMotherboard
         End Try
 
         Try
-            picIcon.Image.Save(".\meshes\interactive\" & strImgName, ImageFormat.Bmp)
+            picIcon.Image.Save(".\meshes\interactive\" & strImgName, ImageFormat.Png)
 
         Catch ex As Exception
 
@@ -249,7 +249,12 @@ Public Class formModsMotherboard
         OpenFileDialog1.Filter = "PNG Files (*.png)|*.png"
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             Dim oldImage As Image = picProfileFile
-            picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Try
+                picProfileFile = Image.FromStream(New MemoryStream(File.ReadAllBytes(OpenFileDialog1.FileName)))
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The limit is 800,000 bytes, checked on the file's length on disk.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
                 picProfileFile.Dispose()

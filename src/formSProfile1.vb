@@ -1427,9 +1427,14 @@ Public Class formSProfile1
         Me.OpenFileDialog1.Filter = "BMAP Files (*.bmp)|*.bmp"
         If Me.OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' FromFile keeps the chosen file open until the image is disposed, and it runs before
-            ' the size check. A file that is not a valid image makes it throw, and nothing in this
-            ' handler catches that.
-            picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            ' the size check. A file that is not a valid image makes it throw, and the handler
+            ' then shows a message and stops.
+            Try
+                picProfileFile = System.Drawing.Image.FromFile(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             ' The limit applies to the file's byte size, not its pixel size, and exactly 800000
             ' bytes passes.
             If My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000 Then
@@ -1577,8 +1582,8 @@ Public Class formSProfile1
 
         ' The engine DLL in the working folder is swapped for the repair mode's copy. A failed
         ' delete is ignored, but CopyFile does not overwrite. If the old acknex.dll is still
-        ' there, for example because it is in use, the copy throws and the exception leaves this
-        ' handler uncaught.
+        ' there, for example because it is in use, the copy fails with a message and the game is
+        ' not started.
         Try
             My.Computer.FileSystem.DeleteFile(".\acknex.dll")
         Catch ex As Exception
@@ -1587,7 +1592,12 @@ Public Class formSProfile1
         ' Each Sleep blocks the UI thread for 500 ms, so the window does not repaint for about a
         ' second before the game starts.
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\arcade_random\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\arcade_random\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
@@ -1703,7 +1713,12 @@ Public Class formSProfile1
 
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\pc_builder\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\pc_builder\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try
@@ -1726,7 +1741,12 @@ Public Class formSProfile1
 
         End Try
         Sleep(500)
-        My.Computer.FileSystem.CopyFile(".\sub\world_editor\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\world_editor\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
         Sleep(500)
 
         Try

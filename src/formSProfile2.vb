@@ -1503,9 +1503,14 @@ Public Class formSProfile2
         OpenFileDialog1.Filter = "BMAP Files (*.bmp)|*.bmp"
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
 
-            ' The file is loaded before the size check, so a file that is not a valid image throws
-            ' here even if it is also too large.
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            ' The file is loaded before the size check, so a file that is not a valid image is
+            ' reported here even if it is also too large.
+            Try
+                picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
 
             ' The limit is on the file's size on disk, not on its pixel dimensions.
             If (My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName).Length > 800000) Then
@@ -1659,8 +1664,9 @@ Public Class formSProfile2
         'remove the acknex.dll
         Try
             ' A failed delete, for example while the file is in use, is ignored here. The CopyFile
-            ' below does not overwrite, so in that case it throws because the destination still
-            ' exists. A missing source copy also throws there, and neither exception is caught.
+            ' below does not overwrite, so in that case it fails because the destination still
+            ' exists. A missing source copy also fails there; either way a message is shown and
+            ' the game is not started.
             My.Computer.FileSystem.DeleteFile(".\acknex.dll")
         Catch ex As Exception
         End Try
@@ -1669,7 +1675,12 @@ Public Class formSProfile2
         Sleep(500)
 
         'replace the acknex.dll with the secondary version
-        My.Computer.FileSystem.CopyFile(".\sub\arcade_random\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\arcade_random\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
 
         'wait to let file database catch up...
         Sleep(500)
@@ -1792,7 +1803,12 @@ Public Class formSProfile2
         Sleep(500)
 
         'replace the acknex.dll with the secondary version
-        My.Computer.FileSystem.CopyFile(".\sub\pc_builder\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\pc_builder\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
 
         'wait to let file database catch up...
         Sleep(500)
@@ -1819,7 +1835,12 @@ Public Class formSProfile2
         'wait to let file database catch up...
         Sleep(500)
 
-        My.Computer.FileSystem.CopyFile(".\sub\world_editor\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\world_editor\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
 
         'wait to let file database catch up...
         Sleep(500)

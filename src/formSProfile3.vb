@@ -2114,7 +2114,12 @@ Public Class formSProfile3
         Dim result As DialogResult = OpenFileDialog1.ShowDialog()
         If result = DialogResult.OK Then
 
-            picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Try
+                picProfileFile = Image.FromFile(OpenFileDialog1.FileName)
+            Catch ex As Exception
+                MsgBox("Can't open the image file: " & ex.Message)
+                Exit Sub
+            End Try
             Dim fi As System.IO.FileInfo
             fi = My.Computer.FileSystem.GetFileInfo(OpenFileDialog1.FileName)
             ' The limit applies to the file size on disk, 800,000 bytes. When a file is rejected,
@@ -2290,8 +2295,13 @@ Public Class formSProfile3
         Sleep(500)
 
         ' CopyFile does not overwrite. If the delete above failed because the file was in use,
-        ' this throws IOException, which is not caught here, and the module is not started.
-        My.Computer.FileSystem.CopyFile(".\sub\arcade_random\acknex.dll", ".\acknex.dll")
+        ' this fails with a message and the module is not started.
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\arcade_random\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
 
         Sleep(500)
 
@@ -2412,7 +2422,12 @@ Public Class formSProfile3
         Sleep(500)
 
         ' As with PC Repair, this copy throws if the old acknex.dll could not be deleted.
-        My.Computer.FileSystem.CopyFile(".\sub\pc_builder\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\pc_builder\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
 
         Sleep(500)
 
@@ -2436,7 +2451,12 @@ Public Class formSProfile3
 
         Sleep(500)
 
-        My.Computer.FileSystem.CopyFile(".\sub\world_editor\acknex.dll", ".\acknex.dll")
+        Try
+            My.Computer.FileSystem.CopyFile(".\sub\world_editor\acknex.dll", ".\acknex.dll")
+        Catch ex As Exception
+            MsgBox("Can't replace acknex.dll: " & ex.Message)
+            Exit Sub
+        End Try
 
         Sleep(500)
 

@@ -115,6 +115,14 @@ Public Class ModsTests
         Assert.Empty(Save(editor))
 
         If form <> "formMODCerts" Then Assert.Equal("test model", File.ReadAllText(GamePath("meshes\interactive\" & prefix & "1.mdl")))
+        ' The icon is written as PNG, as its name says. Under Mono Image.Save ignores MONO_IOMAP,
+        ' so the file is named by the whole backslash path.
+        If editor.Controls.Find("picIcon", True).Length > 0 Then
+            Dim icon As String = If(Path.DirectorySeparatorChar = "\"c, GamePath("meshes\interactive\" & prefix & "1.png"), Path.Combine(GameDir, ".\meshes\interactive\" & prefix & "1.png"))
+            Using img As New Bitmap(icon)
+                Assert.Equal(Imaging.ImageFormat.Png.Guid, img.RawFormat.Guid)
+            End Using
+        End If
         Assert.Equal("1", Line1("meshes\interactive\index_" & index & ".txt"))
         Assert.Equal("Maker", Line1("meshes\interactive\dataStorage1.txt"))
         Assert.Equal(part & "-001", Line1("meshes\interactive\dataStorage2.txt"))
@@ -140,6 +148,20 @@ Public Class ModsTests
         Assert.Equal("0", Line1("meshes\interactive\index_" & Editors.First(Function(r) r(1) = form)(2) & ".txt"))
         Assert.False(File.Exists(GamePath("meshes\interactive\ENGINEactiveGroup.txt")))
         Assert.Empty(LogLines())
+    End Sub
+
+    ' A chosen icon that is not an image is refused with a message; Save stays hidden.
+    <Fact>
+    Public Sub IconThatIsNotAnImageIsRefused()
+        Dim editor = OpenEditor(OpenModsHub(), "btnCATxCable", "formModCatxcable")
+        Dim notImage As String = GamePath("in\notes.png")
+        File.WriteAllText(notImage, "not an image")
+        Dim seen = WithDialogs(Sub() Ctl(Of Button)(editor, "btnOpenIcon").PerformClick(),
+                               Sub(t, d)
+                                   If t.StartsWith("Can't open") Then d.DialogResult = DialogResult.OK Else ChooseFile(d, notImage)
+                               End Sub)
+        Assert.Contains(seen, Function(m) m.StartsWith("Can't open the image file: "))
+        Assert.False(Ctl(Of Button)(editor, "btnSaveMDL").Visible)
     End Sub
 
     ' A model file of the next ID already in place (File.Copy does not overwrite): the save stops.

@@ -129,6 +129,24 @@ Public Class PlayTests
         End Using
     End Sub
 
+    ' A picked file that is not an image is refused with a message (one dialog a test: a second
+    ' one opening in a folder of pictures can deadlock Mono's thumbnail thread).
+    <Fact>
+    Public Sub ProfilePictureThatIsNotAnImageIsRefused()
+        Named(1, "Jo")
+        OpenSlot(1)
+        Dim p As formSProfile1 = Forms.formSProfile1
+        Directory.CreateDirectory(Path.Combine(GameDir, "pictures"))
+        Dim notImage As String = Path.Combine(GameDir, "pictures", "notes.bmp")
+        File.WriteAllText(notImage, "not an image")
+        Dim seen = WithDialogs(Sub() p.btnOpenProfile.PerformClick(),
+                               Sub(t, d)
+                                   If t.StartsWith("Can't open") Then d.DialogResult = DialogResult.OK Else ChooseFile(d, notImage)
+                               End Sub)
+        Assert.Contains(seen, Function(m) m.StartsWith("Can't open the image file: "))
+        Assert.False(p.btnSaveProfile.Visible)
+    End Sub
+
     <Fact>
     Public Sub ResetEmptiesANamedSlotWithExactlyTheShippedFiles()
         Named(3, "Jo")
@@ -176,6 +194,21 @@ Public Class PlayTests
         Assert.Equal(If(level, "(none)"), If(File.Exists(GamePath("accounts\level.txt")), Line1("accounts\level.txt"), "(none)"))
         Assert.Equal(If(dll, "old"), File.ReadAllText(GamePath("acknex.dll")))
         Assert.Equal(button = "butPrototype", messages.Any(Function(m) m.StartsWith("The prototype version")))
+    End Sub
+
+    ' The engine library can't be replaced (here a folder stands in its place, as a library in use
+    ' would on Windows): the launch says so and starts nothing.
+    <Fact>
+    Public Sub LaunchWhenTheEngineDllCannotBeReplacedSaysSoAndStartsNothing()
+        Named(1, "Jo")
+        File.Delete(GamePath("acknex.dll"))
+        Directory.CreateDirectory(GamePath("acknex.dll"))
+        OpenSlot(1)
+        Dim p As formSProfile1 = Forms.formSProfile1
+        Dim messages = WithDialogs(Sub() p.btnRandom.PerformClick())
+        Assert.StartsWith("Can't replace acknex.dll: ", messages.Single())
+        Pump(1500)
+        Assert.False(File.Exists(GamePath("engine_standin.log")))
     End Sub
 
     <Fact>

@@ -125,6 +125,16 @@ Public Class WorldEditorTests
         Assert.Empty(Directory.GetFiles(GamePath("custom\worlds"), "temp*"))
     End Sub
 
+    ' An empty slot name file: the names can't be read, so the map choices stay closed.
+    <Fact>
+    Public Sub UnreadableSlotNameKeepsTheMapChoicesClosed()
+        File.WriteAllText(GamePath("custom\worlds\profile1\slot4Name.txt"), "")
+        Dim f = OpenFromHub(Of formModConvertLevel)("Button16")
+        Dim seen = WithDialogs(Sub() f.txtPlayer.SelectedIndex = 0)
+        Assert.StartsWith("The selected world could not be read: ", seen.Single())
+        Assert.False(f.txtLevelEditorMap.Enabled OrElse f.btnConvert.Visible)
+    End Sub
+
     <Fact>
     Public Sub GameLevelListShowsHundredNamesAndCloses()
         Dim f = OpenFromHub(Of formModConvertLevel)("Button16")
@@ -162,6 +172,19 @@ Public Class WorldEditorTests
         Using img = Image.FromFile(written)
             Assert.Equal(New Size(40, 30), img.Size)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub LoadingScreenThatIsNotAnImageIsRefused()
+        Dim f = OpenFromHub(Of formModUpdateLoadingGraphics)("Button15")
+        Dim source As String = GamePath("notes.png")
+        File.WriteAllText(source, "not an image")
+        Dim seen = WithDialogs(Sub() f.btnOpenProfile.PerformClick(),
+                               Sub(t, d)
+                                   If t.StartsWith("Can't open") Then d.DialogResult = DialogResult.OK Else ChooseFile(d, source)
+                               End Sub)
+        Assert.Contains(seen, Function(m) m.StartsWith("Can't open the image file: "))
+        Assert.Null(f.picNewGraphic.Image)
     End Sub
 
     <Fact>
